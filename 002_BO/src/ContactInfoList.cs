@@ -1,0 +1,11 @@
+using System.Collections.Generic;
+
+namespace BO
+{
+    /// <summary>
+    /// Named list of ContactInfo; adds no members beyond List behaviour.
+    /// </summary>
+    public class ContactInfoList:List<ContactInfo>
+    {
+    }
+}

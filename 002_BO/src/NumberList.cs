@@ -1,0 +1,11 @@
+using System.Collections.Generic;
+
+namespace BO
+{
+    /// <summary>
+    /// Named list of Number; adds no members beyond List behaviour.
+    /// </summary>
+    public class NumberList : List<Number>
+    {
+    }
+}
