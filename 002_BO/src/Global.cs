@@ -17,7 +17,9 @@ namespace BO
         
         Accepted,
         NotAccepted,
-        NotChecked
+        NotChecked,
+        NotAccept = NotAccepted,
+        TemplateNoYetNotAgree = NotChecked
     }
     /// <summary>
     /// Disable and Blocked are kept as separate states beyond Active.
@@ -32,11 +34,24 @@ namespace BO
     {
         SendMessage,
         RecievedMessage,
+        Outbox = SendMessage,
     }
     public enum EventType
     {
         InvoiceRegister,
         InvoicePrint,
+        Bill = InvoiceRegister,
+        NewBill = InvoicePrint,
+    }
+    public enum MessageBoxDialogueType
+    {
+        MessageBox_OK,
+        MessageBox_YesNo
+    }
+    public enum DialogueTypes
+    {
+        OK,
+        YesNo
     }
     #endregion 
 }

@@ -766,7 +766,7 @@ namespace DAL
 		/// with ".className" wins. It creates an instance only to get its Type, which needs a
 		/// public parameterless constructor.
 		/// </summary>
-		private static Type GetTypeByClass(string assemblyName, string className)
+		public static Type GetTypeByClass(string assemblyName, string className)
 		{
 			var asm = Assembly.Load(assemblyName);
 			

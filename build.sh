@@ -1,0 +1,7 @@
+#!/usr/bin/env bash
+# Builds every project and runs every test (README: "Build and test").
+set -euo pipefail
+cd "$(dirname "$0")"
+export MONO_IOMAP=all
+dotnet build Cyrimex.sln -nologo -v q
+dotnet test Cyrimex.sln --no-build -nologo
