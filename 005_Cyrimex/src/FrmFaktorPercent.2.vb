@@ -22,7 +22,7 @@ Partial Public Class FrmFaktorPercent
     Private tm As New TMAccess
     Private OWindow As Boolean = False
     Private ppage As Integer = 1
-    Private PreFactor As Boolean = False
+    Public PreFactor As Boolean = False
     Private PerChange As Boolean = True
     Private lastid As Long = 0
     Private lastrow As Long = 0

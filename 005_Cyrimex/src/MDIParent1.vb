@@ -43,6 +43,7 @@ Public Class MDIParent1
         ' that "create new database" copies from.
         Add = My.Computer.FileSystem.CurrentDirectory
         AddN = My.Computer.FileSystem.CurrentDirectory & "\Billins.mdb"
+        If File.Exists(Add & "\BAddress.Sys") Then AddF = File.ReadAllLines(Add & "\BAddress.Sys")(0)
 
         Dim f As New FrmSplash
         f.MdiParent = Me

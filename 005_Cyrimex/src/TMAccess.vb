@@ -37,7 +37,7 @@ Public Class TMAccess
     ''' Returns the number of rows affected. OLE DB binds parameters by position, not by name, so
     ''' they must follow the order of their placeholders in commandText.
     ''' </summary>
-    Public Function ExecuteNoneQuery(ByVal commandType As CommandType, ByVal commandText As String, ByVal commandParameters() As OleDbParameter) As Integer
+    Public Function ExecuteNoneQuery(ByVal commandType As CommandType, ByVal commandText As String, ByVal ParamArray commandParameters() As OleDbParameter) As Integer
         Dim i As Integer = 0
         'Create OleDbConnection and OleDbCommand
         Dim cn As New OleDbConnection()
@@ -71,7 +71,7 @@ Public Class TMAccess
         Return i
     End Function
 
-    Public Function ExecuteNoneQuery(ByVal commandText As String, ByVal commandParameters() As OleDbParameter) As Integer
+    Public Function ExecuteNoneQuery(ByVal commandText As String, ByVal ParamArray commandParameters() As OleDbParameter) As Integer
         Return ExecuteNoneQuery(CommandType.Text, commandText, commandParameters)
     End Function
 
@@ -81,7 +81,7 @@ Public Class TMAccess
     ''' <summary>
     ''' Returns every row as a DataTable rather than a reader. Fill manages the connection.
     ''' </summary>
-    Public Function ExecuteReader(ByVal commandType As CommandType, ByVal commandText As String, ByVal commandParameters() As OleDbParameter) As DataTable
+    Public Function ExecuteReader(ByVal commandType As CommandType, ByVal commandText As String, ByVal ParamArray commandParameters() As OleDbParameter) As DataTable
         'Create OleDbConnection and OleDbCommand
         Dim cn As New OleDbConnection(ConnectionString)
         Dim com As New OleDbCommand()
@@ -97,7 +97,7 @@ Public Class TMAccess
         Return dt
     End Function
 
-    Public Function ExecuteReader(ByVal commandText As String, ByVal commandParameters() As OleDbParameter) As DataTable
+    Public Function ExecuteReader(ByVal commandText As String, ByVal ParamArray commandParameters() As OleDbParameter) As DataTable
         Return ExecuteReader(CommandType.Text, commandText, commandParameters)
     End Function
 
@@ -105,7 +105,7 @@ Public Class TMAccess
     ''' The command's own scalar result is discarded. The value returned is the last autonumber,
     ''' read on the same connection.
     ''' </summary>
-    Public Function ExecuteScalar(ByVal commandType As CommandType, ByVal commandText As String, ByVal commandParameters() As OleDbParameter) As Object
+    Public Function ExecuteScalar(ByVal commandType As CommandType, ByVal commandText As String, ByVal ParamArray commandParameters() As OleDbParameter) As Object
         Dim retval As Object = vbNull
 
         'Create OleDbConnection and OleDbCommand
@@ -150,7 +150,7 @@ Public Class TMAccess
         Return retval
     End Function
 
-    Public Function ExecuteScalar(ByVal commandText As String, ByVal commandParameters() As OleDbParameter) As Integer
+    Public Function ExecuteScalar(ByVal commandText As String, ByVal ParamArray commandParameters() As OleDbParameter) As Integer
         Return Convert.ToInt32(ExecuteScalar(CommandType.Text, commandText, commandParameters))
     End Function
 #End Region

@@ -38,7 +38,7 @@ Public Class TMAccessSms
 
     End Function
 
-    Public Function ExecuteNoneQuery(ByVal commandType As System.Data.CommandType, ByVal commandText As String, ByVal commandParameters() As System.Data.OleDb.OleDbParameter) As Integer
+    Public Function ExecuteNoneQuery(ByVal commandType As System.Data.CommandType, ByVal commandText As String, ByVal ParamArray commandParameters() As System.Data.OleDb.OleDbParameter) As Integer
         Dim val As Integer = 0
 
         Dim objConnection As New OleDbConnection()
@@ -71,7 +71,7 @@ Public Class TMAccessSms
         Return (val)
     End Function
 
-    Public Function ExecuteNoneQuery(ByVal commandText As String, ByVal commandParameters() As System.Data.OleDb.OleDbParameter) As Integer
+    Public Function ExecuteNoneQuery(ByVal commandText As String, ByVal ParamArray commandParameters() As System.Data.OleDb.OleDbParameter) As Integer
         Return ExecuteNoneQuery(CommandType.Text, commandText, commandParameters)
     End Function
 
@@ -81,7 +81,7 @@ Public Class TMAccessSms
     ''' the connection itself.
     ''' </summary>
     Public Function ExecuteReader(ByVal commandType As System.Data.CommandType, ByVal commandText As String, _
-ByVal commandParameters() As System.Data.OleDb.OleDbParameter) As System.Data.DataTable
+ByVal ParamArray commandParameters() As System.Data.OleDb.OleDbParameter) As System.Data.DataTable
         Dim objConnection As New OleDbConnection(ConnectionString)
         Dim objCommand As New OleDbCommand()
         objCommand.Connection = objConnection
@@ -97,12 +97,12 @@ ByVal commandParameters() As System.Data.OleDb.OleDbParameter) As System.Data.Da
     End Function
 
     Public Function ExecuteReader(ByVal commandText As String, _
-ByVal commandParameters() As System.Data.OleDb.OleDbParameter) As System.Data.DataTable
+ByVal ParamArray commandParameters() As System.Data.OleDb.OleDbParameter) As System.Data.DataTable
         Return ExecuteReader(CommandType.Text, commandText, commandParameters)
     End Function
 
     Public Function ExecuteScalar(ByVal commandType As System.Data.CommandType, _
-ByVal commandText As String, ByVal commandParameters() As System.Data.OleDb.OleDbParameter) As Object
+ByVal commandText As String, ByVal ParamArray commandParameters() As System.Data.OleDb.OleDbParameter) As Object
 
         ' A DBNull result leaves this starting value in place instead of returning DBNull.
         Dim val As Object = VariantType.Null
@@ -139,7 +139,7 @@ ByVal commandText As String, ByVal commandParameters() As System.Data.OleDb.OleD
         Return val
     End Function
 
-    Public Function ExecuteScalar(ByVal commandText As String, ByVal commandParameters() As System.Data.OleDb.OleDbParameter) As Integer
+    Public Function ExecuteScalar(ByVal commandText As String, ByVal ParamArray commandParameters() As System.Data.OleDb.OleDbParameter) As Integer
         ' A query that returns no rows yields Nothing, which Convert.ToInt32 turns into 0.
         Return Convert.ToInt32(ExecuteScalar(CommandType.Text, commandText, commandParameters))
     End Function
