@@ -51,11 +51,11 @@ Partial Public Class FrmFaktorPercent
         Dim rowCount As Integer = 20
         p.Width = 2
         Dim rctSh, rctRow, rctDet As Rectangle
-        rctSh.X = FU * 10
-        rctSh.Y = FL * 10
+        rctSh.X = FL * 10
+        rctSh.Y = FU * 10
 
 
-        ' The table starts 180 px below FL * 10. The header above it (title, number, time, date,
+        ' The table starts 180 px below FU * 10. The header above it (title, number, time, date,
         ' buyer, phone) is drawn at negative offsets from this point.
         rctSh.Y = rctSh.Y + 180
 

@@ -14,8 +14,7 @@ Partial Public Class FrmFaktorPercent
     Private Sub Button5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button5.Click
         preview = False
 
-        ' LblID is empty until the invoice is saved. It is also put directly into the Bills query
-        ' further down, so that query needs it to be non-empty.
+        ' LblID is empty until the invoice is saved.
         If LblID.Text = "" Then
             MsgBox("لطفاً ابتدا فاکتور را ثبت کنید")
             Exit Sub
@@ -43,7 +42,7 @@ Partial Public Class FrmFaktorPercent
 
             '-----------------------------------------------------------------------------------
 
-            If IO.File.Exists(My.Application.Info.DirectoryPath & "\" & "Fprinter.bin") Then
+            If IO.File.Exists(My.Application.Info.DirectoryPath & "\" & "FPrinter.bin") Then
 
                 fsRead = New IO.FileStream(My.Application.Info.DirectoryPath & "\" & "FPrinter.bin", IO.FileMode.Open)
 
@@ -120,9 +119,9 @@ Partial Public Class FrmFaktorPercent
 
             If RBCF.Checked = True Then
 
-                If IO.File.Exists(My.Application.Info.DirectoryPath & "\" & "Fprinter.bin") Then
+                If IO.File.Exists(My.Application.Info.DirectoryPath & "\" & "FPrinter.bin") Then
 
-                    fsRead = New IO.FileStream(My.Application.Info.DirectoryPath & "\" & "Fprinter.bin", IO.FileMode.Open)
+                    fsRead = New IO.FileStream(My.Application.Info.DirectoryPath & "\" & "FPrinter.bin", IO.FileMode.Open)
 
                     objTest = bf.Deserialize(fsRead)
 
@@ -174,10 +173,10 @@ Partial Public Class FrmFaktorPercent
 
                 '-----------------------------------------------------------------------------------
 
-                If IO.File.Exists(My.Application.Info.DirectoryPath & "\" & "Fishprinter.bin") Then
+                If IO.File.Exists(My.Application.Info.DirectoryPath & "\" & "FishPrinter.bin") Then
 
 
-                    fsRead = New IO.FileStream(My.Application.Info.DirectoryPath & "\" & "Fishprinter.bin", IO.FileMode.Open)
+                    fsRead = New IO.FileStream(My.Application.Info.DirectoryPath & "\" & "FishPrinter.bin", IO.FileMode.Open)
 
                     objTest = bf.Deserialize(fsRead)
 
@@ -221,7 +220,7 @@ Partial Public Class FrmFaktorPercent
 
         ' The current bill is excluded, so load1 is True only when no other bill already uses this
         ' cell phone number.
-        msg = "select CellPhone From Bills where CellPhone = ? AND BNo <>" & LblID.Text
+        msg = "select CellPhone From Bills where CellPhone = ? AND BNo <>" & BNo
         dt = tm.ExecuteReader(msg, New OleDbParameter("@CellPhone", TxtCellPhone.Text))
         Dim load1 As Boolean
         If dt.Rows.Count = 0 Then load1 = True

@@ -44,8 +44,8 @@ Partial Public Class FrmFaktorPercent
 
         ' The table origin comes from FU and FL times 10. It is moved 180 down to leave room for
         ' the title, number, date, buyer and logo, which are drawn at negative offsets from t.Y.
-        t.X = (FU * 10)
-        t.Y = (FL * 10)
+        t.X = (FL * 10)
+        t.Y = (FU * 10)
         t.Y = t.Y + 180
         t.X = t.X - 30
         t.Width = 270
@@ -393,7 +393,7 @@ Partial Public Class FrmFaktorPercent
                 If RBA4.Checked = True Then
                     PDA4_ImageOutput()
                 Else
-                    PDA4_ImageOutput()
+                    PDA5_ImageOutput()
                 End If
             Else
                 If RBCF.Checked = True Then

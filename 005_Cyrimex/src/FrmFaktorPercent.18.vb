@@ -19,6 +19,7 @@ Partial Public Class FrmFaktorPercent
         ' Once converted, the pre-invoice label and the convert button are hidden, so this screen
         ' offers no second conversion.
         LblID.Text = FN
+        PreFactor = False
         LblPreFactor.Visible = False
         BtnConvertToFactor.Visible = False
         MsgBox("پیش فاکتور با موفقیت به فاکتور تبدیل شد")
@@ -28,7 +29,7 @@ Partial Public Class FrmFaktorPercent
         Dim i As Integer = 0
         ' A row needs to be selected, or SelectedRows(0) throws. Values above 1 drop by one, so 5
         ' becomes 4. A value of 1 or less, or non-numeric text read by Val, gives 0.
-        If Val(DGV.SelectedRows(0).Cells(9).Value) > 1 Then i = DGV.SelectedRows(0).Cells(9).Value - 1
+        If Val(DGV.SelectedRows(0).Cells(10).Value) > 1 Then i = DGV.SelectedRows(0).Cells(10).Value - 1
 
         tm.ExecuteNoneQuery("update Billrows set Priority=@Priority where recNo=@recNo", New OleDbParameter() {New OleDbParameter("@Priority", i), _
                                                                                                                 New OleDbParameter("@recNo", DGV.SelectedRows(0).Cells(9).Value)})
@@ -40,7 +41,7 @@ Partial Public Class FrmFaktorPercent
         Dim i As Integer = 0
 
         ' Moving down adds one with no upper limit, so 5 becomes 6.
-        i = DGV.SelectedRows(0).Cells(9).Value + 1
+        i = DGV.SelectedRows(0).Cells(10).Value + 1
 
         tm.ExecuteNoneQuery("update Billrows set Priority=@Priority where recNo=@recNo", New OleDbParameter() {New OleDbParameter("@Priority", i), _
                                                                                                                 New OleDbParameter("@FactorecNorType", DGV.SelectedRows(0).Cells(9).Value)})
@@ -65,11 +66,11 @@ Partial Public Class FrmFaktorPercent
         InsertBill()
 
         For i = 0 To DGV.RowCount - 1
-            SQL = "Insert Into BillRows (BNo, Det, unit, Qua, Pri, Tax, Offf, Priority) values (@BNO, @Det, @unit, @Qua, @Pri, @Tax, @Offf, @Priority)"
-            ' Grid cells map as 1 Det, 4 unit, 3 Qua, 5 Pri, 7 Tax, 6 Offf and 10 Priority. Every
-            ' one must hold a value, since ToString is called on each. Numeric cells pass through
-            ' UnSeparate first.
-            tm.ExecuteScalar(SQL, New OleDbParameter() {New OleDbParameter("@BNo", BNo), New OleDbParameter("@Det", DGV.Rows(i).Cells(1).Value.ToString), New OleDbParameter("@unit", DGV.Rows(i).Cells(4).Value.ToString), New OleDbParameter("@Qua", UnSeparate(DGV.Rows(i).Cells(3).Value.ToString)), New OleDbParameter("@Pri", UnSeparate(DGV.Rows(i).Cells(5).Value.ToString)), New OleDbParameter("@Tax", UnSeparate(DGV.Rows(i).Cells(7).Value.ToString)), New OleDbParameter("@Offf", UnSeparate(DGV.Rows(i).Cells(6).Value.ToString)), New OleDbParameter("@Priority", DGV.Rows(i).Cells(10).Value.ToString)})
+            SQL = "Insert Into BillRows (BNo, Det, unit, Qua, Pri, Tax, Offf, Priority, StuffCode) values (@BNO, @Det, @unit, @Qua, @Pri, @Tax, @Offf, @Priority, @StuffCode)"
+            ' Grid cells map as 1 Det, 4 unit, 3 Qua, 5 Pri, 7 Tax, 6 Offf, 10 Priority and 2
+            ' StuffCode. Every one must hold a value, since ToString is called on each. Numeric
+            ' cells pass through UnSeparate first.
+            tm.ExecuteScalar(SQL, New OleDbParameter() {New OleDbParameter("@BNo", BNo), New OleDbParameter("@Det", DGV.Rows(i).Cells(1).Value.ToString), New OleDbParameter("@unit", DGV.Rows(i).Cells(4).Value.ToString), New OleDbParameter("@Qua", UnSeparate(DGV.Rows(i).Cells(3).Value.ToString)), New OleDbParameter("@Pri", UnSeparate(DGV.Rows(i).Cells(5).Value.ToString)), New OleDbParameter("@Tax", UnSeparate(DGV.Rows(i).Cells(7).Value.ToString)), New OleDbParameter("@Offf", UnSeparate(DGV.Rows(i).Cells(6).Value.ToString)), New OleDbParameter("@Priority", DGV.Rows(i).Cells(10).Value.ToString), New OleDbParameter("@StuffCode", DGV.Rows(i).Cells(2).Value.ToString)})
         Next
 
         DGVRefresh()

@@ -280,9 +280,8 @@ Partial Public Class FrmFaktorPercent
                 LineCount = 0
                 LstPage = 1
 
-                ' This second pass counts printed pages. It reads rows by LblID rather than BNo,
-                ' with no ORDER BY.
-                dt = tm.ExecuteReader("Select * from billrows where bno=@bno", New OleDbParameter() {New OleDbParameter("@bno", Val(LblID.Text))})
+                ' This second pass counts printed pages. It reads rows by BNo, with no ORDER BY.
+                dt = tm.ExecuteReader("Select * from billrows where bno=@bno", New OleDbParameter() {New OleDbParameter("@bno", BNo)})
                 If dt.Rows.Count > 0 Then
                     For Each dtr As DataRow In dt.Rows
                         ' Each item's description goes into txtml only to count its lines. Lines
@@ -362,11 +361,13 @@ Partial Public Class FrmFaktorPercent
                     Button1_Click(Me, e)
                 Case MsgBoxResult.Cancel
                     e.Cancel = True
+                    Exit Sub
             End Select
         End If
         ' The notice carries the buyer name and the two amounts, each followed by the Measure unit
         ' text.
         If BlnRunEvent Then GSMRunEvent(BO.EventType.Bill, TxtCellPhone.Text, BlnIsNew, TxtOwner.Text, TxtSumAllVal.Text & " " & Measure, txtModVal.Text & " " & Measure)
+        If LblNewBill.Text = "F" Then NewF = False
     End Sub
 
 

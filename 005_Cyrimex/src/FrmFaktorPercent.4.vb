@@ -143,6 +143,7 @@ Partial Public Class FrmFaktorPercent
 
             Select Case LblNewBill.Text
                 Case "F"
+                    NewF = True
                     Save = False
                     Edit = False
                     TxtBDate.Text = date1

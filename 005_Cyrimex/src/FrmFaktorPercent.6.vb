@@ -42,10 +42,8 @@ Partial Public Class FrmFaktorPercent
                 objcb.Dispose()
                 DBCon.Dispose()
 
-                ' Bill rows are matched by the number in LblID, not by BNo, so both must hold the
-                ' same invoice number.
                 Dim DBCon2 As New OleDbDataAdapter("Select * from BillRows where BNo = ?", strConString)
-                DBCon2.SelectCommand.Parameters.AddWithValue("@BNo", LblID.Text.ToString)
+                DBCon2.SelectCommand.Parameters.AddWithValue("@BNo", BNo)
                 Dim objDS2 = New DataSet
                 DBCon2.Fill(objDS2, "BillRows")
 
@@ -190,7 +188,7 @@ Partial Public Class FrmFaktorPercent
 
         ' txtml is used as scratch space. Its text is overwritten for each row and ends up holding
         ' the comments.
-        dt = tm.FillDataTable("Select * from billrows where bno=" & LblID.Text)
+        dt = tm.FillDataTable("Select * from billrows where bno=" & BNo)
 
         ' When the invoice has no rows, nothing is counted and the function returns 0.
         If dt.Rows.Count > 0 Then

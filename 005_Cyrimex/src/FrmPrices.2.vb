@@ -37,8 +37,6 @@ Partial Public Class FrmPrices
             LblFPrinter.Text = FPrinter.PrinterName
         End If
 
-        ' The save code writes "Logo.jpg". Windows paths ignore case, so both names refer to the
-        ' same file.
         If File.Exists(My.Application.Info.DirectoryPath + "\logo.jpg") Then
             ' This shows the stored copy in the application folder. LblLogo stays empty, so saving
             ' without picking a new file leaves it as is.
@@ -212,10 +210,10 @@ Partial Public Class FrmPrices
                 If File.Exists(LblLogo.Text) Then
                     ' File.Copy without the overwrite flag throws if the target exists, so the old
                     ' copy is deleted first.
-                    If File.Exists(My.Application.Info.DirectoryPath + "\Logo.jpg") Then File.Delete(My.Application.Info.DirectoryPath + "\Logo.jpg")
-                    File.Copy(LblLogo.Text, My.Application.Info.DirectoryPath + "\Logo.jpg")
+                    If File.Exists(My.Application.Info.DirectoryPath + "\logo.jpg") Then File.Delete(My.Application.Info.DirectoryPath + "\logo.jpg")
+                    File.Copy(LblLogo.Text, My.Application.Info.DirectoryPath + "\logo.jpg")
                 Else
-                    If File.Exists(My.Application.Info.DirectoryPath + "\Logo.jpg") Then File.Delete(My.Application.Info.DirectoryPath + "\Logo.jpg")
+                    If File.Exists(My.Application.Info.DirectoryPath + "\logo.jpg") Then File.Delete(My.Application.Info.DirectoryPath + "\logo.jpg")
                 End If
             End If
 
@@ -411,7 +409,7 @@ Partial Public Class FrmPrices
     End Sub
     Private Sub BtnDelLogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDelLogo.Click
         ' "0" is deliberate. On save, a non-empty label that is not an existing file deletes the
-        ' stored Logo.jpg, while an empty label leaves it untouched.
+        ' stored logo.jpg, while an empty label leaves it untouched.
         LblLogo.Text = "0"
         PicLogo.Image = Nothing
     End Sub

@@ -31,7 +31,8 @@ Public Class MDIParent1
                 ' day 12 and month 11 day 2 produce the same text, and overwrite is True, so one
                 ' backup can replace another. When AutoBackUpAddress is empty or not an existing
                 ' folder, the copy goes to the relative folder "AutoBackUp" under the current
-                ' directory.
+                ' directory, which is created when missing.
+                Directory.CreateDirectory(Address)
                 File.Copy(AddF, Address & "\" & DateTime.Now.Year.ToString & DateTime.Now.Month.ToString & DateTime.Now.Day & "_" & DateTime.Now.Hour & DateTime.Now.Minute & ".Mdb", True)
             End If
         End If

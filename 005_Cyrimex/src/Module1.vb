@@ -84,6 +84,7 @@ Module Module1
                         tmf.ExecuteNoneQuery("ALTER TABLE Stuff ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("Update DataBaseVersion set VersionValue='" & DataBaseVersion & "'")
+                        Return True
                     Case "4.0"
                         tmf.ExecuteNoneQuery("CREATE TABLE Messages (Id AUTOINCREMENT, ToNum Varchar(13), Body LONGTEXT, SendDate Varchar(10), SendTime Varchar(5), SentDate Varchar(10), SentTime Varchar(5), Status BYTE, MessageId LONG, CONSTRAINT MessageIDA_PK PRIMARY KEY(Id))")
                         tmf.ExecuteNoneQuery("CREATE TABLE AutoMessages (Id AUTOINCREMENT, Body LONGTEXT, DelayInMinutes BYTE, EventType BYTE, OnlyNewCustomers Bit, CONSTRAINT MessageIDA_PK PRIMARY KEY(Id))")
@@ -94,16 +95,19 @@ Module Module1
                         tmf.ExecuteNoneQuery("ALTER TABLE Stuff ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("Update DataBaseVersion set VersionValue='" & DataBaseVersion & "'")
+                        Return True
                     Case "4.2"
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ADD COLUMN StuffCode Varchar(13)")
                         tmf.ExecuteNoneQuery("ALTER TABLE Stuff ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("Update DataBaseVersion set VersionValue='" & DataBaseVersion & "'")
+                        Return True
 
                     Case "4.3"
                         tmf.ExecuteNoneQuery("ALTER TABLE Stuff ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("Update DataBaseVersion set VersionValue='" & DataBaseVersion & "'")
+                        Return True
                     ' The database is already at the current version, so nothing is changed.
                     Case DataBaseVersion
                         Return True
