@@ -7,12 +7,12 @@ using System.Windows.Forms.VisualStyles;
 
 namespace PublicControlsCyrimex
 {
-    public class CustomDataGridviewAlign : UserControl
+    public class CustomDataGridview : UserControl
     {
         private EventHandler DGVDoubleClickEvent;
         internal DataGridView DGV;
 
-        public CustomDataGridviewAlign()
+        public CustomDataGridview()
         {
             InitializeComponent();
         }
@@ -78,6 +78,7 @@ namespace PublicControlsCyrimex
 
         private int _GridWidth;
         private int _SelectedRow;
+        private int _ClickedIndex;
         private int _GridHeight;
         private int _KeyColumnIndex;
         private TextBox _txtOutPut;
@@ -88,6 +89,7 @@ namespace PublicControlsCyrimex
         private System.Drawing.Font _GridFont;
         public int GridWidth { get { return _GridWidth; } set { _GridWidth = value; } }
         public int SelectedRow { get { return _SelectedRow; } set { _SelectedRow = value; } }
+        public int ClickedIndex { get { return _ClickedIndex; } set { _ClickedIndex = value; } }
         public int GridHeight { get { return _GridHeight; } set { _GridHeight = value; } }
         public int KeyColumnIndex { get { return _KeyColumnIndex; } set { _KeyColumnIndex = value; } }
         public TextBox txtOutPut { get { return _txtOutPut; } set { _txtOutPut = value; } }
@@ -115,6 +117,7 @@ namespace PublicControlsCyrimex
                     DGV.Columns[j].ContextMenuStrip = ContextMenuSub;
 
                     // Check the alignment string
+                    if (Row.Length > 4) // a column row may have none: {index, header, visible, width}
                     if (Row[4] == "R") DGV.Columns[j].DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft;
                     else
                     if (Row[4] == "L") DGV.Columns[j].DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight;
@@ -232,12 +235,12 @@ namespace PublicControlsCyrimex
             this.DGV.CellMouseClick += new System.Windows.Forms.DataGridViewCellMouseEventHandler(this.DGV_CellMouseClick);
             this.DGV.CellMouseDoubleClick += new System.Windows.Forms.DataGridViewCellMouseEventHandler(this.DGV_CellMouseDoubleClick);
             // 
-            // CustomDataGridviewAlign
+            // CustomDataGridview
             // 
             this.AutoScaleDimensions = new System.Drawing.SizeF(6F, 13F);
             this.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font;
             this.Controls.Add(this.DGV);
-            this.Name = "CustomDataGridviewAlign";
+            this.Name = "CustomDataGridview";
             this.Size = new System.Drawing.Size(344, 183);
             this.Load += new System.EventHandler(this.CustomDataGridview_Load);
             this.SizeChanged += new System.EventHandler(this.CustomDataGridview_SizeChanged);
