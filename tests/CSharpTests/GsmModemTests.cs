@@ -10,7 +10,7 @@ namespace CSharpTests
 {
     /// <summary>
     /// The simulated modem (stubs/GsmModem) at a /dev/ttyUSB name of this test run. The test process
-    /// runs with LD_PRELOAD=ptyioctl.so (set by this project's generated runsettings).
+    /// runs with LD_PRELOAD=ptyioctl.so (stubs/GsmModem/GsmModem.targets, imported by this project).
     /// </summary>
     public sealed class SimulatedModem : IDisposable
     {
@@ -72,7 +72,7 @@ namespace CSharpTests
         {
             this.sim = sim;
             sim.Ctl("reset");
-            Assert.True(modem.Initialize() == 1, "no modem found: the test host needs LD_PRELOAD=ptyioctl.so (obj/gsm.runsettings)");
+            Assert.True(modem.Initialize() == 1, "no modem found: the test host needs LD_PRELOAD=ptyioctl.so (stubs/GsmModem/GsmModem.targets)");
             modem.SetSMSConfig();
         }
 
