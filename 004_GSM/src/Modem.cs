@@ -223,7 +223,8 @@ namespace GSM
             {
                 List<string> lines = m_Port == null ? null : Execute("AT+CSQ", 2000);
                 string csq = lines == null ? null : lines.Find(l => l.StartsWith("+CSQ:"));
-                return csq == null ? 0 : int.Parse(csq.Substring(5).Split(',')[0].Trim(), CultureInfo.InvariantCulture);
+                int rssi;
+                return csq != null && int.TryParse(csq.Substring(5).Split(',')[0].Trim(), NumberStyles.Integer, CultureInfo.InvariantCulture, out rssi) ? rssi : 0;
             }
         }
 
@@ -238,10 +239,9 @@ namespace GSM
                     return 0;
                 List<string> lines = Execute("AT+CREG?", 2000);
                 string creg = lines == null ? null : lines.FindLast(l => l.StartsWith("+CREG:") && l.Contains(","));
-                if (creg == null)
-                    return 0;
-                string[] f = creg.Substring(6).Split(',');
-                return double.Parse(f[0].Trim() + "." + f[1].Trim(), CultureInfo.InvariantCulture);
+                double status;
+                string[] f = creg == null ? null : creg.Substring(6).Split(',');
+                return f != null && double.TryParse(f[0].Trim() + "." + f[1].Trim(), NumberStyles.Float, CultureInfo.InvariantCulture, out status) ? status : 0;
             }
         }
 
@@ -323,6 +323,10 @@ namespace GSM
                 }
                 catch (TimeoutException)
                 {
+                }
+                catch (Exception)
+                {
+                    return null;
                 }
             }
         }
