@@ -4,4 +4,4 @@ set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 dotnet build Cyrimex.sln -nologo -v q
-xvfb-run -a dotnet test Cyrimex.sln --no-build -nologo
+xvfb-run -a dotnet test Cyrimex.sln --no-build -nologo -m:1
