@@ -87,19 +87,16 @@ namespace System.Data.OleDb
             path = path.Replace('\\', '/');
             if (path.Length >= 2 && path[1] == ':' && char.IsLetter(path[0])) path = path.Substring(2);
             string full = Path.GetFullPath(path.StartsWith("/") ? path : Path.Combine(Environment.CurrentDirectory, path));
-            if (File.Exists(full)) return full;
+            // Real names from the folder listings: with MONO_IOMAP, File.Exists matches any case,
+            // while SQLite opens only the exact name.
             string current = "/";
             foreach (string part in full.Split(new[] { '/' }, StringSplitOptions.RemoveEmptyEntries))
             {
-                string next = Path.Combine(current, part);
-                if (!File.Exists(next) && !Directory.Exists(next))
-                {
-                    next = null;
-                    if (Directory.Exists(current))
-                        foreach (string entry in Directory.GetFileSystemEntries(current))
-                            if (string.Equals(Path.GetFileName(entry), part, StringComparison.OrdinalIgnoreCase)) { next = entry; break; }
-                    if (next == null) return null;
-                }
+                if (!Directory.Exists(current)) return null;
+                string[] entries = Directory.GetFileSystemEntries(current);
+                string next = Array.Find(entries, e => Path.GetFileName(e) == part)
+                    ?? Array.Find(entries, e => string.Equals(Path.GetFileName(e), part, StringComparison.OrdinalIgnoreCase));
+                if (next == null) return null;
                 current = next;
             }
             return File.Exists(current) ? current : null;
