@@ -280,6 +280,30 @@ Public Class InvoiceJobTests
     End Sub
 
     <Fact>
+    Public Sub BuyerGetsOneMessageForThePrintAndOneForTheBill()
+        Tm.ExecuteNoneQuery("Update Prices Set StartNo=500")
+        Tm.ExecuteNoneQuery("Insert Into AutoMessages (Body, DelayInMinutes, EventType, OnlyNewCustomers) values ('ثبت', 0, 0, False)")
+        Tm.ExecuteNoneQuery("Insert Into AutoMessages (Body, DelayInMinutes, EventType, OnlyNewCustomers) values ('چاپ', 0, 1, True)")
+        Dim f = NewInvoice()
+        f.TxtCellPhone.Text = "09121234567"
+        AddLine(f, "کالا")
+        f.Button3.PerformClick()
+        f.RBGF.Checked = True
+        f.RBA4.Checked = True
+        UseArial(f)
+        f.PDA4.PrintController = New PreviewPrintController
+        ' No other bill has this number, so the print's message for new customers is queued.
+        f.Button5.PerformClick()
+        ' Cancel at the save prompt keeps the invoice open and queues nothing yet.
+        f.TxtTel.Text = "021"
+        Answers.Answer = DialogResult.Cancel
+        f.Close()
+        Answers.Answer = DialogResult.No
+        f.Close()
+        Assert.Equal({"ثبت", "چاپ"}, Rows("Select Body from Messages order by Body").Cast(Of DataRow).Select(Function(r) r(0).ToString))
+    End Sub
+
+    <Fact>
     Public Sub ClosingBacksUpIntoAFolderItMakes()
         Tm.ExecuteNoneQuery("Update Prices Set AutoBackUp=True, AutoBackUpAddress=''")
         Dim current As String = Environment.CurrentDirectory
