@@ -668,7 +668,7 @@ Module Module1
 
     ''' <summary>
     ''' Fills a new workbook through Excel Interop and leaves Excel open and visible. Hidden grid
-    ''' columns are not written as headers.
+    ''' columns are left out.
     ''' </summary>
     Public Sub ExportToExcel2(ByVal filename As String, ByVal dgv As DataGridView)
         ' Excel Interop calls can fail under a non-English thread culture, so en-US is set first.
@@ -731,13 +731,15 @@ NextLoop1:
 
             For Rw As Integer = 1 To crow
 
+                CNo = 1
                 For Cl As Integer = 1 To ccol
 
                     'مشروط برای عدم ذخیره ستونهای مخفی
 
                     If dgv.Columns(Cl - 1).Visible = False Then GoTo NextLoop2
 
-                    xlSheet.Cells(Rw + 1, Cl) = dgv.Rows(Rw - 1).Cells(Cl - 1).Value
+                    xlSheet.Cells(Rw + 1, CNo) = dgv.Rows(Rw - 1).Cells(Cl - 1).Value
+                    CNo = CNo + 1
 
 NextLoop2:
                 Next
