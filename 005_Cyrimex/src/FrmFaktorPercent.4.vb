@@ -11,6 +11,7 @@ Partial Public Class FrmFaktorPercent
     ''' </summary>
     Private Sub FrmFaktor_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
+        lv = New LVX(txtdet)
         Try
             PDC.DefaultPageSettings.Landscape = True
 
