@@ -28,18 +28,17 @@ Partial Class HelpBoxDialog
         '
         'LblQuestion
         '
-        Me.LblQuestion.AutoSize = True
         Me.LblQuestion.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
         Me.LblQuestion.ForeColor = System.Drawing.Color.DarkBlue
         Me.LblQuestion.Location = New System.Drawing.Point(12, 14)
         Me.LblQuestion.Name = "LblQuestion"
-        Me.LblQuestion.Size = New System.Drawing.Size(0, 14)
+        Me.LblQuestion.Size = New System.Drawing.Size(376, 16)
         Me.LblQuestion.TabIndex = 0
         '
         'BtnOK
         '
         Me.BtnOK.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.BtnOK.Location = New System.Drawing.Point(12, 60)
+        Me.BtnOK.Location = New System.Drawing.Point(313, 60)
         Me.BtnOK.Name = "BtnOK"
         Me.BtnOK.Size = New System.Drawing.Size(75, 23)
         Me.BtnOK.TabIndex = 1
@@ -62,7 +61,6 @@ Partial Class HelpBoxDialog
         Me.MinimizeBox = False
         Me.Name = "HelpBoxDialog"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.RightToLeftLayout = True
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.ResumeLayout(False)

@@ -11,19 +11,19 @@ Public Class HelpBoxDialog
 
         Me.Text = Title
         Me.ClientSize = New Size(FormWidth, Me.ClientSize.Height)
-        LblQuestion.MaximumSize = New Size(FormWidth - 24, 0)
         LblQuestion.Text = Question
+        LblQuestion.Width = FormWidth - 24
         Dim y As Integer = LblQuestion.Bottom + 12
         For Each Paragraph As String In Paragraphs
             Dim lbl As New Label
-            lbl.AutoSize = True
-            lbl.MaximumSize = New Size(FormWidth - 24, 0)
-            lbl.Location = New Point(12, y)
             lbl.Text = Paragraph
+            lbl.Location = New Point(12, y)
+            lbl.Size = TextRenderer.MeasureText(Paragraph, Me.Font, New Size(FormWidth - 24, 0), TextFormatFlags.WordBreak)
+            lbl.Width = FormWidth - 24
             Me.Controls.Add(lbl)
             y = lbl.Bottom + 10
         Next
-        BtnOK.Top = y + 8
+        BtnOK.Location = New Point(FormWidth - 12 - BtnOK.Width, y + 8)
         Me.ClientSize = New Size(FormWidth, BtnOK.Bottom + 12)
     End Sub
 End Class

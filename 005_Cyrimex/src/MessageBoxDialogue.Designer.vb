@@ -31,27 +31,23 @@ Partial Class MessageBoxDialogue
         '
         'LblHeader
         '
-        Me.LblHeader.AutoSize = True
         Me.LblHeader.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
         Me.LblHeader.Location = New System.Drawing.Point(12, 14)
-        Me.LblHeader.MaximumSize = New System.Drawing.Size(376, 0)
         Me.LblHeader.Name = "LblHeader"
-        Me.LblHeader.Size = New System.Drawing.Size(0, 14)
+        Me.LblHeader.Size = New System.Drawing.Size(376, 16)
         Me.LblHeader.TabIndex = 0
         '
         'LblMessage
         '
-        Me.LblMessage.AutoSize = True
         Me.LblMessage.Location = New System.Drawing.Point(12, 42)
-        Me.LblMessage.MaximumSize = New System.Drawing.Size(376, 0)
         Me.LblMessage.Name = "LblMessage"
-        Me.LblMessage.Size = New System.Drawing.Size(0, 13)
+        Me.LblMessage.Size = New System.Drawing.Size(376, 40)
         Me.LblMessage.TabIndex = 1
         '
         'BtnOK
         '
         Me.BtnOK.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.BtnOK.Location = New System.Drawing.Point(12, 110)
+        Me.BtnOK.Location = New System.Drawing.Point(313, 110)
         Me.BtnOK.Name = "BtnOK"
         Me.BtnOK.Size = New System.Drawing.Size(75, 23)
         Me.BtnOK.TabIndex = 2
@@ -61,7 +57,7 @@ Partial Class MessageBoxDialogue
         'BtnYes
         '
         Me.BtnYes.DialogResult = System.Windows.Forms.DialogResult.Yes
-        Me.BtnYes.Location = New System.Drawing.Point(12, 110)
+        Me.BtnYes.Location = New System.Drawing.Point(313, 110)
         Me.BtnYes.Name = "BtnYes"
         Me.BtnYes.Size = New System.Drawing.Size(75, 23)
         Me.BtnYes.TabIndex = 3
@@ -72,7 +68,7 @@ Partial Class MessageBoxDialogue
         'BtnNo
         '
         Me.BtnNo.DialogResult = System.Windows.Forms.DialogResult.No
-        Me.BtnNo.Location = New System.Drawing.Point(93, 110)
+        Me.BtnNo.Location = New System.Drawing.Point(232, 110)
         Me.BtnNo.Name = "BtnNo"
         Me.BtnNo.Size = New System.Drawing.Size(75, 23)
         Me.BtnNo.TabIndex = 4
@@ -99,7 +95,6 @@ Partial Class MessageBoxDialogue
         Me.MinimizeBox = False
         Me.Name = "MessageBoxDialogue"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.RightToLeftLayout = True
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.ResumeLayout(False)

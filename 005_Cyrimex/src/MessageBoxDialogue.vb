@@ -18,7 +18,9 @@ Public Class MessageBoxDialogue
         Me.Text = Title
         LblHeader.Text = Header
         LblMessage.Text = Message
-        ' The buttons sit under the message, however many lines it wraps to.
+        ' The labels grow to the lines their text wraps to, and the buttons sit under them.
+        LblHeader.Height = TextRenderer.MeasureText(Header, LblHeader.Font, New Size(LblHeader.Width, 0), TextFormatFlags.WordBreak).Height
+        LblMessage.Height = TextRenderer.MeasureText(Message, LblMessage.Font, New Size(LblMessage.Width, 0), TextFormatFlags.WordBreak).Height
         LblMessage.Top = LblHeader.Bottom + 12
         BtnOK.Top = LblMessage.Bottom + 20
         BtnYes.Top = BtnOK.Top
@@ -37,7 +39,7 @@ Public Class MessageBoxDialogue
     ''' Closing a Yes/No box with the window's close button answers No rather than Cancel.
     ''' </summary>
     Private Sub MessageBoxDialogue_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If BtnNo.Visible AndAlso Me.DialogResult = Windows.Forms.DialogResult.Cancel Then
+        If BtnNo.Visible AndAlso Me.DialogResult <> Windows.Forms.DialogResult.Yes Then
             Me.DialogResult = Windows.Forms.DialogResult.No
         End If
     End Sub
