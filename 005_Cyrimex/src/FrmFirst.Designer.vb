@@ -55,6 +55,7 @@ Partial Class FrmFirst
         Me.Chart = New System.Windows.Forms.PictureBox
         Me.ChartC = New System.Windows.Forms.PictureBox
         Me.Button1 = New System.Windows.Forms.Button
+        Me.Button2 = New System.Windows.Forms.Button
         Me.TxtAuto = New System.Windows.Forms.TextBox
         Me.PicSmsPanel = New System.Windows.Forms.PictureBox
         Me.PicSmsPanelOver = New System.Windows.Forms.PictureBox
@@ -456,6 +457,16 @@ Partial Class FrmFirst
         Me.Button1.Text = "پشتیبان گیری کدهای فعالسازی"
         Me.Button1.UseVisualStyleBackColor = True
         '
+        'Button2
+        '
+        Me.Button2.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button2.Location = New System.Drawing.Point(405, 465)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(185, 23)
+        Me.Button2.TabIndex = 49
+        Me.Button2.Text = "پنل پیامک اینترنتی"
+        Me.Button2.UseVisualStyleBackColor = True
+        '
         'TxtAuto
         '
         Me.TxtAuto.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.CustomSource
@@ -539,6 +550,7 @@ Partial Class FrmFirst
         Me.Controls.Add(Me.PicSmsPanel)
         Me.Controls.Add(Me.TxtAuto)
         Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.ChartC)
         Me.Controls.Add(Me.ChartD)
         Me.Controls.Add(Me.Chart)
@@ -644,6 +656,7 @@ Partial Class FrmFirst
     Friend WithEvents Chart As System.Windows.Forms.PictureBox
     Friend WithEvents ChartC As System.Windows.Forms.PictureBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents TxtAuto As System.Windows.Forms.TextBox
     Friend WithEvents PicSmsPanel As System.Windows.Forms.PictureBox
     Friend WithEvents PicSmsPanelOver As System.Windows.Forms.PictureBox

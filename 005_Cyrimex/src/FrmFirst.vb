@@ -646,7 +646,7 @@ Public Class FrmFirst
         End If
     End Sub
 
-    Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim frm As New FrmSms()
         frm.MdiParent = MDIParent1
         frm.IsMdiContainer = False

@@ -98,6 +98,7 @@ Partial Public Class FrmSms
                 obj.SentTime = ""
                 obj.SentDayOfWeek = DayOfWeek.Sunday
                 Dim mr As BLL.MethodResult = BLL.MessageManager.Insert(obj, 1)
+                obj.MessageID = mr.ID
                 DGV.Rows.Add(Counter, obj.MessageFrom, obj.SendDate, obj.MessageBody, obj.MessageID)
                 ' Counter - 1 is the index of the row just added, because the grid was cleared and
                 ' numbering starts at 1. For example, the third row added has Counter 3 and index

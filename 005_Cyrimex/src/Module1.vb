@@ -405,6 +405,40 @@ Module Module1
             msgd.ShowDialog()
         End Try
     End Sub
+    ''' <summary>
+    ''' The GSM twin of RunEvent, called by the invoice form after a save or a print. Queues each
+    ''' AutoMessages row of this event type into Messages (Status 0) for the modem sender, due after
+    ''' its delay, with the placeholders replaced; a row marked OnlyNewCustomers is skipped for an
+    ''' existing customer. Nothing is queued when automatic sending is off or the number is in the
+    ''' invoice database's Unsubscribe. Then RunEvent sends the web-service auto messages.
+    ''' </summary>
+    Public Sub GSMRunEvent(ByVal EventType As EventType, ByVal Number As String, ByVal IsNew As Boolean, ByVal OwnerName As String, ByVal FactorSum As String, ByVal FactorMod As String)
+        If blnSendMessages Then
+            Try
+                Dim tm As New TMAccess
+                If tm.ExecuteReader("Select CellPhone From Unsubscribe Where CellPhone=@CellPhone", New OleDbParameter() {New OleDbParameter("@CellPhone", Number)}).Rows.Count = 0 Then
+                    Dim dtAutoMessages As DataTable = tm.ExecuteReader("Select * From AutoMessages Where EventType=@EventType Order By DelayInMinutes", New OleDbParameter() {New OleDbParameter("@EventType", CInt(EventType))})
+                    For Each dr As DataRow In dtAutoMessages.Rows
+                        If CBool(dr("OnlyNewCustomers")) And Not IsNew Then Continue For
+                        Dim Body As String = Replace(Replace(Replace(dr("Body").ToString, "{نام}", OwnerName), "{جمع}", FactorSum), "{مانده}", FactorMod)
+                        Dim SendAt As Date = Date.Now.AddMinutes(CInt(dr("DelayInMinutes")))
+                        tm.ExecuteScalar("Insert Into Messages (ToNum, Body, SendDate, SendTime, SentDate, SentTime, Status) values (@ToNum, @Body, @SendDate, @SendTime, @SentDate, @SentTime, @Status)", New OleDbParameter() {
+                                         New OleDbParameter("@ToNum", Number),
+                                         New OleDbParameter("@Body", Body),
+                                         New OleDbParameter("@SendDate", GetPersianDate(SendAt)),
+                                         New OleDbParameter("@SendTime", GetTimeOnly(SendAt)),
+                                         New OleDbParameter("@SentDate", ""),
+                                         New OleDbParameter("@SentTime", ""),
+                                         New OleDbParameter("@Status", 0)})
+                    Next
+                End If
+            Catch ex As Exception
+                Dim msgd As New MessageBoxDialogue("سرویس پیامک: اخطار", "پیام خودکار در صف ارسال قرار نگرفت", ex.Message)
+                msgd.ShowDialog()
+            End Try
+        End If
+        RunEvent(EventType, Number, IsNew, OwnerName, FactorSum, FactorMod)
+    End Sub
     Private Sub Timer_Elapsed(ByVal OwnerName As String, ByVal FactorSum As String, ByVal FactorMod As String, ByVal numlist As CyrimexSmsService.ArrayOfString, ByVal AM As AutoMessage)
     End Sub
     ''' <summary>
