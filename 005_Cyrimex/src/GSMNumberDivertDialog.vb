@@ -22,8 +22,8 @@ Public Class GSMNumberDivertDialog
         End If
         Dim tm As New TMAccess
         tm.ExecuteNoneQuery("Update Prices Set DivertMSGNo=@DivertMSGNo", New OleDbParameter() {New OleDbParameter("@DivertMSGNo", TxtDivertNumber.Text)})
-        Dim MsBox As New MessageBoxDialogue("سرویس پیامک: پیام", "انتقال پیام‌ها با موفقیت ثبت شد.", "پیام‌های دریافتی به شماره‌ی وارد شده منتقل خواهند شد.")
-        MsBox.ShowDialog()
+        Dim Dial As New MessageBoxDialogue("سرویس پیامک: پیام", "انتقال پیام‌ها با موفقیت ثبت شد.", "پیام‌های دریافتی به شماره‌ی وارد شده منتقل خواهند شد.")
+        Dial.ShowDialog()
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
