@@ -24,8 +24,8 @@ Public Class MessageDialog
             LblStatus.Text = "دریافت شده"
         Else
             LblFromNum.Text = Msg.MessageTo
-            ' The service answers with the message's accept status (BO.AcceptStatus), or a negative
-            ' code when the user or the message is unknown; SentDate is empty until it is sent.
+            ' A negative answer means the user or the message is unknown; SentDate stays empty until
+            ' the message is sent, and NotAcceptReason tells why its text was refused.
             Dim NotAcceptReason As String = "", SentDate As String = "", SentTime As String = "", SentDayOfWeek As Byte
             Dim Result As Integer = -1
             Try
@@ -36,10 +36,12 @@ Public Class MessageDialog
                 LblStatus.Text = "نا مشخص"
             ElseIf SentDate <> "" Then
                 LblStatus.Text = "ارسال شده"
-                LblSentDate.Text = SentDate & " " & SentTime
+                LblSentDate.Text = BLL.AppUtils.ConvertMiladiToShamsiDate(SentDate) & " " & SentTime
+            ElseIf NotAcceptReason <> "" Then
+                LblStatus.Text = "تایید نشده"
+                LblSentDate.Text = NotAcceptReason
             Else
-                LblStatus.Text = GetEnumDescription("AcceptStatus", Result)
-                If Result = BO.AcceptStatus.NotAccepted Then LblSentDate.Text = NotAcceptReason
+                LblStatus.Text = "در حال پردازش"
             End If
         End If
         Me.Text = LblFromNum.Text

@@ -1,10 +1,9 @@
 Imports Cyrimex
 Imports Cyrimex.CyrimexSmsService
-Imports Xunit
 
 ''' <summary>
-''' Web-service sends against the SMS stand-in server (stubs/SmsService, the endpoint in the
-''' program's App.config). Sent messages are recorded in .\SmsSetting.mdb (the DAL's path).
+''' Web-service sends against the SMS stand-in. Sent messages are recorded in .\SmsSetting.mdb
+''' (the DAL's path, relative to the current directory).
 ''' </summary>
 <Collection("Module1")>
 Public Class SmsServiceTests
@@ -13,30 +12,10 @@ Public Class SmsServiceTests
         Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
     End Sub
 
-    ''' <summary>
-    ''' A new account on the stand-in (UpdateUserInfo creates it), loaded as the web panel loads it.
-    ''' </summary>
-    Private Function NewAccount() As String
-        Dim user As String = "t" & Guid.NewGuid().ToString("N").Substring(0, 11)
-        Assert.Equal(1, SmsService.UpdateUserInfo(user, "علی", "رضایی", "09120000000", "", "فروشگاه"))
-        objSetting.UniqueID = user
-        Dim ids As New ArrayOfInt, bodies As New ArrayOfString, names As New ArrayOfString
-        Dim firstName As String = "", lastName As String = "", cellPhone As String = "", email As String = "", planName As String = "", signature As String = ""
-        Dim status As Byte, balance, remaining, planID, price, remainDays As Integer, englishUnit As Double, signatureAccepted As Boolean
-        Assert.Equal(1, SmsService.GetUserInfo(user, "", firstName, lastName, cellPhone, email, status, balance, remaining, planName, planID, price, ids, bodies, names, signature, englishUnit, remainDays, signatureAccepted))
-        ' A refused send would stop the run at its error box, so the account must be able to send.
-        Assert.True(remaining > 0 AndAlso ids.Count > 0 AndAlso signatureAccepted)
-        objaccountInfo.Numbers = New BO.NumberList
-        For i = 0 To ids.Count - 1
-            objaccountInfo.Numbers.Add(New BO.Number With {.NumberID = ids(i), .NumberBody = bodies(i), .NumberName = names(i)})
-        Next
-        Return user
-    End Function
-
     <Fact>
     Public Sub SendSmsTemplateSendsAndRecordsEachRecipient()
-        Dim user As String = NewAccount()
-        Dim template As Integer = SmsService.InsertTemplate(user, "حراج ویژه این هفته")
+        Dim user As String = NewAccount(10)
+        Dim template As Integer = Module1.SmsService.InsertTemplate(user, "حراج ویژه این هفته")
         Dim number As BO.Number = objaccountInfo.Numbers(0)
 
         Dim result As Integer = SendSmsTemplate(number.NumberID, template, ArrayToListSmsService({"09121112233", "09121112244"}), 0, 1, number.NumberBody)
@@ -50,22 +29,22 @@ Public Class SmsServiceTests
     End Sub
 
     <Fact>
-    Public Sub SendSmsTemplateWithoutServiceGivesMinus11()
-        Dim saved As CyrimexServiceSoapClient = SmsService
-        SmsService = New CyrimexServiceSoapClient(New System.ServiceModel.BasicHttpBinding(), New System.ServiceModel.EndpointAddress("http://127.0.0.1:9/CyrimexService.asmx"))
-        Try
-            Assert.Equal(-11, SendSmsTemplate(1, 1, ArrayToListSmsService({"09121112233"}), 0, 1, ""))
-        Finally
-            SmsService = saved
-        End Try
+    Public Sub SendSmsTemplateGivesTheServiceCodeAndRecordsNothingWhenRefused()
+        Dim user As String = NewAccount(0)
+        Dim template As Integer = Module1.SmsService.InsertTemplate(user, "حراج ویژه این هفته")
+        Dim number As BO.Number = objaccountInfo.Numbers(0)
+        Dim before As Integer = BLL.MessageManager.GetSentList().Count
+
+        Assert.Equal(-5, SendSmsTemplate(number.NumberID, template, ArrayToListSmsService({"09121112233"}), 0, 1, number.NumberBody))
+        Assert.Equal(before, BLL.MessageManager.GetSentList().Count)
     End Sub
 
     <Fact>
     Public Sub InvoiceEventSendsTheWebAutoMessageFilledIn()
-        Dim user As String = NewAccount()
+        Dim user As String = NewAccount(10)
         Dim body As String = "سلام {نام}، مانده فاکتور شما {مانده}"
         Dim msg As New BO.AutoMessage With {.EventType = BO.EventType.Bill, .DelayInMinutes = 0, .OnlyNewCustomers = False,
-            .Template = New BO.Template With {.TemplateServerID = SmsService.InsertTemplate(user, body), .MessageBody = body}}
+            .Template = New BO.Template With {.TemplateServerID = Module1.SmsService.InsertTemplate(user, body), .MessageBody = body}}
         AutoMessages = New BO.AutoMessageList From {msg}
         blnSendMessages = True
 
@@ -74,7 +53,8 @@ Public Class SmsServiceTests
         Dim sent As BO.Message = BLL.MessageManager.GetSentList()(0)
         Assert.Equal("09127654321", sent.MessageTo)
         Assert.Equal("سلام علی، مانده فاکتور شما 200 ریال", sent.MessageBody)
-        Assert.True(sent.MessageServerID > 0)
+        Dim reason As String = "", sentDate As String = "", sentTime As String = "", day As Byte
+        Assert.Equal(1, Module1.SmsService.FollowMessage(user, sent.MessageServerID, reason, sentDate, sentTime, day))
     End Sub
 
 End Class
