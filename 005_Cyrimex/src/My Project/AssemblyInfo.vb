@@ -1,2 +1,0 @@
-' The VB tests (tests/VbTests) reach the program's modules, which are Friend.
-<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("VbTests")>
