@@ -6,18 +6,21 @@ Imports Xunit
 ''' GSMRunEvent (invoice saved/printed → the invoice database's AutoMessages queued for the modem)
 ''' on a fresh copy of the invoice database the build writes beside the program.
 ''' </summary>
-<Collection("Module1")>
 Public Class GSMRunEventTests
+    Implements IDisposable
 
     Public Sub New()
-        Dim db As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "GSMRunEvent-" & Guid.NewGuid().ToString("N") & ".mdb")
-        System.IO.File.Copy(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Billins.mdb"), db)
-        Module1.AddF = db
+        AddF = Path.Combine(Path.GetTempPath(), "GSMRunEvent" & Guid.NewGuid().ToString("N") & ".mdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Billins.mdb"), AddF)
         Module1.blnSendMessages = True
         Module1.AutoMessages = New BO.AutoMessageList
         AddAutoMessage("سلام {نام}، جمع فاکتور {جمع} و مانده {مانده}", 0, BO.EventType.Bill, False)
         AddAutoMessage("به جمع مشتریان ما خوش آمدید", 30, BO.EventType.Bill, True)
         AddAutoMessage("فاکتور شما چاپ شد", 0, BO.EventType.NewBill, False)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        File.Delete(AddF)
     End Sub
 
     Private Sub AddAutoMessage(ByVal Body As String, ByVal Delay As Integer, ByVal EventType As BO.EventType, ByVal OnlyNew As Boolean)

@@ -5,7 +5,6 @@ Imports Cyrimex.CyrimexSmsService
 ''' Web-service sends against the SMS stand-in. Sent messages are recorded in .\SmsSetting.mdb
 ''' (the DAL's path, relative to the current directory).
 ''' </summary>
-<Collection("Module1")>
 Public Class SmsServiceTests
 
     Public Sub New()
