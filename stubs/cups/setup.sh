@@ -5,7 +5,8 @@
 # Called by the start script and .ci/run; run it as root. Safe to run again.
 set -euo pipefail
 if ! command -v cupsd >/dev/null || [ ! -e /usr/lib/cups/backend/cups-pdf ]; then
-  apt-get install -y --no-install-recommends cups printer-driver-cups-pdf
+  apt-get update -qq
+  DEBIAN_FRONTEND=noninteractive apt-get install -y -qq --no-install-recommends cups printer-driver-cups-pdf >/dev/null
 fi
 running() { [ "$(lpstat -r 2>/dev/null)" = "scheduler is running" ]; }
 if ! running; then
