@@ -1,28 +1,20 @@
 Imports System.Reflection
 Imports Cyrimex
 
-' The invoice-side forms, through the program's own code. Forms need an X display: run under
-' xvfb-run -a. Each test works on a fresh copy of the Billins.mdb that the build puts beside
-' Cyrimex.exe.
+''' <summary>
+''' The invoice-side forms, through the program's own code (forms need an X display: xvfb-run -a).
+''' Each test works on a fresh copy of the Billins.mdb built beside Cyrimex.exe.
+''' </summary>
 Public Class InvoiceFormsTests
 
-    ' Module1 is Friend, so its globals are reached by name.
-    Private Shared Sub SetGlobal(ByVal name As String, ByVal value As Object)
-        GetType(TMAccess).Assembly.GetType("Cyrimex.Module1").GetField(name).SetValue(Nothing, value)
-    End Sub
-
+    ' xunit runs a test under its own synchronization context; the invoice form's background
+    ' worker must report back on this thread, as it does under the program's message loop.
     Private Shared Sub FreshDatabase()
-        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
-        Dim file As String = Path.Combine(Path.GetTempPath(), "invoiceforms" & Guid.NewGuid.ToString("N") & ".mdb")
-        IO.File.Copy(Path.Combine(dir, "Billins.mdb"), file)
-        SetGlobal("AddF", file)
-        SetGlobal("CustomersACSource", New AutoCompleteStringCollection)
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
+        AddF = Path.Combine(Path.GetTempPath(), "invoiceforms" & Guid.NewGuid.ToString("N") & ".mdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Billins.mdb"), AddF)
+        CustomersACSource = New AutoCompleteStringCollection
     End Sub
-
-    ' Designer controls are Friend; the forms find them by name.
-    Private Shared Function Ctl(Of T As Control)(ByVal f As Control, ByVal name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
 
     ' Message boxes opened while a test runs are closed (answered OK) as soon as they show.
     Private Shared Function CloseMessageBoxes() As Timer
@@ -39,9 +31,9 @@ Public Class InvoiceFormsTests
     <Fact>
     Public Sub InvoiceOpenedFromTheReportShowsItsLines()
         FreshDatabase()
+        Dim closer = CloseMessageBoxes()
         Dim tm As New TMAccess
-        ' Two bills, so BNo, FactorNo and the report's row differ. (The test assembly uses no OleDb
-        ' type: the program's own TMAccess runs the constant SQL.)
+        ' Two bills, so BNo, FactorNo and the report's row differ.
         tm.ExecuteCommand("Insert Into Bills (CuName, BDate, BSumAll, BOff, TaxVal, FactorType, FactorNo) values ('خریدار یک', '1402/01/01', 1000, 0, 0, 0, 41)")
         tm.ExecuteCommand("Insert Into Bills (CuName, BDate, BSumAll, BOff, TaxVal, FactorType, FactorNo) values ('خریدار دو', '1402/01/02', 1000, 0, 0, 0, 42)")
         Dim bno As Integer = tm.FillDataTable("Select BNo From Bills Where FactorNo = 42").Rows(0)(0)
@@ -51,20 +43,19 @@ Public Class InvoiceFormsTests
 
         Dim report As New FrmSearch
         report.Show()
-        Dim grid = Ctl(Of DataGridView)(report, "DGV")
-        Assert.Equal(2, grid.Rows.Count)
+        Assert.Equal(2, report.DGV.Rows.Count)
         ' Highest number first.
-        Assert.Equal("42", grid.Rows(0).Cells(1).Value)
-        grid.Rows(0).Selected = True
-        Ctl(Of Button)(report, "BtnShow").PerformClick()
+        Assert.Equal("42", report.DGV.Rows(0).Cells(1).Value)
+        report.DGV.Rows(0).Selected = True
+        report.BtnShow.PerformClick()
         Application.DoEvents()
 
         Dim invoice As FrmFaktorPercent = Application.OpenForms.OfType(Of FrmFaktorPercent).Single
-        Dim lines = Ctl(Of DataGridView)(invoice, "DGV")
-        Assert.Equal({"پیچ", "مهره"}, lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString))
-        Assert.Equal("42", Ctl(Of Label)(invoice, "LblID").Text)
-        invoice.Close()
-        report.Close()
+        Assert.Equal({"پیچ", "مهره"}, invoice.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString))
+        Assert.Equal("42", invoice.LblID.Text)
+        closer.Stop()
+        invoice.Dispose()
+        report.Dispose()
     End Sub
 
     <Fact>
@@ -73,33 +64,32 @@ Public Class InvoiceFormsTests
         Dim closer = CloseMessageBoxes()
         Dim frm As New FrmCustomer
         frm.Show()
-        Ctl(Of TextBox)(frm, "TxtOwner").Text = "شرکت نمونه"
-        Ctl(Of TextBox)(frm, "TxtCellPhone").Text = "09121234567"
-        Ctl(Of TextBox)(frm, "TxtCity").Text = "تبریز"
-        Assert.Equal("1000", Ctl(Of TextBox)(frm, "TxtSubScribeNo").Text)
-        Ctl(Of Button)(frm, "BtnSave").PerformClick()
+        frm.TxtOwner.Text = "شرکت نمونه"
+        frm.TxtCellPhone.Text = "09121234567"
+        frm.TxtCity.Text = "تبریز"
+        Assert.Equal("1000", frm.TxtSubScribeNo.Text)
+        frm.BtnSave.PerformClick()
         ' Saved and cleared for the next customer, whose number follows.
-        Assert.Equal("1001", Ctl(Of TextBox)(frm, "TxtSubScribeNo").Text)
-        frm.Close()
+        Assert.Equal("1001", frm.TxtSubScribeNo.Text)
+        frm.Dispose()
 
         Dim invoice As New FrmFaktorPercent
-        Ctl(Of Label)(invoice, "LblNewBill").Text = "F"
+        invoice.LblNewBill.Text = "F"
         invoice.Show()
-        Dim owner = Ctl(Of TextBox)(invoice, "TxtOwner")
-        owner.Text = "شرکت نمونه"
+        invoice.TxtOwner.Text = "شرکت نمونه"
         ' Leaving the buyer box looks the customer up.
-        GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(owner, {EventArgs.Empty})
-        Assert.Equal("09121234567", Ctl(Of TextBox)(invoice, "TxtCellPhone").Text)
-        Assert.Equal("تبریز", Ctl(Of TextBox)(invoice, "TxtCity").Text)
-        Assert.Equal("1000", Ctl(Of TextBox)(invoice, "TxtSubScribeNo").Text)
+        GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(invoice.TxtOwner, {EventArgs.Empty})
+        Assert.Equal("09121234567", invoice.TxtCellPhone.Text)
+        Assert.Equal("تبریز", invoice.TxtCity.Text)
+        Assert.Equal("1000", invoice.TxtSubScribeNo.Text)
         closer.Stop()
-        invoice.Close()
+        invoice.Dispose()
     End Sub
 
     <Fact>
     Public Sub YesNoBoxGivesTheAnswerClicked()
         Dim box As New MessageBoxDialogue(1, "حذف", "آیا برای حذف مطمئن هستید؟", "")
-        AddHandler box.Shown, Sub() Ctl(Of Button)(box, "BtnYes").PerformClick()
+        AddHandler box.Shown, Sub() box.BtnYes.PerformClick()
         Assert.Equal(DialogResult.Yes, box.ShowDialog())
     End Sub
 
