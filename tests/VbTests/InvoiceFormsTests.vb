@@ -7,10 +7,7 @@ Imports Cyrimex
 ''' </summary>
 Public Class InvoiceFormsTests
 
-    ' xunit runs a test under its own synchronization context; the invoice form's background
-    ' worker must report back on this thread, as it does under the program's message loop.
     Private Shared Sub FreshDatabase()
-        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
         AddF = Path.Combine(Path.GetTempPath(), "invoiceforms" & Guid.NewGuid.ToString("N") & ".mdb")
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Billins.mdb"), AddF)
         CustomersACSource = New AutoCompleteStringCollection
