@@ -84,6 +84,7 @@ Module Module1
                         tmf.ExecuteNoneQuery("ALTER TABLE Stuff ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("Update DataBaseVersion set VersionValue='" & DataBaseVersion & "'")
+                        Return True
                     Case "4.0"
                         tmf.ExecuteNoneQuery("CREATE TABLE Messages (Id AUTOINCREMENT, ToNum Varchar(13), Body LONGTEXT, SendDate Varchar(10), SendTime Varchar(5), SentDate Varchar(10), SentTime Varchar(5), Status BYTE, MessageId LONG, CONSTRAINT MessageIDA_PK PRIMARY KEY(Id))")
                         tmf.ExecuteNoneQuery("CREATE TABLE AutoMessages (Id AUTOINCREMENT, Body LONGTEXT, DelayInMinutes BYTE, EventType BYTE, OnlyNewCustomers Bit, CONSTRAINT MessageIDA_PK PRIMARY KEY(Id))")
@@ -94,16 +95,19 @@ Module Module1
                         tmf.ExecuteNoneQuery("ALTER TABLE Stuff ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("Update DataBaseVersion set VersionValue='" & DataBaseVersion & "'")
+                        Return True
                     Case "4.2"
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ADD COLUMN StuffCode Varchar(13)")
                         tmf.ExecuteNoneQuery("ALTER TABLE Stuff ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("Update DataBaseVersion set VersionValue='" & DataBaseVersion & "'")
+                        Return True
 
                     Case "4.3"
                         tmf.ExecuteNoneQuery("ALTER TABLE Stuff ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("Update DataBaseVersion set VersionValue='" & DataBaseVersion & "'")
+                        Return True
                     ' The database is already at the current version, so nothing is changed.
                     Case DataBaseVersion
                         Return True
@@ -405,6 +409,40 @@ Module Module1
             msgd.ShowDialog()
         End Try
     End Sub
+    ''' <summary>
+    ''' The GSM twin of RunEvent, called by the invoice form after a save or a print. Queues each
+    ''' AutoMessages row of this event type into Messages (Status 0) for the modem sender, due after
+    ''' its delay, with the placeholders replaced; a row marked OnlyNewCustomers is skipped for an
+    ''' existing customer. Nothing is queued when automatic sending is off or the number is in the
+    ''' invoice database's Unsubscribe. Then RunEvent sends the web-service auto messages.
+    ''' </summary>
+    Public Sub GSMRunEvent(ByVal EventType As EventType, ByVal Number As String, ByVal IsNew As Boolean, ByVal OwnerName As String, ByVal FactorSum As String, ByVal FactorMod As String)
+        If blnSendMessages Then
+            Try
+                Dim tm As New TMAccess
+                If tm.ExecuteReader("Select CellPhone From Unsubscribe Where CellPhone=@CellPhone", New OleDbParameter() {New OleDbParameter("@CellPhone", Number)}).Rows.Count = 0 Then
+                    Dim dtAutoMessages As DataTable = tm.ExecuteReader("Select * From AutoMessages Where EventType=@EventType Order By DelayInMinutes", New OleDbParameter() {New OleDbParameter("@EventType", CInt(EventType))})
+                    For Each dr As DataRow In dtAutoMessages.Rows
+                        If CBool(dr("OnlyNewCustomers")) And Not IsNew Then Continue For
+                        Dim Body As String = Replace(Replace(Replace(dr("Body").ToString, "{نام}", OwnerName), "{جمع}", FactorSum), "{مانده}", FactorMod)
+                        Dim SendAt As Date = Date.Now.AddMinutes(CInt(dr("DelayInMinutes")))
+                        tm.ExecuteScalar("Insert Into Messages (ToNum, Body, SendDate, SendTime, SentDate, SentTime, Status) values (@ToNum, @Body, @SendDate, @SendTime, @SentDate, @SentTime, @Status)", New OleDbParameter() {
+                                         New OleDbParameter("@ToNum", Number),
+                                         New OleDbParameter("@Body", Body),
+                                         New OleDbParameter("@SendDate", GetPersianDate(SendAt)),
+                                         New OleDbParameter("@SendTime", GetTimeOnly(SendAt)),
+                                         New OleDbParameter("@SentDate", ""),
+                                         New OleDbParameter("@SentTime", ""),
+                                         New OleDbParameter("@Status", 0)})
+                    Next
+                End If
+            Catch ex As Exception
+                Dim msgd As New MessageBoxDialogue("سرویس پیامک: اخطار", "پیام خودکار در صف ارسال قرار نگرفت", ex.Message)
+                msgd.ShowDialog()
+            End Try
+        End If
+        RunEvent(EventType, Number, IsNew, OwnerName, FactorSum, FactorMod)
+    End Sub
     Private Sub Timer_Elapsed(ByVal OwnerName As String, ByVal FactorSum As String, ByVal FactorMod As String, ByVal numlist As CyrimexSmsService.ArrayOfString, ByVal AM As AutoMessage)
     End Sub
     ''' <summary>
@@ -668,7 +706,7 @@ Module Module1
 
     ''' <summary>
     ''' Fills a new workbook through Excel Interop and leaves Excel open and visible. Hidden grid
-    ''' columns are not written as headers.
+    ''' columns are left out.
     ''' </summary>
     Public Sub ExportToExcel2(ByVal filename As String, ByVal dgv As DataGridView)
         ' Excel Interop calls can fail under a non-English thread culture, so en-US is set first.
@@ -731,13 +769,15 @@ NextLoop1:
 
             For Rw As Integer = 1 To crow
 
+                CNo = 1
                 For Cl As Integer = 1 To ccol
 
                     'مشروط برای عدم ذخیره ستونهای مخفی
 
                     If dgv.Columns(Cl - 1).Visible = False Then GoTo NextLoop2
 
-                    xlSheet.Cells(Rw + 1, Cl) = dgv.Rows(Rw - 1).Cells(Cl - 1).Value
+                    xlSheet.Cells(Rw + 1, CNo) = dgv.Rows(Rw - 1).Cells(Cl - 1).Value
+                    CNo = CNo + 1
 
 NextLoop2:
                 Next
