@@ -4,6 +4,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
+export FONTCONFIG_FILE="$PWD/stubs/fonts/fonts.conf"   # the program's fonts (stubs/fonts)
 bash stubs/cups/setup.sh
 mono stubs/SmsService/bin/Debug/net48/SmsService.exe "${@:-demo:1000:3}" &
 sms=$!
