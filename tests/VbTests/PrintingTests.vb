@@ -1,34 +1,36 @@
 Imports System.Reflection
 Imports System.Threading
-Imports System.Windows.Forms.DataVisualization.Charting
 Imports Cyrimex
 
 ''' <summary>
 ''' Printing to CUPS' PDFCreator queue (stubs/cups/setup.sh), which leaves a PDF in ~/PDF, and the
 ''' sales chart (MS Chart stand-in, stubs/Chart). The print pages need the fonts of stubs/fonts
-''' (FONTCONFIG_FILE, as build.sh sets it). Each job runs on a thread of its own and fails the test
-''' when it is still running after its time.
+''' (FONTCONFIG_FILE, as build.sh sets it). A job still running after its time is aborted and fails
+''' the test.
 ''' </summary>
 Public Class PrintingTests
 
     Private Shared ReadOnly PdfFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
 
     Private Shared Sub WithinSeconds(ByVal seconds As Integer, ByVal job As Action)
-        Dim failure As Exception = Nothing
-        Dim worker As New Thread(Sub()
-                                     Try
-                                         job()
-                                     Catch ex As Exception
-                                         failure = ex
-                                     End Try
-                                 End Sub)
-        worker.SetApartmentState(ApartmentState.STA)
-        worker.Start()
-        If Not worker.Join(seconds * 1000) Then
-            worker.Abort()
-            Throw New TimeoutException("still running after " & seconds & " s")
-        End If
-        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        Dim runner As Thread = Thread.CurrentThread
+        Dim running As Boolean = True
+        Dim gate As New Object
+        Using watchdog As New Threading.Timer(Sub()
+                                                  SyncLock gate
+                                                      If running Then runner.Abort()
+                                                  End SyncLock
+                                              End Sub, Nothing, seconds * 1000, Timeout.Infinite)
+            Try
+                job()
+                SyncLock gate
+                    running = False
+                End SyncLock
+            Catch ex As ThreadAbortException
+                Thread.ResetAbort()
+                Throw New TimeoutException("still running after " & seconds & " s")
+            End Try
+        End Using
     End Sub
 
     ' A PDF that CUPS wrote after since, waited for up to 30 s.
