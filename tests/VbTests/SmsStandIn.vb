@@ -18,7 +18,8 @@ Friend Module SmsStandIn
         If Not Started Then
             Try
                 Global.SmsService.Program.Start(8732)
-            Catch ex As HttpListenerException
+            Catch ex As Exception When TypeOf ex Is HttpListenerException OrElse TypeOf ex Is Sockets.SocketException
+                ' Mono reports a port in use as a SocketException.
             End Try
             Started = True
         End If
