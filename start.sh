@@ -10,6 +10,8 @@ sms=$!
 trap 'kill $sms 2>/dev/null' EXIT
 preload=$(bash stubs/GsmModem/start.sh)
 cd 005_Cyrimex/src/bin/Debug/net48
+# DAL.AppUtils.WriteLog writes c:\BellelixLog.txt; under MONO_IOMAP the drive is a folder here.
+mkdir -p 'c:'
 if [ -n "${DISPLAY:-}" ]; then
   LD_PRELOAD=$preload mono Cyrimex.exe
 else
