@@ -11,6 +11,7 @@ Partial Public Class FrmFaktorPercent
     ''' </summary>
     Private Sub FrmFaktor_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
+        lv = New LVX(txtdet)
         Try
             PDC.DefaultPageSettings.Landscape = True
 
@@ -143,6 +144,7 @@ Partial Public Class FrmFaktorPercent
 
             Select Case LblNewBill.Text
                 Case "F"
+                    NewF = True
                     Save = False
                     Edit = False
                     TxtBDate.Text = date1

@@ -84,6 +84,7 @@ Module Module1
                         tmf.ExecuteNoneQuery("ALTER TABLE Stuff ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("Update DataBaseVersion set VersionValue='" & DataBaseVersion & "'")
+                        Return True
                     Case "4.0"
                         tmf.ExecuteNoneQuery("CREATE TABLE Messages (Id AUTOINCREMENT, ToNum Varchar(13), Body LONGTEXT, SendDate Varchar(10), SendTime Varchar(5), SentDate Varchar(10), SentTime Varchar(5), Status BYTE, MessageId LONG, CONSTRAINT MessageIDA_PK PRIMARY KEY(Id))")
                         tmf.ExecuteNoneQuery("CREATE TABLE AutoMessages (Id AUTOINCREMENT, Body LONGTEXT, DelayInMinutes BYTE, EventType BYTE, OnlyNewCustomers Bit, CONSTRAINT MessageIDA_PK PRIMARY KEY(Id))")
@@ -94,16 +95,19 @@ Module Module1
                         tmf.ExecuteNoneQuery("ALTER TABLE Stuff ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("Update DataBaseVersion set VersionValue='" & DataBaseVersion & "'")
+                        Return True
                     Case "4.2"
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ADD COLUMN StuffCode Varchar(13)")
                         tmf.ExecuteNoneQuery("ALTER TABLE Stuff ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("Update DataBaseVersion set VersionValue='" & DataBaseVersion & "'")
+                        Return True
 
                     Case "4.3"
                         tmf.ExecuteNoneQuery("ALTER TABLE Stuff ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("ALTER TABLE BillRows ALTER COLUMN StuffCode VarChar(16)")
                         tmf.ExecuteNoneQuery("Update DataBaseVersion set VersionValue='" & DataBaseVersion & "'")
+                        Return True
                     ' The database is already at the current version, so nothing is changed.
                     Case DataBaseVersion
                         Return True
@@ -702,7 +706,7 @@ Module Module1
 
     ''' <summary>
     ''' Fills a new workbook through Excel Interop and leaves Excel open and visible. Hidden grid
-    ''' columns are not written as headers.
+    ''' columns are left out.
     ''' </summary>
     Public Sub ExportToExcel2(ByVal filename As String, ByVal dgv As DataGridView)
         ' Excel Interop calls can fail under a non-English thread culture, so en-US is set first.
@@ -765,13 +769,15 @@ NextLoop1:
 
             For Rw As Integer = 1 To crow
 
+                CNo = 1
                 For Cl As Integer = 1 To ccol
 
                     'مشروط برای عدم ذخیره ستونهای مخفی
 
                     If dgv.Columns(Cl - 1).Visible = False Then GoTo NextLoop2
 
-                    xlSheet.Cells(Rw + 1, Cl) = dgv.Rows(Rw - 1).Cells(Cl - 1).Value
+                    xlSheet.Cells(Rw + 1, CNo) = dgv.Rows(Rw - 1).Cells(Cl - 1).Value
+                    CNo = CNo + 1
 
 NextLoop2:
                 Next
