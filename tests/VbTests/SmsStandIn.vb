@@ -15,9 +15,10 @@ Friend Module SmsStandIn
     ''' its private numbers, as the web panel loads them.
     ''' </summary>
     Function NewAccount(ByVal Credit As Integer) As String
+        Dim port As Integer = Module1.SmsService.Endpoint.Address.Uri.Port
         If Not Started Then
             Try
-                Global.SmsService.Program.Start(8732)
+                Global.SmsService.Program.Start(port)
             Catch ex As Exception When TypeOf ex Is HttpListenerException OrElse TypeOf ex Is Sockets.SocketException
                 ' Mono reports a port in use as a SocketException.
             End Try
@@ -26,7 +27,7 @@ Friend Module SmsStandIn
         Dim user As String = "u" & Guid.NewGuid().ToString("N")
         Dim wc As New WebClient With {.Encoding = Encoding.UTF8}
         wc.Headers(HttpRequestHeader.ContentType) = "text/xml; charset=utf-8"
-        wc.UploadString("http://127.0.0.1:8732/", "<s:Envelope xmlns:s=""http://schemas.xmlsoap.org/soap/envelope/""><s:Body><AddAccount><userName>" & user & "</userName><credit>" & Credit & "</credit></AddAccount></s:Body></s:Envelope>")
+        wc.UploadString("http://127.0.0.1:" & port & "/", "<s:Envelope xmlns:s=""http://schemas.xmlsoap.org/soap/envelope/""><s:Body><AddAccount><userName>" & user & "</userName><credit>" & Credit & "</credit></AddAccount></s:Body></s:Envelope>")
         objSetting.UniqueID = user
         Dim ids As New ArrayOfInt, bodies As New ArrayOfString, names As New ArrayOfString
         Module1.SmsService.GetPrivateNumbers(user, ids, bodies, names)
