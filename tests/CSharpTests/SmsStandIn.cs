@@ -11,7 +11,7 @@ namespace CSharpTests
     {
         static SmsStandIn()
         {
-            try { SmsService.Program.Start(8731); } catch (HttpListenerException) { }
+            try { SmsService.Program.Start(8731); } catch (HttpListenerException) { } catch (System.Net.Sockets.SocketException) { }
         }
 
         /// <summary>Sends a request of the stand-in's own (AddAccount, AddReceivedMessage); returns its result.</summary>
