@@ -407,11 +407,11 @@ Public Class FrmGSMSms
             Dim x As Integer = rnd.Next(10)
             Dim qq1 As Integer = 0
             If SendNumbers.Length = 1 Then
-                ' The unsubscribe check drops the number's last character and matches any stored
-                ' CellPhone that ends with the rest. For 09121234567 the pattern is '%0912123456'.
+                ' The unsubscribe check drops the number's first character and matches any stored
+                ' CellPhone that ends with the rest. For 09121234567 the pattern is '%9121234567'.
                 ' An empty number would make Substring throw, and SendNumbers must not be Nothing
                 ' here because .Length is read first.
-                Dim tbl1 As DataTable = tm.FillDataTable("Select * From Unsubscribe Where CellPhone like '%" & Replace(SendNumbers(0).Substring(0, SendNumbers(0).Length - 1), "'", "''") & "'")
+                Dim tbl1 As DataTable = tm.FillDataTable("Select * From Unsubscribe Where CellPhone like '%" & Replace(SendNumbers(0).Substring(1), "'", "''") & "'")
                 If tbl1.Rows.Count = 0 Then
                     Dim counter1 As Integer = 0
                     ' While the modem is busy the message is only queued with Status 0. Otherwise
@@ -479,7 +479,7 @@ Public Class FrmGSMSms
                 ' appears if every number was skipped, or if the list was empty, for example when
                 ' the chosen customer has no phone.
                 For i As Integer = 0 To SendNumbers.Length - 1
-                    Dim tbl1 As DataTable = tm.FillDataTable("Select * From Unsubscribe Where CellPhone like '%" & Replace(SendNumbers(i).Substring(0, SendNumbers(i).Length - 1), "'", "''") & "'")
+                    Dim tbl1 As DataTable = tm.FillDataTable("Select * From Unsubscribe Where CellPhone like '%" & Replace(SendNumbers(i).Substring(1), "'", "''") & "'")
                     If tbl1.Rows.Count = 0 Then
                         Dim sqlString1 As String = "Insert Into Messages (ToNum, Body, SendDate, SendTime, SentDate, SentTime, Status) values (@ToNum, @Body, @SendDate, @SendTime, @SentDate, @SentTime, @Status)"
                         qq1 = tm.ExecuteScalar(sqlString1, New OleDb.OleDbParameter() {
