@@ -122,14 +122,6 @@ Public Class InvoiceJobTests
         f.Button8.PerformClick()
     End Sub
 
-    ' «چاپ انگلیسی اعداد» and «چاپ انگلیسی ستون شرح» print in Arial. The layouts' own «B Yekan»
-    ' is not installed here, and with its stand-in no character fits the line height the layouts
-    ' measure with, so their wrap loops would never end.
-    Private Shared Sub UseArial(ByVal f As FrmFaktorPercent)
-        f.ChkEN.Checked = True
-        f.ChkDetEN.Checked = True
-    End Sub
-
     Private Shared Sub RaiseMouseUp(ByVal c As Control)
         GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
     End Sub
@@ -206,7 +198,6 @@ Public Class InvoiceJobTests
         f.Button3.PerformClick()
         f.RBGF.Checked = True
         f.RBA5.Checked = True
-        UseArial(f)
         Answers.Files.Enqueue(Path.Combine(Folder, "inv.bmp"))
         f.BtnImageExport.PerformClick()
         Using page As New Bitmap(Path.Combine(Folder, "inv1.bmp"))
@@ -223,7 +214,6 @@ Public Class InvoiceJobTests
         AddLine(f, "کالا")
         f.Button3.PerformClick()
         f.RBF.Checked = True
-        UseArial(f)
         f.BtnPreview.PerformClick()
         ' The preview sized the receipt for its lines: 300 + 180 + (lines + 14) * 25.
         Assert.True(f.PDF.DefaultPageSettings.PaperSize.Height > 300 + 180 + 14 * 25)
@@ -271,7 +261,6 @@ Public Class InvoiceJobTests
         f.Button3.PerformClick()
         f.RBGF.Checked = True
         f.RBA4.Checked = True
-        UseArial(f)
         Dim preview As New PreviewPrintController
         f.PDA4.PrintController = preview
         f.Button5.PerformClick()
@@ -290,7 +279,6 @@ Public Class InvoiceJobTests
         f.Button3.PerformClick()
         f.RBGF.Checked = True
         f.RBA4.Checked = True
-        UseArial(f)
         f.PDA4.PrintController = New PreviewPrintController
         ' No other bill has this number, so the print's message for new customers is queued.
         f.Button5.PerformClick()
