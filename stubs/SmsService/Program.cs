@@ -91,11 +91,16 @@ namespace SmsService
                     }
                     catch (Exception ex) { status = 500; answer = new XElement(Soap + "Fault", new XElement("faultcode", "soap:Client"), new XElement("faultstring", ex.Message)).ToString(SaveOptions.DisableFormatting); }
                     byte[] bytes = Encoding.UTF8.GetBytes("<?xml version=\"1.0\" encoding=\"utf-8\"?><soap:Envelope xmlns:soap=\"" + Soap.NamespaceName + "\"><soap:Body>" + answer + "</soap:Body></soap:Envelope>");
-                    c.Response.StatusCode = status;
-                    c.Response.ContentType = "text/xml; charset=utf-8";
-                    c.Response.ContentLength64 = bytes.Length;
-                    c.Response.OutputStream.Write(bytes, 0, bytes.Length);
-                    c.Response.Close();
+                    try
+                    {
+                        c.Response.StatusCode = status;
+                        c.Response.KeepAlive = false;   // "Connection: close": no client reuses a connection the listener drops
+                        c.Response.ContentType = "text/xml; charset=utf-8";
+                        c.Response.ContentLength64 = bytes.Length;
+                        c.Response.OutputStream.Write(bytes, 0, bytes.Length);
+                        c.Response.Close();
+                    }
+                    catch (Exception) { }   // a client that went away must not stop the server
                 }
             }) { IsBackground = true }.Start();
             return listener;
