@@ -198,8 +198,9 @@ Partial Public Class FrmFaktorPercent
                 Dim PrintC As New Printing.PageSettings
                 Dim PC As New System.Drawing.Printing.PaperSize
                 PC.RawKind = 119
-                ' A width of 314 is 3.14 inches.
+                ' A width of 314 is 3.14 inches; the height fits the lines, as in the preview.
                 PC.Width = 314
+                PC.Height = 10 * FU + 180 + (CountAllLinesFish() + 14) * 25
 
                 PrintD.Document = PDC
                 PrintC.PaperSize = PC

@@ -28,8 +28,10 @@ Partial Public Class FrmFaktorPercent
     Private Sub بالاToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles بالاToolStripMenuItem.Click
         Dim i As Integer = 0
         ' A row needs to be selected, or SelectedRows(0) throws. Values above 1 drop by one, so 5
-        ' becomes 4. A value of 1 or less, or non-numeric text read by Val, gives 0.
+        ' becomes 4. A value of 1 or less, or non-numeric text read by Val, gives 0. The row above
+        ' takes the old value, so the line moves one place.
         If Val(DGV.SelectedRows(0).Cells(10).Value) > 1 Then i = DGV.SelectedRows(0).Cells(10).Value - 1
+        If DGV.SelectedRows(0).Index > 0 Then MoveNeighbour(DGV.SelectedRows(0).Index - 1)
 
         tm.ExecuteNoneQuery("update Billrows set Priority=@Priority where recNo=@recNo", New OleDbParameter() {New OleDbParameter("@Priority", i), _
                                                                                                                 New OleDbParameter("@recNo", DGV.SelectedRows(0).Cells(9).Value)})
@@ -40,13 +42,21 @@ Partial Public Class FrmFaktorPercent
     Private Sub پایینToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles پایینToolStripMenuItem.Click
         Dim i As Integer = 0
 
-        ' Moving down adds one with no upper limit, so 5 becomes 6.
+        ' Moving down adds one with no upper limit, so 5 becomes 6. The row below takes the old
+        ' value, so the line moves one place.
         i = DGV.SelectedRows(0).Cells(10).Value + 1
+        If DGV.SelectedRows(0).Index < DGV.RowCount - 1 Then MoveNeighbour(DGV.SelectedRows(0).Index + 1)
 
         tm.ExecuteNoneQuery("update Billrows set Priority=@Priority where recNo=@recNo", New OleDbParameter() {New OleDbParameter("@Priority", i), _
                                                                                                                 New OleDbParameter("@FactorecNorType", DGV.SelectedRows(0).Cells(9).Value)})
 
         DGVRefresh()
+    End Sub
+
+    ' The grid row Row takes the selected row's priority.
+    Private Sub MoveNeighbour(ByVal Row As Integer)
+        tm.ExecuteNoneQuery("update Billrows set Priority=@Priority where recNo=@recNo", New OleDbParameter() {New OleDbParameter("@Priority", DGV.SelectedRows(0).Cells(10).Value), _
+                                                                                                                New OleDbParameter("@recNo", DGV.Rows(Row).Cells(9).Value)})
     End Sub
 
     Private Sub Label32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblCustomerComments.Click

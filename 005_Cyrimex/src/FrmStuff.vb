@@ -68,16 +68,14 @@ Public Class FrmStuff
 
     Private Function GetLastStuffCode() As Long
         Dim result As Long = 0
-        dt = tm.FillDataTable("select Top 1 * from stuff  order by StuffCode Desc")
+        dt = tm.FillDataTable("select StuffCode from stuff")
 
-        If dt.Rows.Count > 0 Then
-            ' The next code is the highest stored code plus one, so 41 gives 42. An empty table
-            ' starts at 1.
-            result = Val(dt.Rows(0).Item("StuffCode").ToString) + 1
-        Else
-            result = 1
-        End If
-        Return result
+        ' The next code is the highest stored code, by number, plus one, so 41 gives 42 and codes
+        ' 1 to 10 give 11. An empty table starts at 1.
+        For Each row As DataRow In dt.Rows
+            result = Math.Max(result, Val(row.Item("StuffCode").ToString))
+        Next
+        Return result + 1
 
     End Function
 

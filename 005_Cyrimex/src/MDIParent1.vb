@@ -27,13 +27,12 @@ Public Class MDIParent1
                         Address = dt.Rows(0).Item("AutoBackUpAddress").ToString
                     End If
                 End If
-                ' The name joins year, month, day, hour and minute with no zero padding. Month 1
-                ' day 12 and month 11 day 2 produce the same text, and overwrite is True, so one
-                ' backup can replace another. When AutoBackUpAddress is empty or not an existing
+                ' The name joins year, month, day, hour and minute, zero-padded, so each minute
+                ' gets its own name. When AutoBackUpAddress is empty or not an existing
                 ' folder, the copy goes to the relative folder "AutoBackUp" under the current
                 ' directory, which is created when missing.
                 Directory.CreateDirectory(Address)
-                File.Copy(AddF, Address & "\" & DateTime.Now.Year.ToString & DateTime.Now.Month.ToString & DateTime.Now.Day & "_" & DateTime.Now.Hour & DateTime.Now.Minute & ".Mdb", True)
+                File.Copy(AddF, Address & "\" & DateTime.Now.ToString("yyyyMMdd_HHmm", Globalization.CultureInfo.InvariantCulture) & ".Mdb", True)
             End If
         End If
     End Sub

@@ -164,16 +164,18 @@ Public Class InvoiceJobTests
     End Sub
 
     <Fact>
-    Public Sub LineMovedDownTwicePassesTheNext()
+    Public Sub LineMovesOnePlaceAPress()
         Dim f = NewInvoice()
         For Each det As String In {"A", "B", "C"}
             AddLine(f, det)
         Next
-        For i As Integer = 1 To 2
-            f.DGV.Rows(0).Selected = True
-            f.پایینToolStripMenuItem.PerformClick()
-        Next
-        Assert.Equal({"B", "A", "C"}, f.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString))
+        Dim order = Function() f.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString)
+        f.DGV.Rows(2).Selected = True
+        f.بالاToolStripMenuItem.PerformClick()
+        Assert.Equal({"A", "C", "B"}, order())
+        f.DGV.Rows(0).Selected = True
+        f.پایینToolStripMenuItem.PerformClick()
+        Assert.Equal({"C", "A", "B"}, order())
         f.Close()
     End Sub
 
@@ -227,6 +229,20 @@ Public Class InvoiceJobTests
         Using image As New Bitmap(Path.Combine(Folder, "fish0.bmp"))
             AssertTopBlank(image)
         End Using
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptIsPrintedOnAPageAsTallAsItsLines()
+        Dim f = NewInvoice()
+        AddLine(f, "کالا")
+        f.Button3.PerformClick()
+        f.RBF.Checked = True
+        Dim preview As New PreviewPrintController
+        f.PDF.PrintController = preview
+        f.Button5.PerformClick()
+        ' 180 + (lines + 14) * 25, as in the preview.
+        Assert.True(preview.GetPreviewPageInfo()(0).PhysicalSize.Height > 180 + 14 * 25)
         f.Close()
     End Sub
 
@@ -303,7 +319,8 @@ Public Class InvoiceJobTests
         Finally
             Environment.CurrentDirectory = current
         End Try
-        Assert.Single(Directory.GetFiles(Path.Combine(Folder, "AutoBackUp"), "*.Mdb"))
+        ' Zero-padded year, month, day, hour and minute.
+        Assert.Matches("^\d{8}_\d{4}\.Mdb$", Path.GetFileName(Directory.GetFiles(Path.Combine(Folder, "AutoBackUp"), "*.Mdb").Single))
     End Sub
 
     <Fact>
@@ -372,5 +389,16 @@ Public Class InvoiceJobTests
         edit.BtnSave.PerformClick()
         Assert.Equal(300, CInt(Rows("Select * from Stuff where ID=" & id).Item(0)("Price")))
         edit.Close()
+    End Sub
+
+    <Fact>
+    Public Sub NextProductCodeIsTheHighestNumberPlusOne()
+        For i As Integer = 1 To 10
+            Tm.ExecuteNoneQuery("Insert Into Stuff (Name, StuffCode) values ('کالا', '" & i & "')")
+        Next
+        Dim f As New FrmStuff
+        f.Show()
+        Assert.Equal("11", f.TxtStuffCode.Text)
+        f.Close()
     End Sub
 End Class
