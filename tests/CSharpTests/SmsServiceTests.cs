@@ -2,6 +2,9 @@ using System;
 using BLL.CyrimexSmsService;
 using Xunit;
 
+// Mono's WCF reads its configuration unsafely from parallel threads: one test at a time.
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
 namespace CSharpTests
 {
     /// <summary>BLL's web-service client (created from App.config, as TableInfo does) against the stand-in.</summary>
