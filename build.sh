@@ -5,9 +5,9 @@ set -euo pipefail
 cd "$(dirname "$0")"
 export DEBIAN_FRONTEND=noninteractive DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
 if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v gcc >/dev/null \
-   || ! command -v python3 >/dev/null || [ ! -d /usr/share/fonts/truetype/farsiweb ]; then
+   || ! command -v python3 >/dev/null || ! command -v pdftotext >/dev/null || [ ! -d /usr/share/fonts/truetype/farsiweb ]; then
   apt-get update -qq
-  apt-get install -y -qq mono-complete xvfb xauth gcc libc6-dev python3 fonts-farsiweb >/dev/null
+  apt-get install -y -qq mono-complete xvfb xauth gcc libc6-dev python3 fonts-farsiweb poppler-utils >/dev/null
 fi
 bash stubs/cups/setup.sh
 export MONO_IOMAP=all

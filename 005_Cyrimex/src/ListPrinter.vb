@@ -37,7 +37,7 @@ Public Class ListPrinter
     Private Sub Doc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Doc.PrintPage
         Dim fnt As New Font("B Yekan", 9, FontStyle.Regular, GraphicsUnit.Point, 178)
         Dim fntTitle As New Font("B Titr", 12, FontStyle.Bold, GraphicsUnit.Point, 178)
-        Dim sf As New StringFormat(StringFormatFlags.DirectionRightToLeft Or StringFormatFlags.NoWrap)
+        Dim sf As New StringFormat(StringFormatFlags.DirectionRightToLeft Or StringFormatFlags.NoWrap Or StringFormatFlags.NoClip)
         sf.Alignment = StringAlignment.Center
         sf.LineAlignment = StringAlignment.Center
         sf.Trimming = StringTrimming.EllipsisCharacter

@@ -3,10 +3,10 @@ Imports System.Threading
 Imports Cyrimex
 
 ''' <summary>
-''' Printing to CUPS' PDFCreator queue (stubs/cups/setup.sh), which leaves a PDF in ~/PDF, and the
-''' sales chart (MS Chart stand-in, stubs/Chart). The print pages need the fonts of stubs/fonts
-''' (FONTCONFIG_FILE, as build.sh sets it). A job still running after its time is aborted and fails
-''' the test.
+''' Printing to CUPS' PDFCreator queue (stubs/cups/setup.sh), which leaves a PDF in ~/PDF (read back
+''' with pdftotext), and the sales chart (MS Chart stand-in, stubs/Chart). The print pages need the
+''' fonts of stubs/fonts (FONTCONFIG_FILE, as build.sh sets it). A job still running after its time is
+''' aborted and fails the test.
 ''' </summary>
 Public Class PrintingTests
 
@@ -73,6 +73,28 @@ Public Class PrintingTests
                                End Using
                            End Sub)
         Assert.NotNull(NewPdf(since))
+    End Sub
+
+    <Fact>
+    Public Sub ProductListIsPrintedWithItsNamesAndPrices()
+        Dim tm As TMAccess = SaleDatabase()
+        ' Latin names: ghostscript (cups-pdf) turns some Persian glyphs into bitmaps pdftotext cannot read.
+        tm.ExecuteCommand("Insert Into Stuff (StuffCode, Name, Price) values ('1', 'Bolt', 2500)")
+        tm.ExecuteCommand("Insert Into Stuff (StuffCode, Name, Price) values ('2', 'Nut', 12000)")
+        tm.ExecuteCommand("Insert Into Stuff (StuffCode, Name, Price) values ('3', 'Washer', 350)")
+        Dim since As Date = Date.Now
+        WithinSeconds(60, Sub()
+                               Using list As New FrmSearchStuff
+                                   list.Show()
+                                   list.BtnPrint.PerformClick()
+                               End Using
+                           End Sub)
+        Dim pdftotext As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & NewPdf(since) & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        ' pdftotext spaces some glyphs apart.
+        Dim printed As String = String.Concat(pdftotext.StandardOutput.ReadToEnd().Where(Function(c) Not Char.IsWhiteSpace(c)))
+        For Each value As String In {"Bolt", "2,500", "Nut", "12,000", "Washer", "350"}
+            Assert.Contains(value, printed)
+        Next
     End Sub
 
     <Fact>
