@@ -661,8 +661,7 @@ Module Module1
             objWriter.WriteLine("<ss:Workbook xmlns:ss=""urn:schemas-microsoft-com:office:spreadsheet"">")
             objWriter.WriteLine("    <ss:Styles>")
             objWriter.WriteLine("        <ss:Style ss:ID=""" & HEADER_STYLE_ID & """>")
-            objWriter.WriteLine("           <ss:Font ss:Bold=""1""/>")
-            objWriter.WriteLine("           <ss:FontName=""Courier New""/>")
+            objWriter.WriteLine("           <ss:Font ss:Bold=""1"" ss:FontName=""Courier New""/>")
             objWriter.WriteLine("        </ss:Style>")
             objWriter.WriteLine("    </ss:Styles>")
             objWriter.WriteLine("    <ss:Worksheet ss:Name=""Sheet1"">")
@@ -674,7 +673,7 @@ Module Module1
             objWriter.WriteLine("            <ss:Row ss:StyleID=""" & HEADER_STYLE_ID & """>") 'write header caption
             For column = 0 To DataGrid.Columns.Count - 1
                 objWriter.WriteLine("                <ss:Cell>")
-                objWriter.WriteLine(String.Format("                   <ss:Data ss:Type=""String"">{0}</ss:Data>", DataGrid.Columns(column).HeaderText))
+                objWriter.WriteLine(String.Format("                   <ss:Data ss:Type=""String"">{0}</ss:Data>", System.Security.SecurityElement.Escape(DataGrid.Columns(column).HeaderText)))
 
                 objWriter.WriteLine("</ss:Cell>")
             Next
@@ -685,7 +684,7 @@ Module Module1
                 ' write row’s cels
                 For column = 0 To DataGrid.Columns.Count - 1
                     objWriter.WriteLine("                <ss:Cell>")
-                    objWriter.WriteLine(String.Format("                   <ss:Data ss:Type=""String"">{0}</ss:Data>", DataGrid.Item(column, row).Value.ToString))
+                    objWriter.WriteLine(String.Format("                   <ss:Data ss:Type=""String"">{0}</ss:Data>", System.Security.SecurityElement.Escape(DataGrid.Item(column, row).Value.ToString)))
                     objWriter.WriteLine("                </ss:Cell>")
                 Next
                 objWriter.WriteLine("            </ss:Row>")
