@@ -32,6 +32,8 @@ Partial Class FrmSearchCustomer
         Me.BtnExcel = New System.Windows.Forms.Button
         Me.BtnBack = New System.Windows.Forms.Button
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog
+        Me.BtnImport = New System.Windows.Forms.Button
+        Me.OFD = New System.Windows.Forms.OpenFileDialog
         Me.GroupBox1.SuspendLayout()
         CType(Me.DGV, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -146,19 +148,32 @@ Partial Class FrmSearchCustomer
         Me.BtnExcel.Text = "خروجی اکسل"
         Me.BtnExcel.UseVisualStyleBackColor = True
         '
+        'BtnImport
+        '
+        Me.BtnImport.Location = New System.Drawing.Point(506, 436)
+        Me.BtnImport.Name = "BtnImport"
+        Me.BtnImport.Size = New System.Drawing.Size(90, 25)
+        Me.BtnImport.TabIndex = 4
+        Me.BtnImport.Text = "ورود از اکسل"
+        Me.BtnImport.UseVisualStyleBackColor = True
+        '
         'BtnBack
         '
         Me.BtnBack.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.BtnBack.Location = New System.Drawing.Point(12, 436)
         Me.BtnBack.Name = "BtnBack"
         Me.BtnBack.Size = New System.Drawing.Size(90, 25)
-        Me.BtnBack.TabIndex = 4
+        Me.BtnBack.TabIndex = 5
         Me.BtnBack.Text = "بازگشت"
         Me.BtnBack.UseVisualStyleBackColor = True
         '
         'SaveFileDialog1
         '
         Me.SaveFileDialog1.Filter = "Excel (*.xls)|*.xls"
+        '
+        'OFD
+        '
+        Me.OFD.Filter = "Excel (*.xls)|*.xls"
         '
         'FrmSearchCustomer
         '
@@ -169,6 +184,7 @@ Partial Class FrmSearchCustomer
         Me.CancelButton = Me.BtnBack
         Me.ClientSize = New System.Drawing.Size(800, 471)
         Me.Controls.Add(Me.BtnBack)
+        Me.Controls.Add(Me.BtnImport)
         Me.Controls.Add(Me.BtnExcel)
         Me.Controls.Add(Me.BtnPrint)
         Me.Controls.Add(Me.DGV)
@@ -199,4 +215,6 @@ Partial Class FrmSearchCustomer
     Friend WithEvents BtnExcel As System.Windows.Forms.Button
     Friend WithEvents BtnBack As System.Windows.Forms.Button
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents BtnImport As System.Windows.Forms.Button
+    Friend WithEvents OFD As System.Windows.Forms.OpenFileDialog
 End Class

@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 ''' <summary>
 ''' The customer report «گزارش مشتریان». The invoice form adds a Customer row with every new bill,
 ''' so a customer who comes back has several equal rows; the list shows each distinct customer
-''' once, by name.
+''' once, by name. «ورود از اکسل» adds the customers of an .xls workbook through CustomerImportDialog.
 ''' </summary>
 Public Class FrmSearchCustomer
 
@@ -73,6 +73,14 @@ Public Class FrmSearchCustomer
     Private Sub BtnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExcel.Click
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ExportToExcel(SaveFileDialog1.FileName, DGV)
+        End If
+    End Sub
+
+    Private Sub BtnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnImport.Click
+        If OFD.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Dim dlg As New CustomerImportDialog(ExcelFileToDataTable(OFD.FileName))
+            dlg.ShowDialog()
+            Button2_Click(sender, e)
         End If
     End Sub
 

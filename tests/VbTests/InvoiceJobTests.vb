@@ -36,14 +36,15 @@ Public Class InvoiceJobTests
 
     ''' <summary>
     ''' Answers the newest modal window as a user would: a file dialog takes the next name queued in
-    ''' Files (Cancel when none is left), a print dialog OK, any other window Answer. FileDialogs
-    ''' counts the file dialogs and Seen keeps the text of each message box and the title of each
-    ''' other window answered. It looks from a pool thread (xunit may run a test on another thread
-    ''' than its constructor) and answers on the window's own thread.
+    ''' Files (Cancel when none is left), a print dialog OK, a window with a button named Press a click
+    ''' on it, any other window Answer. FileDialogs counts the file dialogs and Seen keeps the text of
+    ''' each message box and the title of each other window answered. It looks from a pool thread (xunit
+    ''' may run a test on another thread than its constructor) and answers on the window's own thread.
     ''' </summary>
     Private Class Answerer
         Implements IDisposable
         Public Answer As DialogResult = DialogResult.Yes
+        Public Press As String
         Public ReadOnly Files As New Queue(Of String)
         Public ReadOnly Seen As New List(Of String)
         Public FileDialogs As Integer
@@ -78,7 +79,10 @@ Public Class InvoiceJobTests
             ' Mono's common dialogs are forms that know their dialog as "owner".
             Dim common As Object = f.GetType().GetField("owner", Hidden)?.GetValue(f)
             Dim owner As FileDialog = TryCast(common, FileDialog)
-            If common Is Nothing Then
+            Dim pressed As Button = If(Press Is Nothing, Nothing, TryCast(f.Controls.Find(Press, True).FirstOrDefault, Button))
+            If pressed IsNot Nothing Then
+                pressed.PerformClick()
+            ElseIf common Is Nothing Then
                 f.DialogResult = Answer
             ElseIf owner Is Nothing Then
                 f.DialogResult = DialogResult.OK
@@ -348,6 +352,20 @@ Public Class InvoiceJobTests
         Assert.Equal("پیچ", Rows("Select * from Stuff").Item(0)("Name"))
         Assert.Equal("علی", Rows("Select * from Customer").Item(0)("CuName"))
         first.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub CustomersAreImportedFromAWorkbookThroughTheReport()
+        Dim report As New FrmSearchCustomer
+        report.OFD.InitialDirectory = Folder
+        report.Show()
+        ' «ورود از اکسل»: the workbook is picked, and the import dialog's «ورود اطلاعات» pressed.
+        Answers.Files.Enqueue(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Customers.xls"))
+        Answers.Press = "BtnImport"
+        report.BtnImport.PerformClick()
+        ' The list is read again and shows the workbook's two customers.
+        Assert.Equal(2, report.DGV.Rows.Count)
+        report.Close()
     End Sub
 
     <Fact>
