@@ -1,7 +1,7 @@
 -- Billins.mdb: the invoice database at version 4.4 (Jet SQL, one statement per ';').
 -- The build writes Billins.mdb from this text (stubs/OleDb); a new invoice database is a copy of it.
--- Types follow the upgrade in Module1.IsCurrentDatabaseValid; AutoResponds.ListId, Customer.ListId
--- and CustomerList are used by the forms but created by no code.
+-- Types follow the upgrade in Module1.IsCurrentDatabaseValid. CustomerList ships one group, the one
+-- an auto-respond can add its senders to (Customer.ListId).
 CREATE TABLE DataBaseVersion (VersionID AUTOINCREMENT, VersionValue VARCHAR(50), CONSTRAINT PK_DataBaseVersion PRIMARY KEY (VersionID));
 CREATE TABLE Prices (GUA5 LONG, GLA5 LONG, GUA4 LONG, GLA4 LONG, CU LONG, CL LONG, FU LONG, FL LONG,
   TDet VARCHAR(50), TQty VARCHAR(50), TUni VARCHAR(50), TPri VARCHAR(50), TOff VARCHAR(50), TTax VARCHAR(50), TSum VARCHAR(50), TSOff VARCHAR(50), TSTax VARCHAR(50),
@@ -28,6 +28,7 @@ CREATE TABLE AutoResponds (Id AUTOINCREMENT, Response LONGTEXT, [Parameter] VARC
 CREATE TABLE Unsubscribe (Id AUTOINCREMENT, CellPhone VARCHAR(13), CONSTRAINT MessageIDA_PK PRIMARY KEY (Id));
 CREATE TABLE CustomerList (Id AUTOINCREMENT, Title VARCHAR(50) NOT NULL, CONSTRAINT PK_CustomerList PRIMARY KEY (Id));
 INSERT INTO DataBaseVersion (VersionValue) VALUES ('4.4');
+INSERT INTO CustomerList (Title) VALUES ('مشترکین');
 INSERT INTO Prices (GUA5, GLA5, GUA4, GLA4, CU, CL, FU, FL, TDet, TQty, TUni, TPri, TOff, TTax, TSum, TSOff, TSTax,
   FLU, FLL, SLU, SLL, CLU, CLL, Address, Comments, Header, CuSignature, SeSignature, TaxPercent, SName, ANo, RegNo, PCode, Tel, State, City,
   Measure, FType, Papersize, PreFactorHeader, AutoBackUp, AutoBackUpAddress, StartNo, RegNo2, ColorNo, SeparateLine, CodeActive, DivertMSGNo)

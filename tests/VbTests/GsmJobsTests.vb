@@ -161,7 +161,6 @@ Public Class GsmJobsTests
 
     <Fact>
     Public Sub ReceivedMessagesAreStoredAnsweredSubscribedAndForwarded()
-        Tm.ExecuteCommand("Insert Into CustomerList (Title) values ('مشترکین')")
         Dim rule As New GSMAutoRespondDialog
         rule.Show()
         rule.TxtParameter.Text = "عضویت"

@@ -57,6 +57,7 @@ Public Class JetDatabaseTests
         Assert.Equal(1, tm.FillDataTable("Select * from BillRows").Rows(0)("Priority"))
         Assert.Equal("پیش فاکتور", tm.FillDataTable("Select * from Prices").Rows(0)("PreFactorHeader"))
         Assert.True(tm.CheckTableExist("AutoResponds"))
+        Assert.Empty(tm.FillDataTable("Select Title, Customer.ListId, AutoResponds.ListId From CustomerList, Customer, AutoResponds").Rows)
         Assert.True(IsCurrentDatabaseValid())
     End Sub
 
