@@ -38,6 +38,7 @@ Partial Class FrmGSMSms
         Me.BtnDivert = New System.Windows.Forms.Button()
         Me.BtnReceivedMessages = New System.Windows.Forms.Button()
         Me.BtnAutoRespond = New System.Windows.Forms.Button()
+        Me.BtnAutoMessage = New System.Windows.Forms.Button()
         Me.BtnSignal = New System.Windows.Forms.Button()
         Me.BtnUnsub = New System.Windows.Forms.Button()
         Me.BtnModemStatus = New System.Windows.Forms.Button()
@@ -180,6 +181,7 @@ Partial Class FrmGSMSms
         Me.SplitContainer1.Panel1.Controls.Add(Me.BtnDivert)
         Me.SplitContainer1.Panel1.Controls.Add(Me.BtnReceivedMessages)
         Me.SplitContainer1.Panel1.Controls.Add(Me.BtnAutoRespond)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.BtnAutoMessage)
         Me.SplitContainer1.Panel1.Controls.Add(Me.BtnSignal)
         Me.SplitContainer1.Panel1.Controls.Add(Me.BtnUnsub)
         Me.SplitContainer1.Panel1.Controls.Add(Me.BtnModemStatus)
@@ -246,6 +248,16 @@ Partial Class FrmGSMSms
         Me.BtnAutoRespond.TabIndex = 8
         Me.BtnAutoRespond.Text = "پاسخگویی‌خودکار"
         Me.BtnAutoRespond.UseVisualStyleBackColor = True
+        '
+        'BtnAutoMessage
+        '
+        Me.BtnAutoMessage.Location = New System.Drawing.Point(21, 87)
+        Me.BtnAutoMessage.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.BtnAutoMessage.Name = "BtnAutoMessage"
+        Me.BtnAutoMessage.Size = New System.Drawing.Size(218, 36)
+        Me.BtnAutoMessage.TabIndex = 9
+        Me.BtnAutoMessage.Text = "پیام‌های خودکار"
+        Me.BtnAutoMessage.UseVisualStyleBackColor = True
         '
         'BtnSignal
         '
@@ -1150,6 +1162,7 @@ Partial Class FrmGSMSms
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents BtnAutoRespond As System.Windows.Forms.Button
+    Friend WithEvents BtnAutoMessage As System.Windows.Forms.Button
     Friend WithEvents RbSetting As System.Windows.Forms.RadioButton
     Friend WithEvents RbSendSms As System.Windows.Forms.RadioButton
     Friend WithEvents RbRecievedSms As System.Windows.Forms.RadioButton

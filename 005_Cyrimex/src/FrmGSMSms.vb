@@ -231,6 +231,11 @@ Public Class FrmGSMSms
         Dim fframe As New GSMAutoRespondDialog
         fframe.ShowDialog()
     End Sub
+
+    Private Sub BtnAutoMessage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAutoMessage.Click
+        Dim fframe As New GSMAutoMessageDialogue()
+        fframe.ShowDialog()
+    End Sub
     Private Sub HideAllPanels()
         PnlRecievedSms.Visible = False
         PnlSendedSms.Visible = False

@@ -69,6 +69,8 @@ Public Class GsmJobsTests
     Private ReadOnly Closer As New Timer With {.Interval = 200}
     Private ReadOnly Boxes As New List(Of String)
     Private ReadOnly Tm As TMAccess
+    ' A test's own answer to a modal window: True keeps the window from the Closer.
+    Private Answer As Func(Of Form, Boolean) = Function(f) False
 
     Public Sub New(ByVal Sim As SimulatedGsmModem)
         Me.Sim = Sim
@@ -79,7 +81,7 @@ Public Class GsmJobsTests
         Tm = New TMAccess
         AddHandler Closer.Tick, Sub()
                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                        If Not f.Modal Then Continue For
+                                        If Not f.Modal OrElse Answer(f) Then Continue For
                                         Dim box = TryCast(f, MessageBoxDialogue)
                                         If box Is Nothing Then
                                             Boxes.Add(f.Text)
@@ -188,6 +190,22 @@ Public Class GsmJobsTests
         Tick(Parent.GsmTimer)
         Assert.Equal("+989351112233" & vbTab & "عضویت شما ثبت شد" & vbLf & "09125555555" & vbTab & "+989361112233: قیمت؟" & vbLf, Sim.Ctl("sent"))
         home.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AutoMessageAddedInThePanelIsQueuedOnInvoiceSave()
+        Answer = Function(f)
+                     Dim d = TryCast(f, GSMAutoMessageDialogue)
+                     If d IsNot Nothing AndAlso d.txtSmsBody.Text = "" AndAlso Application.OpenForms(Application.OpenForms.Count - 1) Is d Then
+                         d.txtSmsBody.Text = "فاکتور {نام} ثبت شد"
+                         ' Clicked after this Tick: Mono fires no timer inside its own Tick, so the Closer could not answer the saved box.
+                         d.BeginInvoke(Sub() d.Button1.PerformClick())
+                     End If
+                     Return d IsNot Nothing
+                 End Function
+        Raise(OpenPanel().BtnAutoMessage, "OnClick")
+        GSMRunEvent(BO.EventType.Bill, "09121234567", False, "علی", "1000", "0")
+        Assert.Equal({"09121234567 فاکتور علی ثبت شد 0"}, Rows())
     End Sub
 
     Private Sub SendFromPanel(ByVal Numbers As String, ByVal Body As String)
