@@ -102,6 +102,7 @@ Partial Public Class FrmSms
         If AllRecipientName IsNot Nothing Then NumberCount = AllRecipientName.Length
 
         LblAllCustomer.Text = "تعداد " & NumberCount.ToString & " شماره‌ی فعال"
+        If RBAllCustomer.Checked Then SendNumbers = AllRecipientName
         ' Set before ConfigureSmsBodySend so that its RefreshControl call uses this count.
         txtSmsBodySend.SendCount = NumberCount
 

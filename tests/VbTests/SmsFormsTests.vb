@@ -48,6 +48,9 @@ Public Class SmsFormsTests
         Dim parent As MDIParent1 = Cyrimex.My.MyProject.Forms.MDIParent1
         parent.Show()
         FreshDatabase()
+        For Each number As String In {"09121110001", "09121110002", "09121110003"}
+            Call New TMAccess().ExecuteNoneQuery("Insert Into Customer (CellPhone) values ('" & number & "')")
+        Next
         Dim user As String = NewAccount(10)
         Module1.SmsService.InsertTemplate(user, "حراج ویژه این هفته")
         File.WriteAllText("SmsSetting.bin", user & Environment.NewLine)
@@ -57,9 +60,15 @@ Public Class SmsFormsTests
         Dim panel As FrmSms = parent.MdiChildren.OfType(Of FrmSms).Last
         Assert.Equal({user, "10", "دارد"}, {panel.LblUserName.Text, panel.LblRemainSMS.Text, panel.LblPrivateNumber.Text})
 
+        ' Unsubscribed after the panel opened: «همه‌ی مشتریان» sends to the other two only.
+        Dim unsubscribed As Integer = BLL.UnsubscribeManager.Insert(New BO.Unsubscribe With {.CellPhone = "09121110003"}, 1).ID
         panel.RbSendSms.Checked = True
         Pump(1000)
         Assert.Equal("حراج ویژه این هفته", panel.txtSmsBodySend.Text)
+        Click(panel.BtnSend)
+        Pump(1000)
+        BLL.UnsubscribeManager.Delete(unsubscribed, 1)
+        Assert.Equal({"تعداد 2 شماره‌ی فعال", "8"}, {panel.LblAllCustomer.Text, panel.LblRemainSMS.Text})
         panel.RBInputNumber.Checked = True
         panel.TxtInNumbers.Text = "09121112233"
         panel.RBAllCustomer.Checked = True
@@ -68,7 +77,7 @@ Public Class SmsFormsTests
         Click(panel.BtnSend)
         Pump(1000)
 
-        Assert.Equal("9", panel.LblRemainSMS.Text)
+        Assert.Equal("7", panel.LblRemainSMS.Text)
         Dim sent As BO.Message = BLL.MessageManager.GetSentList()(0)
         Assert.Equal({"09121112233", "حراج ویژه این هفته"}, {sent.MessageTo, sent.MessageBody})
         panel.Close()
