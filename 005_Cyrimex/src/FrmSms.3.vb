@@ -590,9 +590,9 @@ Partial Public Class FrmSms
         If OFD.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim Dial As New MessageBoxDialogue(BO.MessageBoxDialogueType.MessageBox_YesNo, "تایید جایگزینی", "فایل تنظیمات جایگزین شود؟", "جایگزینی همه‌ی اطلاعات قبلی حذف خواهد شد. آیا مطمئن هستید؟")
             If Dial.ShowDialog = Windows.Forms.DialogResult.Yes Then
-                ' Copies over smssetting.mdb in the application folder, replacing any existing
-                ' file.
-                System.IO.File.Copy(OFD.FileName, My.Application.Info.DirectoryPath & "\smssetting.mdb", True)
+                ' Copies over smsSetting.mdb in the application folder (the file TMAccessSms reads),
+                ' replacing it.
+                System.IO.File.Copy(OFD.FileName, My.Application.Info.DirectoryPath & "\smsSetting.mdb", True)
                 Dim Dial2 As New MessageBoxDialogue("جایگزینی", "عملیات بازخوانی با موفقیت انجام پذیرفت", "بازخوانی تنظیمات پیامک با موفقیت انجام گرفت")
                 Dial2.ShowDialog()
                 PnlBackUp.Visible = False

@@ -41,7 +41,7 @@ Public Class InvoiceJobTests
     ''' other window answered. It looks from a pool thread (xunit may run a test on another thread
     ''' than its constructor) and answers on the window's own thread.
     ''' </summary>
-    Private Class Answerer
+    Friend Class Answerer
         Implements IDisposable
         Public Answer As DialogResult = DialogResult.Yes
         Public ReadOnly Files As New Queue(Of String)

@@ -84,6 +84,26 @@ Public Class SmsFormsTests
     End Sub
 
     <Fact>
+    Public Sub RestoredSettingsFileIsTheOneTheProgramReads()
+        Closer.Stop()
+        FreshDatabase()
+        NewAccount(10)
+        Dim backup As String = Path.Combine(Path.GetTempPath(), "smsbackup" & Guid.NewGuid().ToString("N") & ".mdb")
+        File.Copy(Path.Combine(Cyrimex.My.MyProject.Application.Info.DirectoryPath, "smsSetting.mdb"), backup)
+        Dim added As Integer = BLL.UnsubscribeManager.Insert(New BO.Unsubscribe With {.CellPhone = "09121110015"}, 1).ID
+        Dim panel As New FrmSms
+        panel.OFD.InitialDirectory = Path.GetTempPath()
+        Using answers As New InvoiceJobTests.Answerer
+            answers.Files.Enqueue(backup)
+            ' «بازخوانی» in the backup panel, answered Yes.
+            Click(panel.BtnSettingLoad)
+        End Using
+        panel.Dispose()
+        File.Delete(backup)
+        Assert.Equal(0, New TMAccessSms().FillDataTable("Select * From Unsubscribe Where UnsubscribeID=" & added).Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub MessageDetailShowsASentMessageAsSent()
         Dim user As String = NewAccount(10)
         Dim number As BO.Number = objaccountInfo.Numbers(0)
