@@ -373,8 +373,7 @@ Module Module1
     ''' <summary>
     ''' Does nothing when sending is off or the number is in Unsubscribe. Otherwise it opens one
     ''' modal ProgressForm for each auto message of this event type. A message marked
-    ''' OnlyNewCustomers ends the whole sub for an existing customer, so later matching messages are
-    ''' not shown either.
+    ''' OnlyNewCustomers is skipped for an existing customer.
     ''' </summary>
     Public Sub RunEvent(ByVal EventType As EventType, ByVal Number As String, ByVal IsNew As Boolean, ByVal OwnerName As String, ByVal FactorSum As String, ByVal FactorMod As String)
         Try
@@ -396,7 +395,7 @@ Module Module1
                     If Msg.EventType = EventType Then
                         If Msg.OnlyNewCustomers Then
                             If Not IsNew Then
-                                Exit Sub
+                                Continue For
                             End If
                         End If
                         Dim mypf As New ProgressForm(OwnerName, FactorSum, FactorMod, numList, Msg)

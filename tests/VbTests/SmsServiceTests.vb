@@ -44,7 +44,9 @@ Public Class SmsServiceTests
         Dim body As String = "سلام {نام}، مانده فاکتور شما {مانده}"
         Dim msg As New BO.AutoMessage With {.EventType = BO.EventType.Bill, .DelayInMinutes = 0, .OnlyNewCustomers = False,
             .Template = New BO.Template With {.TemplateServerID = Module1.SmsService.InsertTemplate(user, body), .MessageBody = body}}
-        AutoMessages = New BO.AutoMessageList From {msg}
+        ' Only for new customers: skipped for this existing one, and the next is still sent.
+        Dim welcome As New BO.AutoMessage With {.EventType = BO.EventType.Bill, .OnlyNewCustomers = True}
+        AutoMessages = New BO.AutoMessageList From {welcome, msg}
         blnSendMessages = True
 
         RunEvent(BO.EventType.Bill, "09127654321", False, "علی", "1000 ریال", "200 ریال")
