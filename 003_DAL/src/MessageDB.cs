@@ -36,15 +36,14 @@ namespace DAL
         }
 
         /// <summary>
-        /// Lists at most 200 received messages. Desc applies only to SendTime, so rows are ordered
-        /// by SendDate ascending first and then by SendTime descending within each date.
+        /// Lists the 200 newest received messages, newest first (by SendDate, then SendTime).
         /// </summary>
         public static MessageList GetRecievedList()
         {
             MessageList list = null;
             // SendDate and SendTime are stored as text, so the ordering is textual and follows the
             // date only if the stored format sorts that way.
-            DataTable ds = SqlHelper.ExecuteReader("Select top 200 * From " + className + " where MessageType = 1 Order By SendDate, SendTime Desc");
+            DataTable ds = SqlHelper.ExecuteReader("Select top 200 * From " + className + " where MessageType = 1 Order By SendDate Desc, SendTime Desc");
             if ((ds != null) && (ds.Rows.Count > 0))
             {
                 list = new MessageList();

@@ -74,6 +74,14 @@ namespace CSharpTests
         }
 
         [Fact]
+        public void NewestReceivedMessageIsListedFirst()
+        {
+            foreach (string day in new[] { "1403/01/02", "1403/01/03" })
+                MessageManager.Insert(new Message { MessageBody = day, MessageFrom = "0912", MessageTo = "", MessageType = MessageType.RecievedMessage, SendDate = day, SendTime = "10:00:00", SentDate = "", SentTime = "" }, 1);
+            Assert.Equal("1403/01/03", MessageManager.GetRecievedList()[0].SendDate);
+        }
+
+        [Fact]
         public void AutoMessagesCloserThanTheIntervalAreInvalid()
         {
             Assert.True(AutoMessageManager.Insert(new AutoMessage { DelayInMinutes = 0, EventType = EventType.InvoiceRegister, Template = new Template { TemplateServerID = 7 } }, 1).ID > 0);
