@@ -98,14 +98,16 @@ Public Class GSMUnsubscribeDialog
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
         Dim Msg As New MessageBoxDialogue("خطا", "این شماره قبلاً لغو عضویت شده است", "این شماره‌ قبلاً لغو عضویت شده است و پیامی برای آن ارسال نخواهد شد.")
         Dim Number As String = ""
+        ' A customer's name stands for their number; other text is taken as the number.
+        If Not GetCustomerNumber(TxtCustomerCellPhone.Text, Number) Then Number = TxtCustomerCellPhone.Text
         ' A number counts as a duplicate only on an exact text match.
-        dt = tm.FillDataTable("Select * From Unsubscribe Where CellPhone='" & Replace(TxtCustomerCellPhone.Text, "'", "''") & "'")
+        dt = tm.FillDataTable("Select * From Unsubscribe Where CellPhone='" & Replace(Number, "'", "''") & "'")
         If dt.Rows.Count > 0 Then
             Msg.ShowDialog()
             Exit Sub
         Else
             Dim sql As String = "Insert Into Unsubscribe (CellPhone) values (@CellPhone)"
-            tm.ExecuteScalar(sql, New OleDb.OleDbParameter("@CellPhone", TxtCustomerCellPhone.Text))
+            tm.ExecuteScalar(sql, New OleDb.OleDbParameter("@CellPhone", Number))
             Msg = New MessageBoxDialogue("اعلام", "لغو عضویت باموفقیت ثبت شد", "لغو عضویت باموفقیت ثبت شد و از این پس پیام‌های ارسالی برای مشتری ارسال خواهند شد.")
             Msg.ShowDialog()
             FillGrid()

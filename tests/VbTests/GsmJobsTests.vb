@@ -215,10 +215,14 @@ Public Class GsmJobsTests
         unsubscribe.Show()
         unsubscribe.TxtCustomerCellPhone.Text = "09121234567"
         unsubscribe.BtnSave.PerformClick()
+        ' By a customer's name: their number is stored.
+        Tm.ExecuteCommand("Insert Into Customer (CuName, CellPhone) values ('علی', '09361234567')")
+        unsubscribe.TxtCustomerCellPhone.Text = "علی"
+        unsubscribe.BtnSave.PerformClick()
         unsubscribe.Close()
 
         SendFromPanel("09121234567", "حراج ویژه")
-        SendFromPanel("09121234567;09351234567", "حراج ویژه")
+        SendFromPanel("09121234567;09351234567;09361234567", "حراج ویژه")
         Assert.Equal("", Sim.Ctl("sent"))
         Assert.Equal({"09351234567 حراج ویژه 0"}, Rows())
     End Sub
