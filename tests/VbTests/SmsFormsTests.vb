@@ -13,10 +13,6 @@ Public Class SmsFormsTests
 
     Public Sub New()
         Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
-        ' Mono's HttpWebRequest posts its continuations to the thread's WinForms context, so a web-service
-        ' call made on that thread waited for itself until the call's timeout (often on one or two cores).
-        WindowsFormsSynchronizationContext.AutoInstall = False
-        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
         AddHandler Closer.Tick, Sub()
                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                                         If f.Modal Then f.Close()
