@@ -13,6 +13,7 @@ preload=$(bash stubs/GsmModem/start.sh)
 cd 005_Cyrimex/src/bin/Debug/net48
 # DAL.AppUtils.WriteLog writes c:\BellelixLog.txt; under MONO_IOMAP the drive is a folder here.
 mkdir -p 'c:'
+mkdir -p "$HOME/Desktop"   # Mono's file dialogs open there and refuse a typed path while it is missing
 if [ -n "${DISPLAY:-}" ]; then
   LD_PRELOAD=$preload mono Cyrimex.exe
 else
