@@ -84,6 +84,27 @@ Public Class SmsFormsTests
     End Sub
 
     <Fact>
+    Public Sub SettingsTabListsAutoMessagesWithTheirTemplateText()
+        Dim parent As MDIParent1 = Cyrimex.My.MyProject.Forms.MDIParent1
+        parent.Show()
+        FreshDatabase()
+        Dim user As String = NewAccount(10)
+        ' Two messages: the settings tab asks the service for each template, one call after another.
+        Dim ids As Integer() = {"تخفیف پاییزه", "حراج زمستانه"}.Select(Function(body) BLL.AutoMessageManager.Insert(New BO.AutoMessage With {.EventType = BO.EventType.Bill,
+            .Template = New BO.Template With {.TemplateServerID = Module1.SmsService.InsertTemplate(user, body)}}, 1).ID).ToArray
+        File.WriteAllText("SmsSetting.bin", user & Environment.NewLine)
+
+        Click(New FrmFirst().Button2)
+        Pump(1000)
+        Dim panel As FrmSms = parent.MdiChildren.OfType(Of FrmSms).Last
+        panel.RbSetting.Checked = True
+        Pump(1000)
+        Array.ForEach(ids, Sub(id) BLL.AutoMessageManager.Delete(id, 1))
+        Assert.Equal({"تخفیف پاییزه", "حراج زمستانه"}, ids.Select(Function(id) panel.DGV1.GridRows.Single(Function(row) row(5) = id.ToString)(3)))
+        panel.Close()
+    End Sub
+
+    <Fact>
     Public Sub RestoredSettingsFileIsTheOneTheProgramReads()
         Closer.Stop()
         FreshDatabase()

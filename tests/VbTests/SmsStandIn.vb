@@ -16,10 +16,6 @@ Friend Module SmsStandIn
     ''' </summary>
     Function NewAccount(ByVal Credit As Integer) As String
         Dim port As Integer = Module1.SmsService.Endpoint.Address.Uri.Port
-        ' Mono's HttpWebRequest posts its continuations to the thread's WinForms context, so a web-service
-        ' call made on that thread waited for itself until the call's timeout (often on one or two cores).
-        WindowsFormsSynchronizationContext.AutoInstall = False
-        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
         If Not Started Then
             Try
                 Global.SmsService.Program.Start(port)

@@ -68,6 +68,46 @@ Namespace CyrimexSmsService
         End Sub
         
         ''' <summary>
+        ''' Mono's HttpWebRequest continues on the calling thread's WinForms context, which a synchronous
+        ''' call blocks, so a call made on a form's thread waited for itself until its timeout. Each call
+        ''' on the channel therefore runs without that context; it is put back when the call returns.
+        ''' </summary>
+        Protected Overrides Function CreateChannel() As Cyrimex.CyrimexSmsService.CyrimexServiceSoap
+            Return CType(New WithoutSyncContext(MyBase.CreateChannel()).GetTransparentProxy(), Cyrimex.CyrimexSmsService.CyrimexServiceSoap)
+        End Function
+        
+        Private Class WithoutSyncContext
+            Inherits System.Runtime.Remoting.Proxies.RealProxy
+            Implements System.Runtime.Remoting.IRemotingTypeInfo
+            Private ReadOnly Channel As Cyrimex.CyrimexSmsService.CyrimexServiceSoap
+            
+            Public Sub New(ByVal channel As Cyrimex.CyrimexSmsService.CyrimexServiceSoap)
+                MyBase.New(GetType(Cyrimex.CyrimexSmsService.CyrimexServiceSoap))
+                Me.Channel = channel
+            End Sub
+            
+            Public Property TypeName As String Implements System.Runtime.Remoting.IRemotingTypeInfo.TypeName
+            
+            ' ClientBase also uses the channel as its IClientChannel.
+            Public Function CanCastTo(ByVal fromType As System.Type, ByVal o As Object) As Boolean Implements System.Runtime.Remoting.IRemotingTypeInfo.CanCastTo
+                Return fromType.IsInstanceOfType(Channel)
+            End Function
+            
+            Public Overrides Function Invoke(ByVal msg As System.Runtime.Remoting.Messaging.IMessage) As System.Runtime.Remoting.Messaging.IMessage
+                Dim callMessage As System.Runtime.Remoting.Messaging.IMethodCallMessage = CType(msg, System.Runtime.Remoting.Messaging.IMethodCallMessage)
+                Dim context As System.Threading.SynchronizationContext = System.Threading.SynchronizationContext.Current
+                System.Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
+                Try
+                    Return New System.Runtime.Remoting.Messaging.ReturnMessage(callMessage.MethodBase.Invoke(Channel, callMessage.Args), Nothing, 0, callMessage.LogicalCallContext, callMessage)
+                Catch ex As System.Reflection.TargetInvocationException
+                    Return New System.Runtime.Remoting.Messaging.ReturnMessage(ex.InnerException, callMessage)
+                Finally
+                    System.Threading.SynchronizationContext.SetSynchronizationContext(context)
+                End Try
+            End Function
+        End Class
+        
+        ''' <summary>
         ''' Wrapper form. The class satisfies the interface through this member. The flattened
         ''' overload below reaches it through the interface cast, not by name.
         ''' </summary>

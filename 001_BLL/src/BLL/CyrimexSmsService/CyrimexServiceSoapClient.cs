@@ -25,6 +25,44 @@ namespace BLL.CyrimexSmsService {
                 base(binding, remoteAddress) {
         }
         
+        // Mono's HttpWebRequest continues on the calling thread's WinForms context, which a synchronous
+        // call blocks, so a call made on a form's thread waited for itself until its timeout. Each call
+        // on the channel therefore runs without that context; it is put back when the call returns.
+        protected override CyrimexServiceSoap CreateChannel() {
+            return (CyrimexServiceSoap)new WithoutSyncContext(base.CreateChannel()).GetTransparentProxy();
+        }
+        
+        private class WithoutSyncContext : System.Runtime.Remoting.Proxies.RealProxy, System.Runtime.Remoting.IRemotingTypeInfo {
+            
+            private readonly CyrimexServiceSoap channel;
+            
+            public WithoutSyncContext(CyrimexServiceSoap channel) : base(typeof(CyrimexServiceSoap)) {
+                this.channel = channel;
+            }
+            
+            public string TypeName { get; set; }
+            
+            // ClientBase also uses the channel as its IClientChannel.
+            public bool CanCastTo(System.Type fromType, object o) {
+                return fromType.IsInstanceOfType(channel);
+            }
+            
+            public override System.Runtime.Remoting.Messaging.IMessage Invoke(System.Runtime.Remoting.Messaging.IMessage msg) {
+                var callMessage = (System.Runtime.Remoting.Messaging.IMethodCallMessage)msg;
+                var context = System.Threading.SynchronizationContext.Current;
+                System.Threading.SynchronizationContext.SetSynchronizationContext(null);
+                try {
+                    return new System.Runtime.Remoting.Messaging.ReturnMessage(callMessage.MethodBase.Invoke(channel, callMessage.Args), null, 0, callMessage.LogicalCallContext, callMessage);
+                }
+                catch (System.Reflection.TargetInvocationException ex) {
+                    return new System.Runtime.Remoting.Messaging.ReturnMessage(ex.InnerException, callMessage);
+                }
+                finally {
+                    System.Threading.SynchronizationContext.SetSynchronizationContext(context);
+                }
+            }
+        }
+        
         [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)]
         BLL.CyrimexSmsService.UpdateUserInfoResponse BLL.CyrimexSmsService.CyrimexServiceSoap.UpdateUserInfo(BLL.CyrimexSmsService.UpdateUserInfoRequest request) {
             return base.Channel.UpdateUserInfo(request);
