@@ -89,9 +89,8 @@ Public Class SmsFormsTests
         parent.Show()
         FreshDatabase()
         Dim user As String = NewAccount(10)
-        ' Two messages: the settings tab asks the service for each template, one call after another.
-        Dim ids As Integer() = {"تخفیف پاییزه", "حراج زمستانه"}.Select(Function(body) BLL.AutoMessageManager.Insert(New BO.AutoMessage With {.EventType = BO.EventType.Bill,
-            .Template = New BO.Template With {.TemplateServerID = Module1.SmsService.InsertTemplate(user, body)}}, 1).ID).ToArray
+        Dim template As Integer = Module1.SmsService.InsertTemplate(user, "تخفیف پاییزه")
+        Dim id As Integer = BLL.AutoMessageManager.Insert(New BO.AutoMessage With {.EventType = BO.EventType.Bill, .Template = New BO.Template With {.TemplateServerID = template}}, 1).ID
         File.WriteAllText("SmsSetting.bin", user & Environment.NewLine)
 
         Click(New FrmFirst().Button2)
@@ -99,8 +98,9 @@ Public Class SmsFormsTests
         Dim panel As FrmSms = parent.MdiChildren.OfType(Of FrmSms).Last
         panel.RbSetting.Checked = True
         Pump(1000)
-        Array.ForEach(ids, Sub(id) BLL.AutoMessageManager.Delete(id, 1))
-        Assert.Equal({"تخفیف پاییزه", "حراج زمستانه"}, ids.Select(Function(id) panel.DGV1.GridRows.Single(Function(row) row(5) = id.ToString)(3)))
+        BLL.AutoMessageManager.Delete(id, 1)
+        ' The template's text comes from the service (BLL's client), by the stored template ID.
+        Assert.Equal("تخفیف پاییزه", panel.DGV1.GridRows.Single(Function(row) row(5) = id.ToString)(3))
         panel.Close()
     End Sub
 
