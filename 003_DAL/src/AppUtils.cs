@@ -459,9 +459,8 @@ namespace DAL
             DateTime gregorianDate;
             PersianCalendar cal = new PersianCalendar();
 
-            // Any length other than exactly 10 is treated as having a time part, so an unpadded
-            // "1402/3/7" goes to the time branch and fails on parts[1].
-            bool containsTime = persianDate.Length == 10 ? false : true;
+            // A space marks a time part, so an unpadded "1402/3/7" is read as a date only.
+            bool containsTime = persianDate.IndexOf(' ') >= 0;
 
             string[] parts = persianDate.Split(' ');
 

@@ -11,6 +11,7 @@ namespace CSharpTests
             var nowruz = new DateTime(2024, 3, 20);
             Assert.Equal("1403/01/01", DAL.AppUtils.ConvertMiladiToShamsi(nowruz));
             Assert.Equal(nowruz, DAL.AppUtils.ConvertShamsiToMiladi("1403/01/01"));
+            Assert.Equal(nowruz, DAL.AppUtils.ConvertShamsiToMiladi("1403/1/1"));
         }
 
         [Fact]
