@@ -37,10 +37,9 @@ namespace DAL
 
 			// OLE DB parameters can't supply a table or column name, and they bind by position,
 			// not by name.
-			textCommand = "DELETE FROM  @className WHERE  @className + 'ID'=@PrimaryID";
-			var list = new OleDbParameter[2];
-			list[0] = new OleDbParameter("@ClassName", className);
-			list[1] = new OleDbParameter("@PrimaryID", id);
+			textCommand = "DELETE FROM " + className + " WHERE " + className + "ID=?";
+			var list = new OleDbParameter[1];
+			list[0] = new OleDbParameter("@PrimaryID", id);
 
 			// Any result of 0 or more counts as success, including 0 rows deleted; only an
 			// OleDbException, mapped to -1, gives false.
@@ -67,7 +66,7 @@ namespace DAL
         /// <returns></returns>
         public static DataTable ExecuteReader_SelectByID(params OleDbParameter[] commandParameters)
         {
-            return SqlHelper.ExecuteReader(CommandType.Text, "sp__selectById", commandParameters);
+            return SqlHelper.ExecuteReader(CommandType.StoredProcedure, "sp__selectById", commandParameters);
         }
 
         /// <summary>
@@ -77,7 +76,7 @@ namespace DAL
         /// <returns></returns>
         public static DataTable ExecuteReader_SelectWhere(params OleDbParameter[] commandParameters)
         {
-            return SqlHelper.ExecuteReader(CommandType.Text, "sp__selectWhere", commandParameters);
+            return SqlHelper.ExecuteReader(CommandType.StoredProcedure, "sp__selectWhere", commandParameters);
         }
 
 		/// <summary>
