@@ -11,9 +11,7 @@ namespace BO
         /// Defaults to Accepted, the first member, unless explicitly set.
         /// </summary>
         private AcceptStatus _acceptStatus;
-        /// <summary>
-        /// Only a server ID is kept; there is no local template ID field.
-        /// </summary>
+        private int _templateID;
         private int _templateServerID;
         private string _templateName;
         /// <summary>
@@ -30,6 +28,11 @@ namespace BO
         {
             get { return _acceptStatus; }
             set { _acceptStatus = value; }
+        }
+        public int TemplateID
+        {
+            get { return _templateID; }
+            set { _templateID = value; }
         }
         public int TemplateServerID
         {

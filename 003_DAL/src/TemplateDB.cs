@@ -113,14 +113,15 @@ namespace DAL
         {
             string query = "Update Template SET AcceptStatus=@AcceptStatus, MessageBody=@MessageBody, TemplateName=@TemplateName, IsGlobal=@IsGlobal, ServerID=@ServerID Where TemplateID = @TemplateID";
 
-            // The five parameters fill the SET placeholders in order. The query's WHERE clause
-            // also has a @TemplateID placeholder.
-            OleDbParameter[] parameter = new OleDbParameter[5];
+            // The first five parameters fill the SET placeholders in order. The query's WHERE clause
+            // also has a @TemplateID placeholder, filled by the sixth.
+            OleDbParameter[] parameter = new OleDbParameter[6];
             parameter[0] = new OleDbParameter("@AcceptStatus", (Byte)Template.AcceptStatus);
             parameter[1] = new OleDbParameter("@MessageBody", Template.MessageBody);
             parameter[2] = new OleDbParameter("@TemplateName", Template.TemplateName);
             parameter[3] = new OleDbParameter("@IsGlobal", Template.IsGlobal);
             parameter[4] = new OleDbParameter("@ServerID", Template.TemplateServerID);
+            parameter[5] = new OleDbParameter("@TemplateID", Template.TemplateID);
 
             int result = SqlHelper.ExecuteScalar(query,
                                  parameter
@@ -135,8 +136,8 @@ namespace DAL
         private static Template FillDataRecord(DataRow dataRow)
         {
             Template Template = new Template();
-            // The byte is cast back to the AcceptStatus enum with no range check. TemplateID is
-            // not read from the row.
+            // The byte is cast back to the AcceptStatus enum with no range check.
+            Template.TemplateID = Convert.ToInt32(dataRow["TemplateID"]);
             Template.AcceptStatus = (AcceptStatus)Convert.ToByte(dataRow["AcceptStatus"]);
             Template.MessageBody = dataRow["MessageBody"].ToString();
             Template.TemplateName = dataRow["TemplateName"].ToString();
