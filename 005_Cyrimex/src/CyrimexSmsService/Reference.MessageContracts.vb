@@ -1,7 +1,7 @@
 ' The rest of the generated message and data contracts of this proxy: the types the client
-' methods in CyrimexServiceSoapClient.vb use that Reference.vb and Reference.2.vb do not hold, with
+' methods in CyrimexServiceSoapClient.vb use that Reference.vb and Reference.SendTemplateWithBody.vb do not hold, with
 ' the fields in the order the client methods fill and read them. Namespace as in Reference.vb;
-' SendSmsTemplateWithBody as its reply in Reference.2.vb.
+' SendSmsTemplateWithBody as its reply in Reference.SendTemplateWithBody.vb.
 Namespace CyrimexSmsService
     
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
