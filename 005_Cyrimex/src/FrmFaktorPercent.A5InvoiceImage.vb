@@ -1,6 +1,6 @@
 Imports System.Windows.Forms.Form
 Imports System.Math
-Imports SmsBodyTextBox.SmsTextBox
+Imports PublicControlsCyrimex
 Imports System.Data.SqlClient
 Imports Microsoft.Office.Interop
 Imports System.IO

@@ -1,4 +1,3 @@
-Imports BindingManager
 Imports GSM
 Imports BLL
 Imports BO

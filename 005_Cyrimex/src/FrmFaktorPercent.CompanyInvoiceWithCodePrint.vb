@@ -1,6 +1,3 @@
-Imports BLL.BillManager
-Imports BLL.CusManager
-Imports BLL.PubManager
 Imports System.Drawing.Text
 Imports System.Drawing.Printing
 Imports System.IO

@@ -4,7 +4,6 @@ Imports BLL
 Imports System.IO.Ports
 Imports System.IO
 Imports System.ServiceModel
-Imports SoftMeterWCF
 Imports System.Management
 
 

@@ -1,4 +1,4 @@
-Imports GSM.SMS_USB_Modem
+Imports GSM
 Imports System.Drawing.Printing
 Imports System.Windows.Forms
 Imports System.Data

@@ -1,4 +1,4 @@
-Imports SmsBodyTextBox
+Imports PublicControlsCyrimex
 Partial Public Class FrmSms
     Inherits System.Windows.Forms.Form
 
