@@ -18,7 +18,6 @@ namespace DAL
 			// This is always DALBase, whatever className was passed in; it is used only in the log
 			// line.
 			var reflectionObjType = System.Reflection.MethodBase.GetCurrentMethod().DeclaringType;
-			string textCommand = reflectionObjType.Name;
 
 			StreamWriter sw = null;
 			try
@@ -37,7 +36,7 @@ namespace DAL
 
 			// OLE DB parameters can't supply a table or column name, and they bind by position,
 			// not by name.
-			textCommand = "DELETE FROM " + className + " WHERE " + className + "ID=?";
+			string textCommand = "DELETE FROM " + className + " WHERE " + className + "ID=?";
 			var list = new OleDbParameter[1];
 			list[0] = new OleDbParameter("@PrimaryID", id);
 
@@ -90,11 +89,9 @@ namespace DAL
 			// An id of 0 means unset, so null is returned without querying.
 			if (id == 0)
 				return null;
-            var reflectionObjType = System.Reflection.MethodBase.GetCurrentMethod().DeclaringType;
-            string textCommand = reflectionObjType.Name;
 
 			// The id is an int, so only className is put into the SQL text unchecked.
-			textCommand = "SELECT * FROM " + className + " Where " + className + "ID=" + id;
+			string textCommand = "SELECT * FROM " + className + " Where " + className + "ID=" + id;
 			return SqlHelper.ExecuteReader(textCommand);
 		}
 	}

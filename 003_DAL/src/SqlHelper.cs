@@ -80,12 +80,12 @@ namespace DAL
 		/// <summary>
 		/// Executes the reader.
 		/// </summary>
-		/// <param name="storedProcedureName">The command text.</param>
+		/// <param name="commandText">The command text.</param>
 		/// <param name="commandParameters">The command parameters.</param>
 		/// <returns></returns>
-		public static DataTable ExecuteReader(string storedProcedureName, params OleDbParameter[] commandParameters)
+		public static DataTable ExecuteReader(string commandText, params OleDbParameter[] commandParameters)
 		{
-			return ExecuteReader(CommandType.Text, storedProcedureName, commandParameters);
+			return ExecuteReader(CommandType.Text, commandText, commandParameters);
 		}
 
         /// <summary>
@@ -124,14 +124,14 @@ namespace DAL
         /// <summary>
         /// Executes the scalar.
         /// </summary>
-        /// <param name="storedProcedureName">The command text.</param>
+        /// <param name="commandText">The command text.</param>
         /// <param name="commandParameters">The command parameters.</param>
         /// <returns></returns>
-        public static int ExecuteScalar(string storedProcedureName, params OleDbParameter[] commandParameters)
+        public static int ExecuteScalar(string commandText, params OleDbParameter[] commandParameters)
         {
             // Returns 1 on success, -1 for an OLE DB error and -2 for any other error; the value
             // the query returns is discarded.
-            return Convert.ToInt32(ExecuteScalar(CommandType.Text, storedProcedureName, commandParameters));
+            return Convert.ToInt32(ExecuteScalar(CommandType.Text, commandText, commandParameters));
 
         }
 
@@ -165,7 +165,7 @@ namespace DAL
                 if (commandParameters != null)
                     cmd.Parameters.AddRange(commandParameters);
 
-                object o = cmd.ExecuteScalar();
+                cmd.ExecuteScalar();
             	// Success is reported as 1 whatever the scalar was, so an UPDATE that affects no
             	// rows still gives 1.
             	retval = 1;

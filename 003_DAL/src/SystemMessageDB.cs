@@ -24,11 +24,10 @@ namespace DAL
         {
             // Returns true whenever the helper reports zero or more rows, so it is also true when
             // no row had the given id.
-            int cmdType = (int)CommandType.Text;
             string sqlquery = "DELETE FROM  " + className  + "  WHERE  " + className + "ID=@PrimaryID";
             OleDbParameter[] parameter = new OleDbParameter[1];
             parameter[0] = new OleDbParameter("@PrimaryID", id);
-            int result = SqlHelper.ExecuteNoneQuery((CommandType)cmdType, sqlquery, parameter);
+            int result = SqlHelper.ExecuteNoneQuery(CommandType.Text, sqlquery, parameter);
             return result >= 0;
         }
 

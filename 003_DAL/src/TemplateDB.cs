@@ -20,11 +20,10 @@ namespace DAL
         /// <param name="id">شماره نمونه</param>
         public static bool Delete(int id)
         {
-            int cmdType = (int)CommandType.Text;
             string sqlquery = "DELETE FROM  " + className  + "  WHERE  " + className + "ID=@PrimaryID";
             OleDbParameter[] parameter = new OleDbParameter[1];
             parameter[0] = new OleDbParameter("@PrimaryID", id);
-            int result = SqlHelper.ExecuteNoneQuery((CommandType)cmdType, sqlquery, parameter);
+            int result = SqlHelper.ExecuteNoneQuery(CommandType.Text, sqlquery, parameter);
             return result >= 0;
         }
 

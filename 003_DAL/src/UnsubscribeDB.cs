@@ -20,13 +20,12 @@ namespace DAL
         /// <param name="id">شماره نمونه</param>
         public static bool Delete(int id)
         {
-            int cmdType = (int)CommandType.Text;
             // For id 7 this builds "DELETE FROM  Unsubscribe  WHERE  UnsubscribeID=@PrimaryID".
             // The result is true even when nothing was deleted.
             string sqlquery = "DELETE FROM  " + className  + "  WHERE  " + className + "ID=@PrimaryID";
             OleDbParameter[] parameter = new OleDbParameter[1];
             parameter[0] = new OleDbParameter("@PrimaryID", id);
-            int result = SqlHelper.ExecuteNoneQuery((CommandType)cmdType, sqlquery, parameter);
+            int result = SqlHelper.ExecuteNoneQuery(CommandType.Text, sqlquery, parameter);
             return result >= 0;
         }
 
