@@ -427,13 +427,11 @@ namespace DAL
             string month;
             string day;
             year = parts[0];
-            // The names day and month are swapped relative to their positions, but the output
-            // order still matches the input order.
-            day = parts[1];
-            month = parts[2];
-            day = day.Length == 1 ? "0" + day : day;
+            month = parts[1];
+            day = parts[2];
             month = month.Length == 1 ? "0" + month : month;
-            return year + '/' + day + '/' + month;
+            day = day.Length == 1 ? "0" + day : day;
+            return year + '/' + month + '/' + day;
            
         }
 

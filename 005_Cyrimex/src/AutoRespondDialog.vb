@@ -21,20 +21,20 @@ Public Class AutoRespondDialog
 
     Private Sub AutoRespondDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ids As New ArrayOfInt
-        Dim names, bodies As New ArrayOfString
-        Dim status = SmsService.GetPrivateNumbers(objSetting.UniqueID, ids, names, bodies)
+        Dim bodies, names As New ArrayOfString
+        Dim status = SmsService.GetPrivateNumbers(objSetting.UniqueID, ids, bodies, names)
         Dim numberCollection As New BO.NumberList
-        ' The ids, names and bodies arrays are filled by the call above and read in parallel by
+        ' The ids, bodies and names arrays are filled by the call above and read in parallel by
         ' the same index.
         For i = 0 To ids.Count - 1
             Dim number As New BO.Number
             number.NumberID = ids(i)
-            number.NumberBody = names(i)
-            number.NumberName = bodies(i)
+            number.NumberBody = bodies(i)
+            number.NumberName = names(i)
             numberCollection.Add(number)
-            ' The item value is the number's server ID and the description is its name. Save reads
+            ' The item value is the number's server ID and the description is the number itself. Save reads
             ' both back from the selected item.
-            Me.CmbNumber.Items.Add(New ComboItem(ids(i), names(i)))
+            Me.CmbNumber.Items.Add(New ComboItem(ids(i), bodies(i)))
         Next
 
         ' Preselecting the first number lets save pass its selection check. With no numbers, save

@@ -1,15 +1,15 @@
 Public Class FrmCustomWebService
 
-    Private Sub FrmStuff_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim ArrSender As New CyrimexSmsService.ArrayOfInt
-        Dim ArrMobile As New CyrimexSmsService.ArrayOfString
+    Private Sub FrmCustomWebService_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim ArrProviderID As New CyrimexSmsService.ArrayOfInt
+        Dim ArrProviderTitle As New CyrimexSmsService.ArrayOfString
 
         ' Fills the provider lists from the service. The loop below reads both arrays by the same
-        ' index, so ArrMobile must hold at least as many entries as ArrSender.
-        SmsService.GetWebServiceProviderList(ArrSender, ArrMobile)
+        ' index, so ArrProviderTitle must hold at least as many entries as ArrProviderID.
+        SmsService.GetWebServiceProviderList(ArrProviderID, ArrProviderTitle)
 
-        For Index As Integer = 0 To ArrSender.Count - 1
-            CmbCWSPList.Items.Add(New ComboItem(ArrSender(Index), ArrMobile(Index)))
+        For Index As Integer = 0 To ArrProviderID.Count - 1
+            CmbCWSPList.Items.Add(New ComboItem(ArrProviderID(Index), ArrProviderTitle(Index)))
         Next Index
 
         ' Selecting the first entry makes sure a provider is chosen whenever the list has items,

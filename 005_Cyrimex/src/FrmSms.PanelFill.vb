@@ -65,9 +65,9 @@ Partial Public Class FrmSms
         Dim Y As Integer = 0
         Dim Result As Boolean
         Dim PlanID As New ArrayOfInt, PlanName As New ArrayOfString
-        Dim InboundNumberID As New ArrayOfInt, remain As New ArrayOfInt
-        Dim TypeText As New ArrayOfString, DefaultSignature As New ArrayOfString
-        Result = SmsService.GetPlanListByUser(objSetting.UniqueID, PlanID, PlanName, InboundNumberID, remain, TypeText, DefaultSignature)
+        Dim PlanPPS As New ArrayOfInt, remain As New ArrayOfInt
+        Dim SaleUrl6 As New ArrayOfString, SaleUrl12 As New ArrayOfString
+        Result = SmsService.GetPlanListByUser(objSetting.UniqueID, PlanID, PlanName, PlanPPS, remain, SaleUrl6, SaleUrl12)
         ' When the call fails, the panel is not cleared and the old plan controls stay on screen.
         If Result = True Then
             SplitContainer2.Panel2.Controls.Clear()
@@ -75,7 +75,7 @@ Partial Public Class FrmSms
 
                 ' Skips the current plan and any plan whose remaining count is zero or less.
                 If PlanID(i) <> objaccountInfo.PlanID And remain(i) > 0 Then
-                    Dim ctrl As New PublicControlsCyrimex.PlanShow(PlanName(i), InboundNumberID(i), remain(i), TypeText(i) & "&uid=" & objSetting.UniqueID, DefaultSignature(i) & "&uid=" & objSetting.UniqueID)
+                    Dim ctrl As New PublicControlsCyrimex.PlanShow(PlanName(i), PlanPPS(i), remain(i), SaleUrl6(i) & "&uid=" & objSetting.UniqueID, SaleUrl12(i) & "&uid=" & objSetting.UniqueID)
                     ctrl.Text = 1
                     ctrl.Left = XFirst
                     ctrl.Top = Y

@@ -634,25 +634,25 @@ Public Class MDIParent1
 
     Private Sub ReceivedSmsList()
         Dim tm As New TMAccess
-        Dim NumList As New List(Of String)
         Dim IdList As New List(Of String)
+        Dim NumList As New List(Of String)
         Dim DateList As New List(Of DateTime)
         Dim MessageList As New List(Of String)
         Dim IndexList As New List(Of String)
 
         Try
 
-            modem.GetReceivedMessages(NumList, IdList, DateList, MessageList, IndexList)
+            modem.GetReceivedMessages(IdList, NumList, DateList, MessageList, IndexList)
             Dim mes As String
             Dim No As Integer
             Dim dt As DataTable
-            For i As Integer = 0 To IdList.Count - 1
+            For i As Integer = 0 To NumList.Count - 1
                 mes = "Insert Into Messages (ToNum, Body, SendDate, SendTime, SentDate, SentTime, Status) values (@ToNum, @Body, @SendDate, @SendTime, @SentDate, @SentTime, @Status)"
                 Dim bm As New TMAccess
                 ' Incoming messages are stored with Status 3, and ToNum holds the sender's number.
                 ' Replies and forwards below are queued with Status 0, the same status the send
                 ' loop resets to for resending.
-                No = bm.ExecuteScalar(mes, New OleDb.OleDbParameter("@ToNum", IdList.Item(i)), _
+                No = bm.ExecuteScalar(mes, New OleDb.OleDbParameter("@ToNum", NumList.Item(i)), _
                               New OleDb.OleDbParameter("@Body", MessageList.Item(i)), _
                               New OleDb.OleDbParameter("@SendDate", Module1.GetPersianDate(Module1.GetDateFromDateTime(DateList.Item(i)))), _
                               New OleDb.OleDbParameter("@SendTime", Module1.GetTimeFromDateTime(DateList.Item(i))), _
@@ -671,7 +671,7 @@ Public Class MDIParent1
                     ' time.
                     If Val(dt.Rows(0).Item("ListId")) > 0 Then
                         Dim bm2 As New TMAccess
-                        Dim dt2 As DataTable = bm2.FillDataTable("Select * From Customer Where ListId=" & dt.Rows(0).Item("ListId") & " And CellPhone='" & Replace(IdList.Item(i), "'", "''") & "'")
+                        Dim dt2 As DataTable = bm2.FillDataTable("Select * From Customer Where ListId=" & dt.Rows(0).Item("ListId") & " And CellPhone='" & Replace(NumList.Item(i), "'", "''") & "'")
                         If dt2.Rows.Count = 0 Then
                             mes = "Insert Into Customer (CuName, CuTel, CuAddress, CuPcode, CuState, CuCity, CellPhone, SubscribeNo, ListId) values (@CuName, @CuTel, @CuAddress, @CuPcode, @CuState, @CuCity, @CellPhone, @SubscribeNo, @ListId)"
                             Dim bm3 As New TMAccess
@@ -681,7 +681,7 @@ Public Class MDIParent1
                                                   New OleDb.OleDbParameter("@CuPcode", ""), _
                                                   New OleDb.OleDbParameter("@CuState", ""), _
                                                   New OleDb.OleDbParameter("@CuCity", ""), _
-                                                  New OleDb.OleDbParameter("@CellPhone", IdList.Item(i)), _
+                                                  New OleDb.OleDbParameter("@CellPhone", NumList.Item(i)), _
                                                   New OleDb.OleDbParameter("@SubscribeNo", 0), _
                                                   New OleDb.OleDbParameter("@ListId", Val(dt.Rows(0).Item("ListId"))))
 
@@ -690,7 +690,7 @@ Public Class MDIParent1
                     If Not dt.Rows(0).Item("Response").ToString = "" Then
                         mes = "Insert Into Messages (ToNum, Body, SendDate, SendTime, SentDate, SentTime, Status) values (@ToNum, @Body, @SendDate, @SendTime, @SentDate, @SentTime, @Status)"
                         Dim bm4 As New TMAccess
-                        bm4.ExecuteScalar(mes, New OleDb.OleDbParameter("@ToNum", IdList.Item(i)), _
+                        bm4.ExecuteScalar(mes, New OleDb.OleDbParameter("@ToNum", NumList.Item(i)), _
                                       New OleDb.OleDbParameter("@Body", dt.Rows(0).Item("Response")), _
                                       New OleDb.OleDbParameter("@SendDate", Module1.GetCurrentDate()), _
                                       New OleDb.OleDbParameter("@SendTime", Module1.GetCurrentTime()), _
@@ -708,7 +708,7 @@ Public Class MDIParent1
                         ' Prices.DivertMsgNo, with the sender's number prefixed to the body. This
                         ' assumes Prices has at least one row.
                         bm4.ExecuteScalar(mes, New OleDb.OleDbParameter("@ToNum", dt.Rows(0).Item(0)), _
-                                          New OleDb.OleDbParameter("@Body", IdList.Item(i) & ": " & MessageList.Item(i)), _
+                                          New OleDb.OleDbParameter("@Body", NumList.Item(i) & ": " & MessageList.Item(i)), _
                                           New OleDb.OleDbParameter("@SendDate", Module1.GetCurrentDate()), _
                                           New OleDb.OleDbParameter("@SendTime", Module1.GetCurrentTime()), _
                                           New OleDb.OleDbParameter("@SentDate", ""), _
