@@ -174,7 +174,7 @@ Public Class AutoMessageDialogue
         Else
             Dim PriceStatus As Integer
 
-            Dim dlg0 As New MessageBoxDialogue(BO.DialogueTypes.YesNo, "سرویس پیامک: اخطار", "تایید حذف", "حذف پیام آماده را تایید می کنید؟")
+            Dim dlg0 As New MessageBoxDialogue(BO.MessageBoxDialogueType.MessageBox_YesNo, "سرویس پیامک: اخطار", "تایید حذف", "حذف پیام آماده را تایید می کنید؟")
             If dlg0.ShowDialog() = System.Windows.Forms.DialogResult.Yes Then
                 ' A template that any auto message still uses cannot be deleted.
                 If BLL.AutoMessageManager.GetItemByTemplateID(Val(txtoutput.Text)) Is Nothing = False Then

@@ -73,7 +73,7 @@ Partial Public Class AutoRespondDialog
             Exit Sub
         End If
 
-        Dim mdb As New MessageBoxDialogue(1, "سرویس پیامک: اخطار", "تایید حذف", "حذف پاسخ خودکار را تایید می کنید؟")
+        Dim mdb As New MessageBoxDialogue(BO.MessageBoxDialogueType.MessageBox_YesNo, "سرویس پیامک: اخطار", "تایید حذف", "حذف پاسخ خودکار را تایید می کنید؟")
         If mdb.ShowDialog() = Windows.Forms.DialogResult.Yes Then
             ' A result above 0 means deleted. -1 means the user was not found, -2 the rule was not
             ' found, -3 the rule belongs to another user, and 0 a server error.

@@ -835,7 +835,7 @@ Public Class FrmGSMSms
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
         Try
 
-            Dim msg As New MessageBoxDialogue(1, "حذف پیام: هشدار", "برای حذف پیام اطمینان دارید؟", "")
+            Dim msg As New MessageBoxDialogue(BO.MessageBoxDialogueType.MessageBox_YesNo, "حذف پیام: هشدار", "برای حذف پیام اطمینان دارید؟", "")
             Dim rslt As DialogResult = msg.ShowDialog
             If rslt = Windows.Forms.DialogResult.Yes Then
                 ' This expects a selected row. With none, SelectedRows(0) throws and the Catch
@@ -851,7 +851,7 @@ Public Class FrmGSMSms
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
         Try
 
-            Dim msg As New MessageBoxDialogue(1, "حذف پیام: هشدار", "برای حذف پیام اطمینان دارید؟", "")
+            Dim msg As New MessageBoxDialogue(BO.MessageBoxDialogueType.MessageBox_YesNo, "حذف پیام: هشدار", "برای حذف پیام اطمینان دارید؟", "")
             Dim rslt As DialogResult = msg.ShowDialog
             If rslt = Windows.Forms.DialogResult.Yes Then
 
@@ -881,7 +881,7 @@ Public Class FrmGSMSms
     Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAllQueueDelete.Click
         Try
 
-            Dim msg As New MessageBoxDialogue(1, "حذف پیام: هشدار", "برای حذف همه ی پیام های صف اطمینان دارید؟", "")
+            Dim msg As New MessageBoxDialogue(BO.MessageBoxDialogueType.MessageBox_YesNo, "حذف پیام: هشدار", "برای حذف همه ی پیام های صف اطمینان دارید؟", "")
             Dim rslt As DialogResult = msg.ShowDialog
             If rslt = Windows.Forms.DialogResult.Yes Then
                 ' This deletes both Status 0 and 5 rows, the same set the queue grid shows.
@@ -907,7 +907,7 @@ Public Class FrmGSMSms
     Private Sub BtnAllSendDeleted_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAllSendDeleted.Click
         Try
 
-            Dim msg As New MessageBoxDialogue(1, "حذف پیام: هشدار", "برای حذف همه ی پیام های ارسالی اطمینان دارید؟", "")
+            Dim msg As New MessageBoxDialogue(BO.MessageBoxDialogueType.MessageBox_YesNo, "حذف پیام: هشدار", "برای حذف همه ی پیام های ارسالی اطمینان دارید؟", "")
             Dim rslt As DialogResult = msg.ShowDialog
             If rslt = Windows.Forms.DialogResult.Yes Then
                 tm.ExecuteNoneQuery("delete from Messages where Status=1 or Status=4")
@@ -928,7 +928,7 @@ Public Class FrmGSMSms
     Private Sub BtnReceivedDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReceivedDelete.Click
         Try
 
-            Dim msg As New MessageBoxDialogue(1, "حذف پیام: هشدار", "برای حذف همه ی پیام های دریافتی اطمینان دارید؟", "")
+            Dim msg As New MessageBoxDialogue(BO.MessageBoxDialogueType.MessageBox_YesNo, "حذف پیام: هشدار", "برای حذف همه ی پیام های دریافتی اطمینان دارید؟", "")
             Dim rslt As DialogResult = msg.ShowDialog
             If rslt = Windows.Forms.DialogResult.Yes Then
 
@@ -961,7 +961,7 @@ Public Class FrmGSMSms
     Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
         Try
 
-            Dim msg As New MessageBoxDialogue(1, "حذف پیام: هشدار", "برای حذف پیام اطمینان دارید؟", "")
+            Dim msg As New MessageBoxDialogue(BO.MessageBoxDialogueType.MessageBox_YesNo, "حذف پیام: هشدار", "برای حذف پیام اطمینان دارید؟", "")
             Dim rslt As DialogResult = msg.ShowDialog
             If rslt = Windows.Forms.DialogResult.Yes Then
 

@@ -139,7 +139,7 @@ Public Class GSMAutoRespondDialog
             Exit Sub
         End If
 
-        Dim mdb As New MessageBoxDialogue(1, "سرویس پیامک: اخطار", "تایید حذف", "حذف پاسخ خودکار را تایید می کنید؟")
+        Dim mdb As New MessageBoxDialogue(BO.MessageBoxDialogueType.MessageBox_YesNo, "سرویس پیامک: اخطار", "تایید حذف", "حذف پاسخ خودکار را تایید می کنید؟")
         If mdb.ShowDialog() = Windows.Forms.DialogResult.Yes Then
             Dim db As New TMAccess
             Dim Str As String = "Delete From AutoResponds Where Id=@Id "

@@ -81,7 +81,7 @@ Public Class GSMUnsubscribeDialog
 
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
         If DGVSent.SelectedRows.Count > 0 Then
-            Dim MSG As New MessageBoxDialogue(1, "حذف", "آیا برای حذف مطمئن هستید؟", "آیا می‌خواهید لغو عضویت را حذف کنید." & _
+            Dim MSG As New MessageBoxDialogue(BO.MessageBoxDialogueType.MessageBox_YesNo, "حذف", "آیا برای حذف مطمئن هستید؟", "آیا می‌خواهید لغو عضویت را حذف کنید." & _
                                               " در صورت حذف لغو عضویت از این پس پیام‌ها برای این مشتری ارسال خواهد شد.")
             If MSG.ShowDialog = DialogResult.Yes Then
                 Dim sql As String = "Delete From Unsubscribe Where Id=@Id"

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The program's own message box: the title, a bold header line and the message, right to left.
 ''' The plain kind has «تایید» and ShowDialog returns OK. The Yes/No kind
-''' (MessageBoxDialogueType.MessageBox_YesNo, DialogueTypes.YesNo or 1) has «بله» and «خیر» and
+''' (MessageBoxDialogueType.MessageBox_YesNo) has «بله» and «خیر» and
 ''' returns Yes or No; closing the window counts as No.
 ''' </summary>
 Public Class MessageBoxDialogue

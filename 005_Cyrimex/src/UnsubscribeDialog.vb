@@ -64,7 +64,7 @@ Public Class UnsubscribeDialog
 
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
         If DGVSent.SelectedRows.Count > 0 Then
-            Dim q As New MessageBoxDialogue(1, "حذف", "آیا برای حذف مطمئن هستید؟", "آیا می‌خواهید لغو عضویت را حذف کنید. در صورت حذف لغو عضویت از این پس پیام‌ها برای این مشتری ارسال خواهد شد.")
+            Dim q As New MessageBoxDialogue(BO.MessageBoxDialogueType.MessageBox_YesNo, "حذف", "آیا برای حذف مطمئن هستید؟", "آیا می‌خواهید لغو عضویت را حذف کنید. در صورت حذف لغو عضویت از این پس پیام‌ها برای این مشتری ارسال خواهد شد.")
             If q.ShowDialog() = Windows.Forms.DialogResult.Yes Then
                 Dim rslt As BLL.MethodResult = BLL.UnsubscribeManager.Delete(CInt(DGVSent.SelectedRows(0).Cells(2).Value), 1)
                 If rslt.ID > 0 Then
