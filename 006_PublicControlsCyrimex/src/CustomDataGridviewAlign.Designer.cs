@@ -1,5 +1,4 @@
 using System;
-using System.Threading;
 using System.Windows.Forms;
 using System.ComponentModel;
 using System.Collections.Generic;
@@ -9,7 +8,6 @@ namespace PublicControlsCyrimex
 {
     public class CustomDataGridview : UserControl
     {
-        private EventHandler DGVDoubleClickEvent;
         internal DataGridView DGV;
 
         public CustomDataGridview()
@@ -17,43 +15,17 @@ namespace PublicControlsCyrimex
             InitializeComponent();
         }
 
-        public event EventHandler DGVDoubleClick
-        {
-            add
-            {
-                EventHandler eventHandler = this.DGVDoubleClickEvent;
-                EventHandler eventHandler2;
-                do
-                {
-                    eventHandler2 = eventHandler;
-                    EventHandler value2 = (EventHandler)Delegate.Combine(eventHandler2, value);
-                    eventHandler = Interlocked.CompareExchange<EventHandler>(ref this.DGVDoubleClickEvent, value2, eventHandler2);
-                }
-                while (eventHandler != eventHandler2);
-            }
-            remove
-            {
-                EventHandler eventHandler = this.DGVDoubleClickEvent;
-                EventHandler eventHandler2;
-                do
-                {
-                    eventHandler2 = eventHandler;
-                    EventHandler value2 = (EventHandler)Delegate.Remove(eventHandler2, value);
-                    eventHandler = Interlocked.CompareExchange<EventHandler>(ref this.DGVDoubleClickEvent, value2, eventHandler2);
-                }
-                while (eventHandler != eventHandler2);
-            }
-        }
+        public event EventHandler DGVDoubleClick;
         private void HandleDGVDoubleClick(object sender, EventArgs e)
         {
             this.OnDGVDoubleClick(EventArgs.Empty);
         }
         protected virtual void OnDGVDoubleClick(EventArgs e)
         {
-            EventHandler dGVDoubleClickEvent = this.DGVDoubleClickEvent;
-            if (dGVDoubleClickEvent != null)
+            EventHandler handler = this.DGVDoubleClick;
+            if (handler != null)
             {
-                dGVDoubleClickEvent(this, e);
+                handler(this, e);
             }
         }
 
@@ -131,7 +103,6 @@ namespace PublicControlsCyrimex
             {
                 foreach (String[] Rowstr in GridRows)
                 {
-                    DataGridViewRow myRow = new DataGridViewRow();
                     switch (Rowstr.Length)
                     {
                         case 2: DGV.Rows.Add(Rowstr[0], Rowstr[1]); break;
