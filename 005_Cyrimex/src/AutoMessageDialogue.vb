@@ -93,7 +93,7 @@ Public Class AutoMessageDialogue
             ServerID = SmsService.InsertTemplate(objSetting.UniqueID, txtSmsBody.Text)
             If ServerID > 0 Then
                 tem.TemplateServerID = ServerID
-                tem.AcceptStatus = BO.AcceptStatus.TemplateNoYetNotAgree
+                tem.AcceptStatus = BO.AcceptStatus.NotChecked
             Else
                 Dim dlg0 As New MessageBoxDialogue("سرویس پیامک: اخطار", "پیام آماده ثبت نشد. (کد خطا: 040)", "پیام آماده ثبت نشد.")
                 dlg0.ShowDialog()

@@ -227,7 +227,7 @@ Partial Public Class FrmFaktorPercent
 
         ' The text message is skipped for an empty phone number. It is only reached after the
         ' print call, so a cancelled dialog never sends it.
-        If TxtCellPhone.Text <> "" Then GSMRunEvent(EventType.NewBill, TxtCellPhone.Text, load1, TxtOwner.Text, Me.TxtSumAllVal.Text + " " + Me.Measure, Me.txtModVal.Text + " " + Me.Measure)
+        If TxtCellPhone.Text <> "" Then GSMRunEvent(EventType.InvoicePrint, TxtCellPhone.Text, load1, TxtOwner.Text, Me.TxtSumAllVal.Text + " " + Me.Measure, Me.txtModVal.Text + " " + Me.Measure)
 
 
         GRPPrint.Visible = False

@@ -366,7 +366,7 @@ Partial Public Class FrmFaktorPercent
         End If
         ' The notice carries the buyer name and the two amounts, each followed by the Measure unit
         ' text.
-        If BlnRunEvent Then GSMRunEvent(BO.EventType.Bill, TxtCellPhone.Text, BlnIsNew, TxtOwner.Text, TxtSumAllVal.Text & " " & Measure, txtModVal.Text & " " & Measure)
+        If BlnRunEvent Then GSMRunEvent(BO.EventType.InvoiceRegister, TxtCellPhone.Text, BlnIsNew, TxtOwner.Text, TxtSumAllVal.Text & " " & Measure, txtModVal.Text & " " & Measure)
         If LblNewBill.Text = "F" Then NewF = False
     End Sub
 
