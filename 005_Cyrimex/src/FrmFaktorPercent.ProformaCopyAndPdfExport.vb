@@ -48,7 +48,7 @@ Partial Public Class FrmFaktorPercent
         If DGV.SelectedRows(0).Index < DGV.RowCount - 1 Then MoveNeighbour(DGV.SelectedRows(0).Index + 1)
 
         tm.ExecuteNoneQuery("update Billrows set Priority=@Priority where recNo=@recNo", New OleDbParameter() {New OleDbParameter("@Priority", i), _
-                                                                                                                New OleDbParameter("@FactorecNorType", DGV.SelectedRows(0).Cells(9).Value)})
+                                                                                                                New OleDbParameter("@recNo", DGV.SelectedRows(0).Cells(9).Value)})
 
         DGVRefresh()
     End Sub
@@ -117,13 +117,13 @@ Partial Public Class FrmFaktorPercent
     End Sub
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
-        PrintTest()
+        ExportToPdf()
     End Sub
 
 #End Region
 
 
-    Private Sub PrintTest()
+    Private Sub ExportToPdf()
         pdpdf = New System.Drawing.Printing.PrintDocument
         ' A bill has to be registered first; an empty LblID means it has no number to print.
         If LblID.Text = "" Then MsgBox("لطفاً ابتدا فاکتور را ثبت کنید") : Exit Sub
