@@ -21,9 +21,8 @@ Partial Public Class FrmSms
             Dim Dial As New MessageBoxDialogue("سرویس پیامک: اخطار", "کاربر مورد نظر شما یافت نشد (کد خطا: 031)", "نام کاربری وارد شده در لیست کاربران سرویس پیامک موجود نیست. لطفاً نسبت به کنترل صحت نام کاربری اقدام کنید.")
             Dial.ShowDialog()
         ElseIf intStatus = 1 Then
-            Dim LstMessageTemplate As New BO.TemplateList
             For i = 0 To arrIDList.Count - 1
-                If arrAcceptStatus(i) = 0 Then
+                If arrAcceptStatus(i) = BO.AcceptStatus.Accepted Then
                     CmbTemplatesSend.Items.Add(New ComboItem(arrIDList(i), arrSubjectList(i)))
                 End If
             Next
@@ -83,14 +82,14 @@ Partial Public Class FrmSms
 
             For I = 0 To arrServerIDList.Count - 1
                 Dim obj As New BO.Message
-                obj.AcceptStatus = 0
-                obj.IsSent = 0
+                obj.AcceptStatus = BO.AcceptStatus.Accepted
+                obj.IsSent = False
                 obj.MessageBody = arrMessageBodyList(I)
                 obj.MessageFrom = arrMessageFromList(I)
                 obj.MessagePart = 0
                 obj.MessageServerID = arrServerIDList(I)
                 obj.MessageTo = arrMessageToList(I)
-                obj.MessageType = 1
+                obj.MessageType = BO.MessageType.RecievedMessage
                 obj.SendDate = BLL.AppUtils.ConvertMiladiToShamsiDate(arrSendDateList(I))
                 obj.SendDayOfWeek = arrSendDayOfWeekList(I)
                 obj.SendTime = arrSendTimeList(I)
