@@ -43,13 +43,13 @@ namespace BLL
 
             switch (result.ID)
             {
-                case -1:
+                case (int)EnumUser.AlreadyRegistered:
                     result.Message = Consts.ERR_AlreadyRegistered;;
                     break;
-                case -2:
+                case (int)EnumUser.InValidEntry:
                     result.Message = Consts.ERR_NotValidEntry;;
                     break;
-                case 0:
+                case (int)EnumUser.Error:
                     result.Message = Consts.ERR_RetryEnterData;;
                     break;
                 // Every code not listed, including other negatives, reports success.
@@ -70,13 +70,13 @@ namespace BLL
             // Codes other than −1, 0 and 1 leave Message empty, so callers should check ID.
             switch (result.ID)
             {
-                case -1:
+                case (int)EnumUser.AlreadyRegistered:
                     result.Message = Consts.ERR_AlreadyRegistered;;
                     break;
-                case 0:
+                case (int)EnumUser.Error:
                     result.Message = Consts.ERR_RetryEnterData;;
                     break;
-                case 1:
+                case (int)EnumUser.SuccessfullyUpdated:
                     result.Message = Consts.MSG_SuccessfullyUpdated;
                     break;
             }

@@ -41,13 +41,13 @@ namespace BLL
             // successful insert and kept in rst.ID.
             switch (rst.ID)
             {
-                case -1:
+                case (int)EnumUser.AlreadyRegistered:
                     rst.Message = Consts.ERR_AlreadyRegistered;
                     break;
-                case -2:
+                case (int)EnumUser.InValidEntry:
                     rst.Message = Consts.ERR_NotValidEntry;
                     break;
-                case 0:
+                case (int)EnumUser.Error:
                     rst.Message = Consts.ERR_RetryEnterData;
                     break;
                 default:
@@ -65,13 +65,13 @@ namespace BLL
             // unset.
             switch (rst.ID)
             {
-                case -1:
+                case (int)EnumUser.AlreadyRegistered:
                     rst.Message = Consts.ERR_AlreadyRegistered;
                     break;
-                case 0:
+                case (int)EnumUser.Error:
                     rst.Message = Consts.ERR_RetryEnterData;
                     break;
-                case 1:
+                case (int)EnumUser.SuccessfullyUpdated:
                     rst.Message = Consts.MSG_SuccessfullyUpdated;
                     break;
             }

@@ -40,13 +40,13 @@ namespace BLL
             // Any value other than -1, -2 or 0 counts as success and is returned in rst.ID.
             switch (rst.ID)
             {
-                case -1:
+                case (int)EnumUser.AlreadyRegistered:
                     rst.Message = Consts.ERR_AlreadyRegistered;
                     break;
-                case -2:
+                case (int)EnumUser.InValidEntry:
                     rst.Message = Consts.ERR_NotValidEntry;
                     break;
-                case 0:
+                case (int)EnumUser.Error:
                     rst.Message = Consts.ERR_RetryEnterData;
                     break;
                 default:
@@ -64,13 +64,13 @@ namespace BLL
             // unset, so callers should check ID.
             switch (rst.ID)
             {
-                case -1:
+                case (int)EnumUser.AlreadyRegistered:
                     rst.Message = Consts.ERR_AlreadyRegistered;
                     break;
-                case 0:
+                case (int)EnumUser.Error:
                     rst.Message = Consts.ERR_RetryEnterData;
                     break;
-                case 1:
+                case (int)EnumUser.SuccessfullyUpdated:
                     rst.Message = Consts.MSG_SuccessfullyUpdated;
                     break;
             }

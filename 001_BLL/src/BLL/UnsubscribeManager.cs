@@ -48,13 +48,13 @@ namespace BLL
             // other than -1, -2 and 0 is taken as a successful insert.
             switch (rst.ID)
             {
-                case -1:
+                case (int)EnumUser.AlreadyRegistered:
                     rst.Message = Consts.ERR_AlreadyRegistered;
                     break;
-                case -2:
+                case (int)EnumUser.InValidEntry:
                     rst.Message = Consts.ERR_NotValidEntry;
                     break;
-                case 0:
+                case (int)EnumUser.Error:
                     rst.Message = Consts.ERR_RetryEnterData;
                     break;
                 default:
@@ -71,13 +71,13 @@ namespace BLL
             // Only -1, 0 and 1 get a message. Other codes, -2 included, return with Message unset.
             switch (rst.ID)
             {
-                case -1:
+                case (int)EnumUser.AlreadyRegistered:
                     rst.Message = Consts.ERR_AlreadyRegistered;
                     break;
-                case 0:
+                case (int)EnumUser.Error:
                     rst.Message = Consts.ERR_RetryEnterData;
                     break;
-                case 1:
+                case (int)EnumUser.SuccessfullyUpdated:
                     rst.Message = Consts.MSG_SuccessfullyUpdated;
                     break;
             }
