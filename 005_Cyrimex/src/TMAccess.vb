@@ -129,7 +129,7 @@ Public Class TMAccess
             com.Parameters.AddRange(commandParameters)
         End If
 
-        Temp = com.ExecuteScalar()
+        com.ExecuteScalar()
         com.CommandText = "Select @@Identity;"
         ' This must run before the connection closes, because Jet's @@Identity reports the last
         ' autonumber issued on that connection.
