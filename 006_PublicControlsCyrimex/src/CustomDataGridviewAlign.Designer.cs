@@ -124,7 +124,7 @@ namespace PublicControlsCyrimex
                         case 18: DGV.Rows.Add(Rowstr[0], Rowstr[1], Rowstr[2], Rowstr[3], Rowstr[4], Rowstr[5], Rowstr[6], Rowstr[7], Rowstr[8], Rowstr[9], Rowstr[10], Rowstr[11], Rowstr[12], Rowstr[13], Rowstr[14], Rowstr[15], Rowstr[16], Rowstr[17]); break;
                         case 19: DGV.Rows.Add(Rowstr[0], Rowstr[1], Rowstr[2], Rowstr[3], Rowstr[4], Rowstr[5], Rowstr[6], Rowstr[7], Rowstr[8], Rowstr[9], Rowstr[10], Rowstr[11], Rowstr[12], Rowstr[13], Rowstr[14], Rowstr[15], Rowstr[16], Rowstr[17], Rowstr[18]); break;
                         case 20: DGV.Rows.Add(Rowstr[0], Rowstr[1], Rowstr[2], Rowstr[3], Rowstr[4], Rowstr[5], Rowstr[6], Rowstr[7], Rowstr[8], Rowstr[9], Rowstr[10], Rowstr[11], Rowstr[12], Rowstr[13], Rowstr[14], Rowstr[15], Rowstr[16], Rowstr[17], Rowstr[18], Rowstr[19]); break;
-                        default: DGV.Rows.Add((object[])Rowstr); break;
+                        default: DGV.Rows.Add(Rowstr); break;
                     }
                     DGV.Rows[i].DefaultCellStyle.Font = GridFont;
                     i++;
