@@ -108,6 +108,9 @@ Public Class AutoMessageDialogue
         ' This check runs after all fields are copied, because it validates the filled object
         ' against MessagesInterval minutes.
         If Not BLL.AutoMessageManager.autoMessageIntervalValid(AutoMessage, MessagesInterval) Then
+            If ServerID > 0 Then
+                SmsService.DeleteTemplate(objSetting.UniqueID, ServerID)
+            End If
             Dim dlg0 As New MessageBoxDialogue("سرویس پیامک: خطا", "خطا در اطلاعات ورودی", "فاصله زمانی بین ارسال دو پیام برای یک رویداد خاص حتماً باید بیش از " + MessagesInterval.ToString + " دقیقه باشد.")
             dlg0.ShowDialog()
             Exit Sub
@@ -161,7 +164,10 @@ Public Class AutoMessageDialogue
     End Sub
 
     Private Sub BtnEditTemplate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEditTemplate.Click
-        ' Expects txtoutput to hold a numeric template ID.
+        ' Expects txtoutput to hold a numeric template ID. With no template selected, nothing happens.
+        If txtoutput.Text = "" Then
+            Exit Sub
+        End If
         Dim t As New TemplateDialog(CInt(txtoutput.Text))
         If t.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             FillTemplateDataGrid() 'رفرش کردن جدول پیام های آماده 
