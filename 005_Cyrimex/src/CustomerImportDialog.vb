@@ -57,7 +57,7 @@ Public Class CustomerImportDialog
         CmbAddress.SelectedIndex = 0
 
         If x > 0 Then
-            CmbName.SelectedIndex = 1
+            CmbSubscribeNo.SelectedIndex = 1
         End If
         If x > 1 Then
             CmbName.SelectedIndex = 2
@@ -142,6 +142,13 @@ Public Class CustomerImportDialog
                     DGVSent.Rows.Add(n, r(0), r(1), r(2), r(3), r(4), r(5), r(6), r(7), r(8))
                 Case 9
                     DGVSent.Rows.Add(n, r(0), r(1), r(2), r(3), r(4), r(5), r(6), r(7), r(8), r(9))
+                Case Else
+                    Dim vals(dtImport.Columns.Count) As Object
+                    vals(0) = n
+                    For k As Integer = 0 To dtImport.Columns.Count - 1
+                        vals(k + 1) = r(k)
+                    Next
+                    DGVSent.Rows.Add(vals)
             End Select
 
             ' The grid was cleared and n starts at 1, so Rows(n - 1) is the row just added.
@@ -161,7 +168,7 @@ Public Class CustomerImportDialog
     ''' This is shared by the mapping combos. Index 0 (none) and -1 do nothing. Row selections are
     ''' cleared so that only the chosen column shows as selected.
     ''' </summary>
-    Private Sub CmbName_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbName.SelectedIndexChanged, CmbTel.SelectedIndexChanged, CmbCellPhone.SelectedIndexChanged, CmbANo.SelectedIndexChanged, CmbRegNo.SelectedIndexChanged, CmbState.SelectedIndexChanged, CmbPCode.SelectedIndexChanged, CmbCity.SelectedIndexChanged, CmbAddress.SelectedIndexChanged
+    Private Sub CmbName_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbName.SelectedIndexChanged, CmbTel.SelectedIndexChanged, CmbCellPhone.SelectedIndexChanged, CmbANo.SelectedIndexChanged, CmbRegNo.SelectedIndexChanged, CmbState.SelectedIndexChanged, CmbPCode.SelectedIndexChanged, CmbCity.SelectedIndexChanged, CmbAddress.SelectedIndexChanged, CmbSubscribeNo.SelectedIndexChanged
         Select Case CType(sender, ComboBox).SelectedIndex
             Case Is <= 0
             Case Else

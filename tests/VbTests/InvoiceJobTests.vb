@@ -383,6 +383,17 @@ Public Class InvoiceJobTests
         ' The list is read again and shows the workbook's two customers.
         Assert.Equal(2, report.DGV.Rows.Count)
         report.Close()
+        ' A sheet of eleven columns opens too, its first column taken as the subscription number.
+        Dim wide As New DataTable
+        For i As Integer = 1 To 11
+            wide.Columns.Add("c" & i)
+        Next
+        wide.Rows.Add(Enumerable.Range(1, 11).Select(Function(i) CObj(i.ToString)).ToArray)
+        Using dialog As New CustomerImportDialog(wide)
+            Assert.Equal("11", dialog.DGVSent.Rows(0).Cells(11).Value)
+            Assert.Equal(1, dialog.CmbSubscribeNo.SelectedIndex)
+            Assert.Equal(2, dialog.CmbName.SelectedIndex)
+        End Using
     End Sub
 
     <Fact>
