@@ -64,8 +64,9 @@ Public Class Dialog1
             Cuid = DGV.SelectedRows(0).Cells(1).Value.ToString()
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
+            Return
         End If
-        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
 
