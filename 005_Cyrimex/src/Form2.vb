@@ -9,6 +9,7 @@ Public Class Form2
         Dim oConnection As New OleDbConnection(strConString), oCommand As OleDbCommand, oDataReader As OleDbDataReader, dt As DataSet, daPeople As OleDbDataAdapter
         Dim dr As DataRow, cb As OleDbCommandBuilder
 
+        Try
         oConnection.Open()
 
         ' Only bills numbered 857 and up are recalculated, in number order.
@@ -30,8 +31,10 @@ Public Class Form2
             dt.Dispose() : daPeople.Dispose() : cb.Dispose()
             daPeople.Dispose()
         Loop
-        oCommand.Dispose()
-        oConnection.Close()
-        oDataReader.Close()
+        Finally
+            If oDataReader IsNot Nothing Then oDataReader.Close()
+            If oCommand IsNot Nothing Then oCommand.Dispose()
+            oConnection.Close()
+        End Try
     End Sub
 End Class
