@@ -13,7 +13,7 @@ Public Class FrmCustomWebService
         Next Index
 
         ' Selecting the first entry makes sure a provider is chosen whenever the list has items,
-        ' because BtnSave_Click reads SelectedItem without checking it.
+        ' so BtnSave_Click finds a provider already selected.
         If CmbCWSPList.Items.Count > 0 Then CmbCWSPList.SelectedIndex = 0
     End Sub
 
@@ -33,6 +33,12 @@ Public Class FrmCustomWebService
         End If
         If TxtPassword.Text = "" Then
             Er = New MessageBoxDialogue("خطای تکمیل فرم", "کلمه عبور را وارد کنید.", "کلمه عبور مربوط به وب سرویس پنل‌تان را وارد فرمایید.")
+            Er.ShowDialog()
+            Exit Sub
+        End If
+
+        If CmbCWSPList.SelectedItem Is Nothing Then
+            Er = New MessageBoxDialogue("خطای تکمیل فرم", "شرکت ارائه دهنده را انتخاب کنید.", "شرکت ارائه دهنده‌ی خدمات پیامک را انتخاب فرمایید.")
             Er.ShowDialog()
             Exit Sub
         End If
