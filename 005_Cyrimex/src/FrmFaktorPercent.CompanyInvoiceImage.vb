@@ -85,7 +85,7 @@ Partial Public Class FrmFaktorPercent
                     ' This dry run packs rows by line count exactly as the drawing loop does. Each
                     ' overflow adds one to LstPage, so both loops must keep the same rule or the
                     ' page count and page content will differ.
-                    If n + CountLinesPC() <= nh Then
+                    If n = 0 OrElse n + CountLinesPC() <= nh Then
 
 
                         n += CountLinesPC()
@@ -115,6 +115,23 @@ Partial Public Class FrmFaktorPercent
                 c2 = CInt(TxtFrom.Text)
                 c = CInt(TxtTo.Text)
             End If
+
+            If c2 > 1 Then
+                Dim pg As Integer = 1
+                Dim pn As Integer = 0
+                For Each r In dt.Select("", "recno asc")
+                    txtml.Text = r("det").ToString
+                    If pn = 0 OrElse pn + CountLinesPC() <= nh Then
+                        pn += CountLinesPC()
+                    Else
+                        pn = CountLinesPC()
+                        pg += 1
+                    End If
+                    If pg >= c2 Then Exit For
+                    lastid = r("recno").ToString
+                    lastrow += 1
+                Next
+            End If
         Else
             ' On later calls the page number comes from ppage, which the previous call moved one
             ' past the page it saved.
@@ -136,6 +153,7 @@ Partial Public Class FrmFaktorPercent
         If File.Exists(Add + "\Border.jpg") Then
             D = Image.FromFile(Add + "\Border.jpg")
             g.DrawImage(D, ag)
+            D.Dispose()
         End If
 
         If Tram.Checked Then
@@ -325,9 +343,10 @@ Partial Public Class FrmFaktorPercent
                 txtml.Text = r2("det").ToString
                 m = CountLinesPC()
                 ' C0 counts printed lines used on this page, not rows. The row that would pass nh
-                ' is not drawn and lastid is not advanced, so that row opens the next page.
+                ' is not drawn and lastid is not advanced, so that row opens the next page, unless
+                ' it is the first row on the page.
                 C0 += m
-                If C0 <= nh Then
+                If C0 <= nh OrElse C0 = m Then
                     ' Row banding alternates: every second row gets a silver fill sized to its own
                     ' line count m.
                     If Tram.Checked Then
@@ -376,6 +395,7 @@ Partial Public Class FrmFaktorPercent
                         lastStart += numberOfCharactersThatFit
 
                     End While
+                    g1.Dispose()
 
                     LstLine = t2.Y
                     SF.Alignment = StringAlignment.Far
@@ -480,6 +500,7 @@ Partial Public Class FrmFaktorPercent
             r1.Height = 105
             D = Image.FromFile(My.Application.Info.DirectoryPath & "\CFAdvertise.jpg")
             g.DrawImage(D, r1)
+            D.Dispose()
         End If
 
         ' The row counter steps change how far each group of column lines reaches. The qty, unit
@@ -561,6 +582,7 @@ Partial Public Class FrmFaktorPercent
         If IO.File.Exists(My.Application.Info.DirectoryPath & "/logo.jpg") Then
             D = Image.FromFile(My.Application.Info.DirectoryPath & "/logo.jpg")
             g.DrawImage(D, r7)
+            D.Dispose()
 
         End If
 
@@ -584,6 +606,12 @@ Partial Public Class FrmFaktorPercent
         ppage += 1
         BPage = True
 
+        g.Dispose()
+        bi.Dispose()
+        sb.Dispose()
+        f.Dispose()
+        f3.Dispose()
+        SF.Dispose()
         p.Dispose()
 
     End Sub
