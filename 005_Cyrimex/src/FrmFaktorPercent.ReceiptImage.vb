@@ -145,6 +145,7 @@ Partial Public Class FrmFaktorPercent
                     countm += 1
                     countt = countt + count1
                 End While
+                mg.Dispose()
                 Dim y As Integer = rctDet.Y
 
                 sf.Alignment = StringAlignment.Far
@@ -358,6 +359,7 @@ Partial Public Class FrmFaktorPercent
             img1 = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\logo.jpg")
 
             g.DrawImage(img1, rctDet)
+            img1.Dispose()
         End If
         rctDet.X = rctSh.X
         rctDet.Y = rctSh.Y + rctSh.Height + 10
@@ -381,6 +383,7 @@ Partial Public Class FrmFaktorPercent
 
             img1 = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\FAdvertise.jpg")
             g.DrawImage(img1, rctDet)
+            img1.Dispose()
         End If
         g.DrawLine(p, rctSh.X, rctDet.Y + rowCount * 7, rctSh.X + rctSh.Width, rctDet.Y + rowCount * 7)
 
@@ -396,6 +399,12 @@ Partial Public Class FrmFaktorPercent
         ' "bill.png" becomes "bill0.png". A path shorter than four characters makes the length
         ' arithmetic invalid.
         imgg.Save(Mid(imagepath, 1, imagepath.Length - 4) & FileNo & Mid(imagepath, imagepath.Length - 3, 4), imageformat)
+        g.Dispose()
+        imgg.Dispose()
+        p.Dispose()
+        sf.Dispose()
+        fontb.Dispose()
+        fnt.Dispose()
 
         HasMorePages = False
 
