@@ -75,9 +75,9 @@ Partial Public Class FrmFaktorPercent
                 For Each DRow1 As DataRow In dt.Rows
 
                     txtml.Text = DRow1("det").ToString
-                    ' A row taller than Space on its own still opens a new page and counts as that
-                    ' page's whole content.
-                    If ThisPage + CountLinesPCCode() <= Space Then
+                    ' A row taller than Space on its own opens a new page, unless the page is still
+                    ' empty, and is that page's whole content.
+                    If ThisPage + CountLinesPCCode() <= Space OrElse ThisPage = 0 Then
                         ThisPage = ThisPage + CountLinesPCCode()
                     Else : ThisPage = CountLinesPCCode()
                         LstPage = LstPage + 1
@@ -100,6 +100,20 @@ Partial Public Class FrmFaktorPercent
                 FromPage = CInt(TxtFrom.Text)
                 ToPage = CInt(txtto.Text)
             End If
+            ' Rows on the pages before FromPage are passed over, so printing starts at that page.
+            ThisPage = 0
+            Dim SkipPage As Integer = 1
+            For Each DRow2 As DataRow In dt.Select("", "recno asc")
+                txtml.Text = DRow2("det").ToString
+                If ThisPage > 0 AndAlso ThisPage + CountLinesPCCode() > Space Then
+                    ThisPage = CountLinesPCCode()
+                    SkipPage = SkipPage + 1
+                Else : ThisPage = ThisPage + CountLinesPCCode()
+                End If
+                If SkipPage >= FromPage Then Exit For
+                lastid = DRow2("RecNo").ToString
+                lastrow += 1
+            Next
         Else
             ' On later calls FromPage continues from ppage, which the previous call advanced.
             ' ToPage is read again from the options.
@@ -310,9 +324,10 @@ Partial Public Class FrmFaktorPercent
                 txtml.Text = dt1("det").ToString
                 ExtraLineDetails = CountLinesPCCode()
                 ' Posy adds up the lines used on this page. The first row that would pass Space
-                ' ends the page without changing lastid, so that row starts the next page.
+                ' ends the page without changing lastid, so that row starts the next page; a row
+                ' that is the first on its page is always printed.
                 Posy = Posy + ExtraLineDetails
-                If Posy <= Space Then
+                If Posy <= Space Or Posy = ExtraLineDetails Then
                     If Tram.Checked Then
                         If BoolBrush Then
                             ' Every second row gets a silver band as tall as its wrapped lines,
@@ -352,6 +367,7 @@ Partial Public Class FrmFaktorPercent
                         intStartLine = intStartLine + 1
                         intStart = intStart + noChars
                     Loop
+                    grafix.Dispose()
 
 
 
@@ -471,6 +487,7 @@ Partial Public Class FrmFaktorPercent
             myLine.Height = 105
             MyId = Image.FromFile(My.Application.Info.DirectoryPath + "\CFAdvertise.jpg")
             e.Graphics.DrawImage(MyId, myLine)
+            MyId.Dispose()
         End If
         ' Row number, code, description and quantity borders stop at the totals line, where the
         ' page label spans those columns. The amount borders run one row further down.
@@ -555,6 +572,7 @@ Partial Public Class FrmFaktorPercent
         If System.IO.File.Exists(My.Application.Info.DirectoryPath + "/logo.jpg") Then
             MyId = Image.FromFile(My.Application.Info.DirectoryPath + "/logo.jpg")
             e.Graphics.DrawImage(MyId, myLine)
+            MyId.Dispose()
         End If
 
         ' Once the last page is printed, lastid and lastrow are reset so a later print starts
