@@ -393,8 +393,9 @@ Partial Public Class FrmFaktorPercent
                 Me.Controls("Panel2").Controls("TxtSum" & I + 1).Enabled = False
             Next
             ' dif is Det.Length mod 12. For example, 26 items gives 26 - 2 * 12 = 2, so rows 1 and
-            ' 2 are enabled. When Det.Length is a multiple of 12, dif is 0.
+            ' 2 are enabled. When Det.Length is a multiple of 12, all 12 rows are enabled.
             dif = ((Det.Length) - Int(Det.Length / (12)) * (12))
+            If dif = 0 Then dif = 12
             For I = 1 To dif
 
                 Me.Controls("Panel2").Controls("TxtInd" & I).Enabled = True
@@ -458,9 +459,10 @@ Partial Public Class FrmFaktorPercent
         ' number. For example, "TxtDet7" gives 7 and "TxtDet12" gives 12.
         Dim Index As Integer = CInt(Mid(NameB, 7, 2))
 
-        Dim cmd As OleDbCommand
-        Dim reader As OleDbDataReader
+        Dim cmd As OleDbCommand = Nothing
+        Dim reader As OleDbDataReader = Nothing
         Dim cnct As New OleDbConnection(strConString)
+        Try
         cnct.Open()
         ' The first Stuff row with this exact name supplies the price. With no match the price
         ' cell is left as it is.
@@ -472,10 +474,13 @@ Partial Public Class FrmFaktorPercent
             Me.Controls("Panel2").Controls("TxtPri" & Index).Text = reader("Price")
         End If
 
+        Finally
+        If reader IsNot Nothing Then reader.Close()
         reader = Nothing
-        cmd.Dispose()
+        If cmd IsNot Nothing Then cmd.Dispose()
         cnct.Close()
         cnct.Dispose()
+        End Try
     End Sub
 
 #Region "TxtEvents"
