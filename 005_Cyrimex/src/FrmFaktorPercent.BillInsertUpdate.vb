@@ -92,9 +92,9 @@ Partial Public Class FrmFaktorPercent
             TxtSumVal.Text = CLng(TxtSumVal.Text)
             If ChkTax.Checked = True Then
                 ' The tax amount is truncated with Int before it is added.
-                TxtSumAllVal.Text = Val(TxtSumVal.Text) - Val(Txtoffval.Text) + Int(Val(TxtTaxVal.Text))
+                TxtSumAllVal.Text = Val(TxtSumVal.Text) - Val(UnSeparate(Txtoffval.Text)) + Int(Val(UnSeparate(TxtTaxVal.Text)))
             Else
-                TxtSumAllVal.Text = Val(TxtSumVal.Text) - Val(Txtoffval.Text)
+                TxtSumAllVal.Text = Val(TxtSumVal.Text) - Val(UnSeparate(Txtoffval.Text))
             End If
             TxtSumAllVal.Text = CLng(TxtSumAllVal.Text)
             STim = False
