@@ -184,6 +184,7 @@ Partial Public Class FrmFaktorPercent
                     txtpri.Text = ""
                     txtunit.Text = ""
                     LblBuyPrice.Text = ""
+                    TxtCod.Text = ""
                 End If
             End If
         End If
@@ -231,9 +232,10 @@ Partial Public Class FrmFaktorPercent
                 TxtTax1.Text = Separate((Val(UnSeparate(txtqua.Text)) * Val(UnSeparate(txtpri.Text)) - Val(UnSeparate(TxtOff1.Text))) * (TaxPer / 100))
             End If
         Else
-            lblTax1val.Text = TxtTax1.Text
+            Dim savedTax As String = TxtTax1.Text
             ' With tax unchecked the line carries zero tax.
             TxtTax1.Text = "0"
+            lblTax1val.Text = savedTax
         End If
     End Sub
     Private Sub txtModVal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtModVal.TextChanged
