@@ -213,7 +213,7 @@ Partial Public Class FrmFaktorPercent
 
                             ' The stored FactorType overrides the PreFactor the caller passed, so
                             ' the pre-invoice label and button follow the saved record.
-                            If Val(.Item("FactorType")) = 1 Then
+                            If Val(.Item("FactorType").ToString) = 1 Then
                                 PreFactor = True
                             Else
                                 PreFactor = False

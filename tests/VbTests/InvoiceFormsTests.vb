@@ -50,6 +50,14 @@ Public Class InvoiceFormsTests
         Dim invoice As FrmFaktorPercent = Application.OpenForms.OfType(Of FrmFaktorPercent).Single
         Assert.Equal({"پیچ", "مهره"}, invoice.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString))
         Assert.Equal("42", invoice.LblID.Text)
+        invoice.Dispose()
+        ' A bill from before FactorType existed has none, and opens whole too.
+        tm.ExecuteCommand("Update Bills Set FactorType = Null Where FactorNo = 42")
+        report.BtnShow.PerformClick()
+        Application.DoEvents()
+        invoice = Application.OpenForms.OfType(Of FrmFaktorPercent).Single
+        Assert.Equal(2, invoice.DGV.Rows.Count)
+        Assert.Equal("42", invoice.LblID.Text)
         closer.Stop()
         invoice.Dispose()
         report.Dispose()
