@@ -54,6 +54,7 @@ Partial Public Class FrmFaktorPercent
             myImage = Image.FromFile(Add & "\Border.jpg")
             If myImage Is Nothing = False Then
                 e.Graphics.DrawImage(myImage, rectbig)
+                myImage.Dispose()
             End If
         End If
         '****************** برای چجوری پیدا کردن سطر های بیشتر
@@ -83,7 +84,7 @@ Partial Public Class FrmFaktorPercent
                     ' actually printed. A row that does not fit opens a new page holding only its
                     ' own lines. Example: a budget of 15 with rows of 5, 6 and 5 lines gives 11 on
                     ' page 1, and the third row starts page 2.
-                    If LstCount + CountLinesPA5() <= RecPage Then
+                    If LstCount + CountLinesPA5() <= RecPage OrElse LstCount = 0 Then
                         LstCount = LstCount + CountLinesPA5()
                     Else
                         LstCount = CountLinesPA5()
@@ -109,6 +110,22 @@ Partial Public Class FrmFaktorPercent
                 CurrentPage = TxtFrom.Text
                 TotalPage = TxtTo.Text
             End If
+            ' Rows on the pages before CurrentPage are passed over with the same packing rule, so
+            ' lastid and lastrow start at that page.
+            LstCount = 0
+            Dim SkipPage As Integer = 1
+            For Each Rd As DataRow In dt.Select("", "recno asc")
+                txtml.Text = Rd.Item("det").ToString
+                If LstCount + CountLinesPA5() <= RecPage OrElse LstCount = 0 Then
+                    LstCount = LstCount + CountLinesPA5()
+                Else
+                    LstCount = CountLinesPA5()
+                    SkipPage = SkipPage + 1
+                End If
+                If SkipPage >= CurrentPage Then Exit For
+                lastid = Rd.Item("recno").ToString
+                lastrow = lastrow + 1
+            Next
         Else
             If RBAll.Checked = True Then
                 TotalPage = LstPage
@@ -144,10 +161,10 @@ Partial Public Class FrmFaktorPercent
                 ' wrapping.
                 ZZ = CountLinesPA5()
                 ZZZ += ZZ
-                ' A row is printed only if all its wrapped lines fit. Otherwise the loop stops and
-                ' lastid still holds the last printed row, so the next page resumes right after
-                ' it.
-                If ZZZ <= RecPage Then
+                ' A row is printed only if all its wrapped lines fit, or if it is the first row on
+                ' the page. Otherwise the loop stops and lastid still holds the last printed row,
+                ' so the next page resumes right after it.
+                If ZZZ <= RecPage OrElse ZZZ = ZZ Then
                     ' Shading alternates: every second row gets a silver band. rec1.Y moves for
                     ' every row, shaded or not.
                     If Tram.Checked = True Then
@@ -191,6 +208,7 @@ Partial Public Class FrmFaktorPercent
                         strnumberoflines = strnumberoflines + 1
                         strnumoflinespos = strnumoflinespos + strsizewidth
                     Loop
+                    Grp.Dispose()
                     ' Tozih
 
                     ' GImat Kol
@@ -393,6 +411,7 @@ Partial Public Class FrmFaktorPercent
             rec1.Height = 119
             myImage = Image.FromFile(My.Application.Info.DirectoryPath & "\GFAdvertise.jpg")
             e.Graphics.DrawImage(myImage, rec1)
+            myImage.Dispose()
         End If
 
 
@@ -602,6 +621,7 @@ Partial Public Class FrmFaktorPercent
         If System.IO.File.Exists(My.Application.Info.DirectoryPath & "/logo.jpg") = True Then
             myImage = Image.FromFile(My.Application.Info.DirectoryPath & "/logo.jpg")
             e.Graphics.DrawImage(myImage, rec1)
+            myImage.Dispose()
         End If
 
         ' On the last page lastid and lastrow reset, so the next print job starts from the first
