@@ -161,6 +161,7 @@ Partial Public Class FrmFaktorPercent
         g.MeasureString(txtml.Text, printFont, New SizeF(95, printFont.Height), stringFormat,
                            CharFit, LinesFit)
         g.Dispose()
+        printFont.Dispose()
         Return LinesFit
 
         'تعداد سطر های هر متن
@@ -177,6 +178,7 @@ Partial Public Class FrmFaktorPercent
         g.MeasureString(TxtComments.Text, printFont, New SizeF(270, printFont.Height), stringFormat,
                            CharFit, LinesFit)
         g.Dispose()
+        printFont.Dispose()
         Return LinesFit
 
         'تعداد سطر های هر متن
