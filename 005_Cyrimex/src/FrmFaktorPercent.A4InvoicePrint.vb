@@ -88,6 +88,7 @@ Partial Public Class FrmFaktorPercent
             Pic = Image.FromFile(Add & "\Border.jpg")
             If Pic IsNot Nothing Then
                 e.Graphics.DrawImage(Pic, RectangleSmall)
+                Pic.Dispose()
             End If
         End If
 
@@ -115,7 +116,7 @@ Partial Public Class FrmFaktorPercent
                     txtml.Text = drow("det").ToString
                     ' txtml.Text is set before every line count; CountLinesPA4 and CountLines take
                     ' no text argument.
-                    If counter + CountLinesPA4() <= Adver Then
+                    If counter + CountLinesPA4() <= Adver OrElse counter = 0 Then
                         counter += CountLinesPA4()
                     Else
                         counter = CountLinesPA4()
@@ -137,6 +138,26 @@ Partial Public Class FrmFaktorPercent
                 ' throws InvalidCastException.
                 PPagePDA4 = TxtFrom.Text
                 lastpage = TxtTo.Text
+            End If
+            ' Rows of the pages before the first printed page are passed over with the same
+            ' packing rule, so lastid and lastrow start at that page.
+            If RBAll.Checked = False AndAlso PPagePDA4 > 1 Then
+                counter = 0
+                page = 1
+                For Each drow As DataRow In dt.Select("", "recno asc")
+                    txtml.Text = drow("det").ToString
+                    If counter + CountLinesPA4() <= Adver OrElse counter = 0 Then
+                        counter += CountLinesPA4()
+                    Else
+                        counter = CountLinesPA4()
+                        page += 1
+                    End If
+                    If page >= PPagePDA4 Then
+                        Exit For
+                    End If
+                    lastid = drow("recno").ToString
+                    lastrow += 1
+                Next
             End If
         Else
             If RBAll.Checked = True Then
@@ -172,7 +193,8 @@ Partial Public Class FrmFaktorPercent
         counter2 = 0
         k = 2
         ' lastid holds the recno of the last row printed, so each page resumes after it in recno
-        ' order. It is 0 at the start and is reset to 0 after the final page.
+        ' order. It starts at 0, or at the last row before the first page printed, and is reset
+        ' to 0 after the final page.
         dt = tm.FillDataTable("Select * from billrows where bno=" & BNo & " and recno >" & lastid & " order by recno asc")
         If dt.Rows.Count > 0 Then
             For Each drow As DataRow In dt.Rows
@@ -181,9 +203,9 @@ Partial Public Class FrmFaktorPercent
                 txtml.Text = drow("det").ToString
                 counter1 = CountLinesPA4()
                 counter2 += counter1
-                ' The first row whose lines would pass Adver ends the page. lastid has not
-                ' advanced, so that row opens the next page.
-                If counter2 <= Adver Then
+                ' The first row whose lines would pass Adver ends the page, unless it is the page's
+                ' first row. lastid has not advanced, so that row opens the next page.
+                If counter2 <= Adver OrElse counter2 = counter1 Then
 
                     ' Every second row gets a silver band, starting with the second. The band
                     ' position advances for every row, shaded or not.
@@ -209,6 +231,7 @@ Partial Public Class FrmFaktorPercent
                     ff3.FormatFlags = StringFormatFlags.DirectionRightToLeft
                     ff3.Alignment = StringAlignment.Near
                     txt = txtml.Text
+                    grf.Dispose()
                     grf = txtml.CreateGraphics
                     ' Each pass fits as many characters as the 250-wide, one-line SizeD allows,
                     ' draws them and moves on. j counts the wrapped lines, which are TmpU apart.
@@ -247,10 +270,9 @@ Partial Public Class FrmFaktorPercent
                     RectangleSmall.Y += TmpU * counter1
                     k += counter1
                     lastid = drow("recno").ToString
-                    ' count is a Long, so each addition rounds the running sum half to even. A tie
-                    ' can round differently from the row amount printed above: 3 + 2.5 gives 6,
-                    ' while the row itself prints 2.
-                    count += Val(Val(drow("qua").ToString) * Val(drow("pri").ToString))
+                    ' count is a Long. Each row adds its amount rounded as printed above, so
+                    ' 3 + 2.5 gives 5, matching the rows printed as 3 and 2.
+                    count += CLng(Val(drow("qua").ToString) * Val(drow("pri").ToString))
                     ' k and RectangleSmall.Y track the same position: both start 2 rows down and
                     ' add the row's lines. This line therefore falls under the row just drawn.
                     e.Graphics.DrawLine(MPen, RectangleBig.X, RectangleBig.Y + k * TmpU, RectangleBig.X + RectangleBig.Width, RectangleBig.Y + k * TmpU)
@@ -263,6 +285,7 @@ Partial Public Class FrmFaktorPercent
 
             Next
         End If
+        grf.Dispose()
         RectangleText.X = RectangleBig.X
         RectangleText.Y = RectangleBig.Y
         RectangleText.Width = RectangleBig.Width
@@ -422,6 +445,7 @@ Partial Public Class FrmFaktorPercent
             RectangleText.Height = 175
             Pic = Image.FromFile(My.Application.Info.DirectoryPath & "\GFAdvertise.jpg")
             e.Graphics.DrawImage(Pic, RectangleText)
+            Pic.Dispose()
 
         End If
         ff3.Alignment = StringAlignment.Center
@@ -629,6 +653,7 @@ Partial Public Class FrmFaktorPercent
         If IO.File.Exists(My.Application.Info.DirectoryPath & "/logo.jpg") Then
             Pic = Image.FromFile(My.Application.Info.DirectoryPath & "/logo.jpg")
             e.Graphics.DrawImage(Pic, RectangleText)
+            Pic.Dispose()
         End If
         ' After the last page, lastid and lastrow go back to the start for the next print job.
         ' This method never clears BPage, so the page-count pass runs only while BPage is False.
@@ -644,6 +669,7 @@ Partial Public Class FrmFaktorPercent
         ppage += 1
         BPage = True
         MPen.Dispose()
+        oleTm.Dispose()
     End Sub
 
 
