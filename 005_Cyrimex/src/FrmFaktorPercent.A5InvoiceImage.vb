@@ -77,6 +77,7 @@ Partial Public Class FrmFaktorPercent
             myimage = Image.FromFile(Add & "\Border.jpg")
             If Not IsNothing(myimage) Then
                 g.DrawImage(myimage, mainrectangle)
+                myimage.Dispose()
             End If
         End If
 
@@ -113,7 +114,7 @@ Partial Public Class FrmFaktorPercent
                     ' new page. With a budget of 18, rows of 5, 5, 5 and 4 lines give two pages,
                     ' since 15 + 4 = 19. This test must stay in step with the one in the drawing
                     ' loop, or LstPage will disagree with the pages produced.
-                    If lastrow1 + CountLinesPA5() <= TotalLines Then
+                    If lastrow1 + CountLinesPA5() <= TotalLines OrElse lastrow1 = 0 Then
                         lastrow1 += CountLinesPA5()
                     Else
                         lastrow1 = CountLinesPA5()
@@ -136,6 +137,22 @@ Partial Public Class FrmFaktorPercent
                 ' throws InvalidCastException.
                 fpage = TxtFrom.Text
                 lpage = TxtTo.Text
+            End If
+            If fpage > 1 Then
+                Dim skiprow As Integer = 0
+                Dim skippage As Integer = 1
+                For Each uprow In dt.Select("", "recno asc")
+                    txtml.Text = uprow.Item("det").ToString
+                    If skiprow + CountLinesPA5() <= TotalLines OrElse skiprow = 0 Then
+                        skiprow += CountLinesPA5()
+                    Else
+                        skiprow = CountLinesPA5()
+                        skippage += 1
+                    End If
+                    If skippage >= fpage Then Exit For
+                    lastid = uprow.Item("recno").ToString
+                    lastrow += 1
+                Next
             End If
         Else
             ' On later calls lpage is set only for the all and range options. With RBCurrent it
@@ -182,11 +199,11 @@ Partial Public Class FrmFaktorPercent
                 extrarows = CountLinesPA5()
 
 
-                ' totalrow includes the current row before the test. A row that overflows is
-                ' counted but is neither drawn nor recorded in lastid.
+                ' totalrow includes the current row before the test. A row that overflows, unless
+                ' it is the page's first row, is counted but is neither drawn nor recorded in lastid.
                 totalrow += extrarows
 
-                If totalrow <= TotalLines Then
+                If totalrow <= TotalLines OrElse totalrow = extrarows Then
                     If Tram.Checked Then
 
                         ' allline alternates and starts False. As a result the second, fourth and
@@ -245,6 +262,7 @@ Partial Public Class FrmFaktorPercent
                         apos += charfitted
 
                     End While
+                    ge.Dispose()
                     Dim apoin As Integer = mainrectangle.Y
 
 
@@ -253,16 +271,16 @@ Partial Public Class FrmFaktorPercent
                     ' right-aligned to each x.
                     mystringformat.Alignment = StringAlignment.Far
                     mystringformat.FormatFlags = StringFormatFlags.NoClip
-                    g.DrawString(Separate(urow.Item("qua").ToString), font, New SolidBrush(Color.Black), _
+                    g.DrawString(Separate(urow.Item("qua").ToString), font, Brushes.Black, _
                                                     bondrectangle.X + 245, apoin, mystringformat)
 
 
-                    g.DrawString(Separate(urow.Item("pri").ToString), font, New SolidBrush(Color.Black), _
+                    g.DrawString(Separate(urow.Item("pri").ToString), font, Brushes.Black, _
                                                        bondrectangle.X + 180, apoin, mystringformat)
                     mystringformat.Alignment = StringAlignment.Far
                     ' The line total is quantity times price, and CLng rounds it to a whole
                     ' number. For example, 2.5 * 1999 = 4997.5 prints as 4998.
-                    g.DrawString(StrSpace(CLng(Val(urow.Item("qua").ToString) * Val(urow.Item("pri").ToString))), font, New SolidBrush(Color.Black), _
+                    g.DrawString(StrSpace(CLng(Val(urow.Item("qua").ToString) * Val(urow.Item("pri").ToString))), font, Brushes.Black, _
                                                     bondrectangle.X + 112, apoin, mystringformat)
 
                     mainrectangle.Y += fline * extrarows
@@ -446,6 +464,7 @@ Partial Public Class FrmFaktorPercent
 
             Dim mmyimage As Image = Image.FromFile(My.Application.Info.DirectoryPath & "\GFAdvertise.jpg")
             g.DrawImage(mmyimage, FLnkr)
+            mmyimage.Dispose()
 
         End If
 
@@ -689,6 +708,7 @@ Partial Public Class FrmFaktorPercent
             myimage = Image.FromFile(My.Application.Info.DirectoryPath & "/logo.jpg")
 
             g.DrawImage(myimage, FLnkr)
+            myimage.Dispose()
         End If
 
 
@@ -711,6 +731,10 @@ Partial Public Class FrmFaktorPercent
         BPage = True
 
         mypen.Dispose()
+        mybrush.Dispose()
+        font.Dispose()
+        g.Dispose()
+        bmp.Dispose()
 
 
     End Sub

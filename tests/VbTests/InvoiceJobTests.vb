@@ -200,7 +200,9 @@ Public Class InvoiceJobTests
     <Fact>
     Public Sub ImagesOfAnA5InvoiceAreA5()
         Dim f = NewInvoice()
-        AddLine(f, "کالا")
+        For i As Integer = 1 To 25
+            AddLine(f, "کالا " & i)
+        Next
         f.Button3.PerformClick()
         f.RBGF.Checked = True
         f.RBA5.Checked = True
@@ -209,6 +211,15 @@ Public Class InvoiceJobTests
         Using page As New Bitmap(Path.Combine(Folder, "inv1.bmp"))
             Assert.Equal(New Size(615, 850), page.Size)
         End Using
+        ' Page 2 alone is the whole invoice's second page, not its first under the number 2.
+        f.RBRange.Checked = True
+        f.TxtFrom.Text = "2"
+        f.TxtTo.Text = "2"
+        ' A dialog of its own: the answerer may not see a used one shown again.
+        f.SFD = New SaveFileDialog With {.InitialDirectory = Folder}
+        Answers.Files.Enqueue(Path.Combine(Folder, "part.bmp"))
+        f.BtnImageExport.PerformClick()
+        Assert.Equal(File.ReadAllBytes(Path.Combine(Folder, "inv2.bmp")), File.ReadAllBytes(Path.Combine(Folder, "part2.bmp")))
         f.Close()
     End Sub
 
