@@ -71,6 +71,7 @@ Partial Public Class FrmFaktorPercent
             img2 = System.Drawing.Bitmap.FromFile(Add & "\Border.jpg")
             If Not img2 Is Nothing Then
                 myGraphic.DrawImage(img2, borderRect)
+                img2.Dispose()
             End If
         End If
         Dim cn As New OleDb.OleDbConnection(strConString)
@@ -102,7 +103,7 @@ Partial Public Class FrmFaktorPercent
                     ' actually produced. A row that does not fit starts a new page holding only
                     ' its own lines. Example with cnt = 16 and rows of 10, 5 and 3 lines: 10, then
                     ' 15, then 18 > 16, so page 2 starts with 3.
-                    If LineCount + CountLinesPA4() <= cnt Then 'Check Available Space for Insert New Text
+                    If LineCount + CountLinesPA4() <= cnt OrElse LineCount = 0 Then 'Check Available Space for Insert New Text
                         LineCount = LineCount + CountLinesPA4() 'Insert New Text
                     Else ' No More Space
                         LineCount = CountLinesPA4() 'Insert New Text To Next Line
@@ -123,6 +124,22 @@ Partial Public Class FrmFaktorPercent
                 ' InvalidCastException.
                 ScPage = TxtFrom.Text
                 ecPage = TxtTo.Text
+            End If
+            If ScPage > 1 AndAlso Not RBAll.Checked Then
+                LineCount = 0
+                Dim SkipPage As Integer = 1
+                For Each r As DataRow In dt.Select("", "recno asc")
+                    txtml.Text = r.Item("det").ToString
+                    If LineCount + CountLinesPA4() <= cnt OrElse LineCount = 0 Then
+                        LineCount = LineCount + CountLinesPA4()
+                    Else
+                        LineCount = CountLinesPA4()
+                        SkipPage = SkipPage + 1
+                    End If
+                    If SkipPage >= ScPage Then Exit For
+                    lastid = r.Item("recno").ToString
+                    lastrow = lastrow + 1
+                Next
             End If
         Else 'Not Select for Print Dialog & Print 1 page
             If RBAll.Checked Then ' Next Req.
@@ -159,10 +176,10 @@ Partial Public Class FrmFaktorPercent
                 txtml.Text = R.Item("det").ToString ' Convert Text To Multi Lines
                 FirstHeight = CountLinesPA4() 'Setr Lines of Text
                 ' IndexPo holds the lines used on this page including the current row. The first
-                ' row that pushes it past cnt is not drawn, and since lastid is not advanced for
-                ' it, the next page starts with that row.
+                ' row after the page's first row that pushes it past cnt is not drawn, and since
+                ' lastid is not advanced for it, the next page starts with that row.
                 IndexPo = IndexPo + FirstHeight
-                If IndexPo <= cnt Then 'Check Available
+                If IndexPo <= cnt OrElse IndexPo = FirstHeight Then 'Check Available
                     ' Alternate shading: the first row stays white, the second is filled silver,
                     ' and so on. TempRec.Y moves on for every row, shaded or not.
                     If Tram.Checked Then
@@ -208,6 +225,7 @@ Partial Public Class FrmFaktorPercent
                         coun = coun + 1
                         chrLn = chrLn + chrFt
                     End While
+                    GrTxtd.Dispose()
                     Dim BorY As Integer = borderRect.Y
                     stformat.Alignment = StringAlignment.Far
                     stformat.FormatFlags = StringFormatFlags.NoClip
@@ -387,6 +405,7 @@ Partial Public Class FrmFaktorPercent
             TempRec.Height = 175
             img2 = System.Drawing.Bitmap.FromFile(My.Application.Info.DirectoryPath & "\GFAdvertise.jpg")
             myGraphic.DrawImage(img2, TempRec)
+            img2.Dispose()
         End If
         stformat.Alignment = StringAlignment.Center
         myGraphic.DrawString(LblPubAddress.Text, New Font("B Yekan", 10), New SolidBrush(Color.Black), myRectangle.X + (myRectangle.Width / 2), myRectangle.Y + p * 33, stformat)
@@ -590,6 +609,7 @@ Partial Public Class FrmFaktorPercent
         If System.IO.File.Exists(My.Application.Info.DirectoryPath & "/logo.jpg") Then
             img2 = System.Drawing.Bitmap.FromFile(My.Application.Info.DirectoryPath & "/logo.jpg")
             myGraphic.DrawImage(img2, TempRec)
+            img2.Dispose()
         End If
 
         ' The run ends once the last requested page is drawn. Then lastid and lastrow are reset,
@@ -605,6 +625,12 @@ Partial Public Class FrmFaktorPercent
         ' Example: "inv.jpg" for page 3 becomes "inv3.jpg". A path shorter than four characters
         ' throws.
         img.Save(Mid(imagepath, 1, imagepath.Length - 4) & ScPage & Mid(imagepath, imagepath.Length - 3, 4), imageformat)
+        myGraphic.Dispose()
+        img.Dispose()
+        Mybackground.Dispose()
+        myPen.Dispose()
+        Rfont.Dispose()
+        cn.Close()
         'Set Current To Next
         ppage = ScPage
         ppage = ppage + 1
