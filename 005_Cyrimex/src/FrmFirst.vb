@@ -441,9 +441,11 @@ Public Class FrmFirst
                     If MsgBox("بانک اطلاعات کالاها کپی شود؟", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         Dim cs2 As String = "provider=microsoft.jet.oledb.4.0;data source= " & LblBAddress.Text
                         Dim conn As New OleDbConnection(cs2)
+                        Dim dr1 As OleDbDataReader = Nothing
+                        Try
                         conn.Open()
                         Dim cmd As New OleDbCommand("Select * from Stuff where 1 ", conn)
-                        Dim dr1 As OleDbDataReader = cmd.ExecuteReader()
+                        dr1 = cmd.ExecuteReader()
                         Dim cs As String = "provider=microsoft.jet.oledb.4.0;data source= " & AddF
                         Dim da As New OleDbDataAdapter("Select * from Stuff where 1 ", cs)
                         Dim ds As New DataSet
@@ -466,6 +468,10 @@ Public Class FrmFirst
                         da.Dispose()
                         conn.Dispose()
                         dr1.Close()
+                        Finally
+                            If dr1 IsNot Nothing Then dr1.Close()
+                            conn.Dispose()
+                        End Try
                     End If
                     ' tm was created before AddF changed and tm1 after it, so the rows flow from
                     ' tm's database into tm1's. Text columns go through ToString, so a DBNull
