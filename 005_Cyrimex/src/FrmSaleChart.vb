@@ -68,7 +68,7 @@ Public Class FrmSaleChart
             End If
             ' SUM without GROUP BY always returns one row, with NULL when no bills match. So every
             ' slot adds a point, and Val turns the empty text into 0.
-            Me.dt = Me.tm.FillDataTable("select sum(BSumAll - BOff + Taxval) from bills where bdate ='" & Me.TxtBDate.Text & "' and  BTime Between '" & str & ":00' and '" & str1 & ":59' and FactorType=0")
+            Me.dt = Me.tm.FillDataTable("select sum(BSumAll - BOff + Taxval) from bills where bdate ='" & Replace(Me.TxtBDate.Text, "'", "''") & "' and  BTime Between '" & str & ":00' and '" & str1 & ":59' and FactorType=0")
             If Me.dt.Rows.Count > 0 Then
                 ReDim Preserve categories(index)
                 ReDim Preserve values(index)
@@ -120,7 +120,7 @@ Public Class FrmSaleChart
         ReDim values(0)
         Dim Strdate As String = Me.TxtBDate.Text
         Do While True
-            Me.dt = Me.tm.FillDataTable("select sum(BSumAll - BOff + Taxval) from bills where bdate ='" & Strdate & "' and FactorType=0 ")
+            Me.dt = Me.tm.FillDataTable("select sum(BSumAll - BOff + Taxval) from bills where bdate ='" & Replace(Strdate, "'", "''") & "' and FactorType=0 ")
             If Me.dt.Rows.Count > 0 Then
                 ReDim Preserve categories(index)
                 ReDim Preserve values(index)
@@ -348,7 +348,6 @@ Public Class FrmSaleChart
     End Sub
     Private Sub netchart1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles netchart1.MouseMove
         Dim result As HitTestResult = netchart1.HitTest(e.X, e.Y)
-        If result.PointIndex < 0 Then Exit Sub
         If netchart1.Series.Count = 0 Then Exit Sub
         ' All points are reset before the hovered one is styled, so only one point shows the hatch
         ' at a time.
@@ -357,6 +356,10 @@ Public Class FrmSaleChart
             p.BackHatchStyle = ChartHatchStyle.None
             p.BorderWidth = 1
         Next
+        If result.PointIndex < 0 Then
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         ' Change point's appearance if mouse
         ' is hovering over it
         If result.ChartElementType = ChartElementType.DataPoint Or result.ChartElementType = ChartElementType.LegendItem Then
