@@ -106,6 +106,8 @@ Public Class FrmSaleChart2
         Dim Counter As Byte = 0
         Dim Hour As Byte = 7
         Dim mHour As String = ""
+        ReDim categories(0)
+        ReDim values(0)
         Do While True
             ' Pads the hour to two digits because BTime is compared as text, where "9:00" would
             ' sort after "10:00".
@@ -114,7 +116,7 @@ Public Class FrmSaleChart2
             Else
                 mHour = Hour
             End If
-            dt = tm.FillDataTable("select sum(BSumAll - BOff + Taxval) from bills where bdate ='" & TxtBDate.Text & "' and " & _
+            dt = tm.FillDataTable("select sum(BSumAll - BOff + Taxval) from bills where bdate ='" & TxtBDate.Text.Replace("'", "''") & "' and " & _
                                           " BTime Between '" & mHour & ":00' and '" & mHour & ":59'")
             If dt.Rows.Count > 0 Then
                 If Val(dt.Rows(0).Item(0).ToString) > 0 Then
@@ -173,7 +175,7 @@ Public Class FrmSaleChart2
         ReDim values(0)
         Dim Pdate As String = TxtBDate.Text
         Do While True
-            dt = tm.FillDataTable("select sum(BSumAll - BOff + Taxval) from bills where bdate ='" & Pdate & "' ")
+            dt = tm.FillDataTable("select sum(BSumAll - BOff + Taxval) from bills where bdate ='" & Pdate.Replace("'", "''") & "' ")
             If dt.Rows.Count > 0 Then
                 ReDim Preserve categories(Counter)
                 ReDim Preserve values(Counter)
@@ -192,6 +194,8 @@ Public Class FrmSaleChart2
         Dim Counter As Byte = 0
         Dim Month As Byte = 1
         Dim mMonth As String = ""
+        ReDim categories(0)
+        ReDim values(0)
         ' Doubles single quotes so the year stays inside the SQL string literal.
         Dim mYear As String = TxtKey.Text.Replace("'", "''")
         Do While True
@@ -367,7 +371,7 @@ Public Class FrmSaleChart2
 
     ''' <summary>
     ''' Draws netchart1 twice side by side under a header. Each copy is scaled to fit half the
-    ''' margin width and the full height. For example, a 700-wide margin and the 792x300 chart give
+    ''' margin width and the height left below the header. For example, a 700-wide margin and the 792x300 chart give
     ''' a scale of 350/792, about 0.44, so each copy prints at about 350x133.
     ''' </summary>
     Private Sub pd_PrintPage(ByVal sender As System.Object, _
@@ -384,6 +388,8 @@ Public Class FrmSaleChart2
         sf.Alignment = StringAlignment.Center
 
         ev.Graphics.DrawString(header, headerFont, Brushes.Black, rc, sf)
+        headerFont.Dispose()
+        sf.Dispose()
 
         Dim rcGraphic As Rectangle = New Rectangle(ev.MarginBounds.X, _
             rc.Bottom, netchart1.Size.Width, _
@@ -392,7 +398,7 @@ Public Class FrmSaleChart2
         Dim zoomX As Single = ((ev.MarginBounds.Width / 2.0F) / _
             rcGraphic.Width)
 
-        Dim zoomY As Single = (CSng(ev.MarginBounds.Height) / CSng(rcGraphic.Height))
+        Dim zoomY As Single = (CSng(ev.MarginBounds.Bottom - rc.Bottom) / CSng(rcGraphic.Height))
         rcGraphic.Width = CInt(rcGraphic.Width * (Math.Min(zoomX, zoomY)))
         rcGraphic.Height = CInt(rcGraphic.Height * (Math.Min(zoomX, zoomY)))
         ' Print the left chart.
