@@ -70,7 +70,12 @@ Partial Public Class FrmSms
         Result = SmsService.GetPlanListByUser(objSetting.UniqueID, PlanID, PlanName, PlanPPS, remain, SaleUrl6, SaleUrl12)
         ' When the call fails, the panel is not cleared and the old plan controls stay on screen.
         If Result = True Then
+            Dim oldCtrls(SplitContainer2.Panel2.Controls.Count - 1) As System.Windows.Forms.Control
+            SplitContainer2.Panel2.Controls.CopyTo(oldCtrls, 0)
             SplitContainer2.Panel2.Controls.Clear()
+            For Each oldCtrl As System.Windows.Forms.Control In oldCtrls
+                oldCtrl.Dispose()
+            Next
             For i = 0 To PlanID.Count - 1
 
                 ' Skips the current plan and any plan whose remaining count is zero or less.
