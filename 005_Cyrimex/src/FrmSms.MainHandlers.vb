@@ -506,8 +506,14 @@ Partial Public Class FrmSms
             End If
         End If
         Dim intSendStatus As Integer = 0
+        Dim Dial3 As MessageBoxDialogue
         If RbTemplateSend.Checked Then
             'ارسال متن آماده
+            If CmbTemplatesSend.SelectedItem Is Nothing Then
+                Dial3 = New MessageBoxDialogue("سرویس پیامک: خطا", "خطای اطلاعات ورودی", "هیچ متن آماده‌ای برای ارسال انتخاب نشده است.")
+                Dial3.ShowDialog()
+                Exit Sub
+            End If
             intSendStatus = SmsCode.SendSmsTemplate(CType(CmbNumbersSend.SelectedItem, ComboItem).Value, CType(CmbTemplatesSend.SelectedItem, ComboItem).Value, ArrayToListSmsService(SendNumbers), 0, txtSmsBodySend.MsgCount, CType(CmbNumbersSend.SelectedItem, ComboItem).Description)
             If intSendStatus <> 1 Then
                 Dim Dial As MessageBoxDialogue = SendTemplateMessagesErrors(intSendStatus)
