@@ -60,6 +60,8 @@ Public Class FrmStuff
             BtnSave.Enabled = False
             BtnNew.Enabled = True
         Else
+            ConStuff.Close()
+            ConStuff.Dispose()
             BtnNew_Click(sender, e)
 
         End If
@@ -151,6 +153,8 @@ Public Class FrmStuff
             End While
             RdrStuff.Close()
             CmdStuff.Dispose()
+            CmdConStuff.Close()
+            CmdConStuff.Dispose()
             BtnSave.Enabled = False
             BtnNew.Enabled = True
             Edit = False
@@ -193,6 +197,8 @@ Public Class FrmStuff
 
             Dim CmdConStuff As New OleDbConnection(strConString)
             CmdConStuff.Open()
+            CmdConStuff.Close()
+            CmdConStuff.Dispose()
             MsgBox("!مشخصات کالا ثبت شد")
             ' This clears the form and fetches the next code, which now counts the item just
             ' saved.
