@@ -72,7 +72,7 @@ Partial Public Class FrmFaktorPercent
             If dt.Rows.Count > 0 Then
                 For Each r2 As DataRow In dt.Rows
                     txtml.Text = r2("det").ToString
-                    If g + CountLinesPC() <= EmptyRowNo Then
+                    If g + CountLinesPC() <= EmptyRowNo OrElse g = 0 Then
                         g = g + CountLinesPC()
                     Else
                         g = CountLinesPC()
@@ -94,6 +94,23 @@ Partial Public Class FrmFaktorPercent
                 PageFrom = TxtFrom.Text
                 PageTo = TxtTo.Text
             End If
+
+            ' Rows on the pages before PageFrom are passed over with the same packing rule, so
+            ' lastid and lastrow point at the start of page PageFrom.
+            Dim skipPage As Integer = 1
+            g = 0
+            For Each r2 As DataRow In dt.Select("", "recno asc")
+                txtml.Text = r2("det").ToString
+                If g + CountLinesPC() <= EmptyRowNo OrElse g = 0 Then
+                    g = g + CountLinesPC()
+                Else
+                    g = CountLinesPC()
+                    skipPage = skipPage + 1
+                End If
+                If skipPage >= PageFrom Then Exit For
+                lastid = r2("recno").ToString
+                lastrow = lastrow + 1
+            Next
         Else
             If RBAll.Checked Then
                 PageTo = LstPage
@@ -276,9 +293,10 @@ Partial Public Class FrmFaktorPercent
 
                 totctax = totctax + RowsTot
 
-                ' The first row that would push the page past EmptyRowNo lines ends the page.
-                ' lastid has not moved past it, so the next page starts with that row.
-                If totctax <= EmptyRowNo Then
+                ' The first row that would push the page past EmptyRowNo lines ends the page,
+                ' unless it is the page's first row. lastid has not moved past it, so the next page
+                ' starts with that row.
+                If totctax <= EmptyRowNo OrElse totctax = RowsTot Then
 
 
                     ' rowbreak alternates, so every second item row on a page is shaded. r1.Y
@@ -325,6 +343,7 @@ Partial Public Class FrmFaktorPercent
                         CtrLine = CtrLine + 1
                         chars = chars + fitted
                     End While
+                    g1.Dispose()
                     Dim y7 As Integer = r3.Y
 
                     strFormat.Alignment = StringAlignment.Far
@@ -443,6 +462,7 @@ Partial Public Class FrmFaktorPercent
             pm = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath + "\CFAdvertise.jpg")
 
             e.Graphics.DrawImage(pm, RC1)
+            pm.Dispose()
         End If
 
         ' Columns from 1010 to 600 stop at the bottom of the items so the totals-row label can
@@ -548,6 +568,7 @@ Partial Public Class FrmFaktorPercent
         If IO.File.Exists(My.Application.Info.DirectoryPath + "/logo.jpg") Then
             pm = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath + "/logo.jpg")
             e.Graphics.DrawImage(pm, RC2)
+            pm.Dispose()
         End If
         ' The job continues while pages remain in the range. On the last page lastid and lastrow
         ' are reset, so the next job starts again from the first row with row number 1.
