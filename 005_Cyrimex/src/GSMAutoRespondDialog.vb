@@ -76,7 +76,7 @@ Public Class GSMAutoRespondDialog
 
         ' A ListId of 0 means no group, and BtnEdit treats any value above 0 as a group.
         Dim lstId As Integer = 0
-        If ChkGroups.Checked Then
+        If ChkGroups.Checked AndAlso CmbGroups.SelectedItem IsNot Nothing Then
             lstId = CType(CmbGroups.SelectedItem, ComboItem).Value
         End If
         Dim db As New TMAccess
@@ -128,6 +128,8 @@ Public Class GSMAutoRespondDialog
             If Val(dt.Rows(0)("ListId").ToString) > 0 Then
                 ChkGroups.Checked = True
                 SetComboItemSelected(CmbGroups, dt.Rows(0)("ListId"))
+            Else
+                ChkGroups.Checked = False
             End If
             TxtSmsBody.RefreshControl()
             AutoRespondId = dt.Rows(0)("Id")
@@ -144,6 +146,9 @@ Public Class GSMAutoRespondDialog
             Dim db As New TMAccess
             Dim Str As String = "Delete From AutoResponds Where Id=@Id "
             db.ExecuteScalar(Str, New OleDbParameter("@Id", Val(txtoutput.Text)))
+            If AutoRespondId = Val(txtoutput.Text) Then
+                AutoRespondId = 0
+            End If
             FillAutoRespondDataGrid()
             Dim md As New MessageBoxDialogue("سرویس پیامک: اخطار", "پاسخگوی خودکار با موفقیت حذف شد.", "پاسخگوی خودکار با موفقیت حذف شد.")
             md.ShowDialog()
