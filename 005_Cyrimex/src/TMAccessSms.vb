@@ -32,8 +32,11 @@ Public Class TMAccessSms
         cm.Connection = New OleDbConnection(StrCon)
         cm.CommandText = SqlCom
         cm.Connection.Open()
-        cm.ExecuteNonQuery()
-        cm.Connection.Close()
+        Try
+            cm.ExecuteNonQuery()
+        Finally
+            cm.Connection.Close()
+        End Try
 
 
     End Function
@@ -52,21 +55,23 @@ Public Class TMAccessSms
             objConnection.Open()
         End If
 
-        If commandParameters IsNot Nothing Then
-            ' OLE DB binds parameters by position, so the array order must match the order of the
-            ' ? placeholders in commandText.
-            objCommand.Parameters.AddRange(commandParameters)
-        End If
+        Try
+            If commandParameters IsNot Nothing Then
+                ' OLE DB binds parameters by position, so the array order must match the order of the
+                ' ? placeholders in commandText.
+                objCommand.Parameters.AddRange(commandParameters)
+            End If
 
-        ' This is the number of rows affected, which the method returns.
-        val = objCommand.ExecuteNonQuery()
+            ' This is the number of rows affected, which the method returns.
+            val = objCommand.ExecuteNonQuery()
+        Finally
+            objCommand.Cancel()
+            objCommand.Dispose()
 
-        objCommand.Cancel()
-        objCommand.Dispose()
-
-        If objConnection.State <> ConnectionState.Closed Then
-            objConnection.Close()
-        End If
+            If objConnection.State <> ConnectionState.Closed Then
+                objConnection.Close()
+            End If
+        End Try
 
         Return (val)
     End Function
@@ -104,8 +109,8 @@ ByVal ParamArray commandParameters() As System.Data.OleDb.OleDbParameter) As Sys
     Public Function ExecuteScalar(ByVal commandType As System.Data.CommandType, _
 ByVal commandText As String, ByVal ParamArray commandParameters() As System.Data.OleDb.OleDbParameter) As Object
 
-        ' A DBNull result leaves this starting value in place instead of returning DBNull.
-        Dim val As Object = VariantType.Null
+        ' A DBNull result leaves this starting Nothing in place instead of returning DBNull.
+        Dim val As Object = Nothing
 
         Dim objConnection As New OleDbConnection()
         Dim objCommand As New OleDbCommand()
@@ -120,21 +125,23 @@ ByVal commandText As String, ByVal ParamArray commandParameters() As System.Data
             objConnection.Open()
         End If
 
-        If commandParameters IsNot Nothing Then
-            objCommand.Parameters.AddRange(commandParameters)
-        End If
+        Try
+            If commandParameters IsNot Nothing Then
+                objCommand.Parameters.AddRange(commandParameters)
+            End If
 
-        objReturnValue = objCommand.ExecuteScalar()
-        If objReturnValue IsNot DBNull.Value Then
-            val = objReturnValue
-        End If
+            objReturnValue = objCommand.ExecuteScalar()
+            If objReturnValue IsNot DBNull.Value Then
+                val = objReturnValue
+            End If
+        Finally
+            objCommand.Cancel()
+            objCommand.Dispose()
 
-        objCommand.Cancel()
-        objCommand.Dispose()
-
-        If objConnection.State <> ConnectionState.Closed Then
-            objConnection.Close()
-        End If
+            If objConnection.State <> ConnectionState.Closed Then
+                objConnection.Close()
+            End If
+        End Try
 
         Return val
     End Function
