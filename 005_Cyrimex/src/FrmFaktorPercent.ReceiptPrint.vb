@@ -127,6 +127,7 @@ Partial Public Class FrmFaktorPercent
                     ii += 1
                     StarreIndex += cha
                 End While
+                gr.Dispose()
 
 
                 ' The row top is kept before TT.Y moves down, so quantity, price and total line up
