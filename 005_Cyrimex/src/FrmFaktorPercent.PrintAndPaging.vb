@@ -463,23 +463,23 @@ Partial Public Class FrmFaktorPercent
         Dim reader As OleDbDataReader = Nothing
         Dim cnct As New OleDbConnection(strConString)
         Try
-        cnct.Open()
-        ' The first Stuff row with this exact name supplies the price. With no match the price
-        ' cell is left as it is.
-        cmd = New OleDbCommand("Select * from Stuff where Name = ?", cnct)
-        cmd.Parameters.AddWithValue("@Name", Me.Controls("Panel2").Controls("TxtDet" & Index).Text)
-        reader = cmd.ExecuteReader
-        If reader.Read Then
+            cnct.Open()
+            ' The first Stuff row with this exact name supplies the price. With no match the price
+            ' cell is left as it is.
+            cmd = New OleDbCommand("Select * from Stuff where Name = ?", cnct)
+            cmd.Parameters.AddWithValue("@Name", Me.Controls("Panel2").Controls("TxtDet" & Index).Text)
+            reader = cmd.ExecuteReader
+            If reader.Read Then
 
-            Me.Controls("Panel2").Controls("TxtPri" & Index).Text = reader("Price")
-        End If
+                Me.Controls("Panel2").Controls("TxtPri" & Index).Text = reader("Price")
+            End If
 
         Finally
-        If reader IsNot Nothing Then reader.Close()
-        reader = Nothing
-        If cmd IsNot Nothing Then cmd.Dispose()
-        cnct.Close()
-        cnct.Dispose()
+            If reader IsNot Nothing Then reader.Close()
+            reader = Nothing
+            If cmd IsNot Nothing Then cmd.Dispose()
+            cnct.Close()
+            cnct.Dispose()
         End Try
     End Sub
 

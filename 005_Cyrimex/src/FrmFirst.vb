@@ -443,31 +443,31 @@ Public Class FrmFirst
                         Dim conn As New OleDbConnection(cs2)
                         Dim dr1 As OleDbDataReader = Nothing
                         Try
-                        conn.Open()
-                        Dim cmd As New OleDbCommand("Select * from Stuff where 1 ", conn)
-                        dr1 = cmd.ExecuteReader()
-                        Dim cs As String = "provider=microsoft.jet.oledb.4.0;data source= " & AddF
-                        Dim da As New OleDbDataAdapter("Select * from Stuff where 1 ", cs)
-                        Dim ds As New DataSet
-                        Dim drr As DataRow
-                        da.Fill(ds, "Stuff")
-                        ' Only Name and Price are copied. Every other Stuff column in the new rows
-                        ' takes the template's default value.
-                        While dr1.Read
-                            drr = ds.Tables("Stuff").NewRow
-                            drr("Name") = dr1("Name").ToString
-                            drr("Price") = dr1("Price").ToString
-                            ds.Tables("stuff").Rows.Add(drr)
-                        End While
-                        Dim cb As New OleDbCommandBuilder(da)
-                        da.Update(ds, "Stuff")
-                        ds.Dispose()
-                        cmd.Dispose()
-                        da.Dispose()
-                        cb.Dispose()
-                        da.Dispose()
-                        conn.Dispose()
-                        dr1.Close()
+                            conn.Open()
+                            Dim cmd As New OleDbCommand("Select * from Stuff where 1 ", conn)
+                            dr1 = cmd.ExecuteReader()
+                            Dim cs As String = "provider=microsoft.jet.oledb.4.0;data source= " & AddF
+                            Dim da As New OleDbDataAdapter("Select * from Stuff where 1 ", cs)
+                            Dim ds As New DataSet
+                            Dim drr As DataRow
+                            da.Fill(ds, "Stuff")
+                            ' Only Name and Price are copied. Every other Stuff column in the new rows
+                            ' takes the template's default value.
+                            While dr1.Read
+                                drr = ds.Tables("Stuff").NewRow
+                                drr("Name") = dr1("Name").ToString
+                                drr("Price") = dr1("Price").ToString
+                                ds.Tables("stuff").Rows.Add(drr)
+                            End While
+                            Dim cb As New OleDbCommandBuilder(da)
+                            da.Update(ds, "Stuff")
+                            ds.Dispose()
+                            cmd.Dispose()
+                            da.Dispose()
+                            cb.Dispose()
+                            da.Dispose()
+                            conn.Dispose()
+                            dr1.Close()
                         Finally
                             If dr1 IsNot Nothing Then dr1.Close()
                             conn.Dispose()
