@@ -143,12 +143,7 @@ Public Class CustomerImportDialog
                 Case 9
                     DGVSent.Rows.Add(n, r(0), r(1), r(2), r(3), r(4), r(5), r(6), r(7), r(8), r(9))
                 Case Else
-                    Dim vals(dtImport.Columns.Count) As Object
-                    vals(0) = n
-                    For k As Integer = 0 To dtImport.Columns.Count - 1
-                        vals(k + 1) = r(k)
-                    Next
-                    DGVSent.Rows.Add(vals)
+                    DGVSent.Rows.Add(New Object() {n}.Concat(r.ItemArray).ToArray())
             End Select
 
             ' The grid was cleared and n starts at 1, so Rows(n - 1) is the row just added.

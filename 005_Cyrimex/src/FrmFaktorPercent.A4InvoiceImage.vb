@@ -125,22 +125,7 @@ Partial Public Class FrmFaktorPercent
                 ScPage = TxtFrom.Text
                 ecPage = TxtTo.Text
             End If
-            If ScPage > 1 AndAlso Not RBAll.Checked Then
-                LineCount = 0
-                Dim SkipPage As Integer = 1
-                For Each r As DataRow In dt.Select("", "recno asc")
-                    txtml.Text = r.Item("det").ToString
-                    If LineCount + CountLinesPA4() <= cnt OrElse LineCount = 0 Then
-                        LineCount = LineCount + CountLinesPA4()
-                    Else
-                        LineCount = CountLinesPA4()
-                        SkipPage = SkipPage + 1
-                    End If
-                    If SkipPage >= ScPage Then Exit For
-                    lastid = r.Item("recno").ToString
-                    lastrow = lastrow + 1
-                Next
-            End If
+            SkipToPage(ScPage, cnt, AddressOf CountLinesPA4)
         Else 'Not Select for Print Dialog & Print 1 page
             If RBAll.Checked Then ' Next Req.
                 ecPage = LstPage

@@ -139,26 +139,7 @@ Partial Public Class FrmFaktorPercent
                 PPagePDA4 = TxtFrom.Text
                 lastpage = TxtTo.Text
             End If
-            ' Rows of the pages before the first printed page are passed over with the same
-            ' packing rule, so lastid and lastrow start at that page.
-            If RBAll.Checked = False AndAlso PPagePDA4 > 1 Then
-                counter = 0
-                page = 1
-                For Each drow As DataRow In dt.Select("", "recno asc")
-                    txtml.Text = drow("det").ToString
-                    If counter + CountLinesPA4() <= Adver OrElse counter = 0 Then
-                        counter += CountLinesPA4()
-                    Else
-                        counter = CountLinesPA4()
-                        page += 1
-                    End If
-                    If page >= PPagePDA4 Then
-                        Exit For
-                    End If
-                    lastid = drow("recno").ToString
-                    lastrow += 1
-                Next
-            End If
+            SkipToPage(PPagePDA4, Adver, AddressOf CountLinesPA4)
         Else
             If RBAll.Checked = True Then
                 lastpage = LstPage

@@ -138,22 +138,7 @@ Partial Public Class FrmFaktorPercent
                 fpage = TxtFrom.Text
                 lpage = TxtTo.Text
             End If
-            If fpage > 1 Then
-                Dim skiprow As Integer = 0
-                Dim skippage As Integer = 1
-                For Each uprow In dt.Select("", "recno asc")
-                    txtml.Text = uprow.Item("det").ToString
-                    If skiprow + CountLinesPA5() <= TotalLines OrElse skiprow = 0 Then
-                        skiprow += CountLinesPA5()
-                    Else
-                        skiprow = CountLinesPA5()
-                        skippage += 1
-                    End If
-                    If skippage >= fpage Then Exit For
-                    lastid = uprow.Item("recno").ToString
-                    lastrow += 1
-                Next
-            End If
+            SkipToPage(fpage, TotalLines, AddressOf CountLinesPA5)
         Else
             ' On later calls lpage is set only for the all and range options. With RBCurrent it
             ' keeps its default of 0, so this call ends the run.

@@ -110,22 +110,7 @@ Partial Public Class FrmFaktorPercent
                 CurrentPage = TxtFrom.Text
                 TotalPage = TxtTo.Text
             End If
-            ' Rows on the pages before CurrentPage are passed over with the same packing rule, so
-            ' lastid and lastrow start at that page.
-            LstCount = 0
-            Dim SkipPage As Integer = 1
-            For Each Rd As DataRow In dt.Select("", "recno asc")
-                txtml.Text = Rd.Item("det").ToString
-                If LstCount + CountLinesPA5() <= RecPage OrElse LstCount = 0 Then
-                    LstCount = LstCount + CountLinesPA5()
-                Else
-                    LstCount = CountLinesPA5()
-                    SkipPage = SkipPage + 1
-                End If
-                If SkipPage >= CurrentPage Then Exit For
-                lastid = Rd.Item("recno").ToString
-                lastrow = lastrow + 1
-            Next
+            SkipToPage(CurrentPage, RecPage, AddressOf CountLinesPA5)
         Else
             If RBAll.Checked = True Then
                 TotalPage = LstPage

@@ -115,23 +115,7 @@ Partial Public Class FrmFaktorPercent
                 c2 = CInt(TxtFrom.Text)
                 c = CInt(TxtTo.Text)
             End If
-
-            If c2 > 1 Then
-                Dim pg As Integer = 1
-                Dim pn As Integer = 0
-                For Each r In dt.Select("", "recno asc")
-                    txtml.Text = r("det").ToString
-                    If pn = 0 OrElse pn + CountLinesPC() <= nh Then
-                        pn += CountLinesPC()
-                    Else
-                        pn = CountLinesPC()
-                        pg += 1
-                    End If
-                    If pg >= c2 Then Exit For
-                    lastid = r("recno").ToString
-                    lastrow += 1
-                Next
-            End If
+            SkipToPage(c2, nh, AddressOf CountLinesPC)
         Else
             ' On later calls the page number comes from ppage, which the previous call moved one
             ' past the page it saved.

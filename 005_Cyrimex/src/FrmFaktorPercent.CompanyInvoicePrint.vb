@@ -94,23 +94,7 @@ Partial Public Class FrmFaktorPercent
                 PageFrom = TxtFrom.Text
                 PageTo = TxtTo.Text
             End If
-
-            ' Rows on the pages before PageFrom are passed over with the same packing rule, so
-            ' lastid and lastrow point at the start of page PageFrom.
-            Dim skipPage As Integer = 1
-            g = 0
-            For Each r2 As DataRow In dt.Select("", "recno asc")
-                txtml.Text = r2("det").ToString
-                If g + CountLinesPC() <= EmptyRowNo OrElse g = 0 Then
-                    g = g + CountLinesPC()
-                Else
-                    g = CountLinesPC()
-                    skipPage = skipPage + 1
-                End If
-                If skipPage >= PageFrom Then Exit For
-                lastid = r2("recno").ToString
-                lastrow = lastrow + 1
-            Next
+            SkipToPage(PageFrom, EmptyRowNo, AddressOf CountLinesPC)
         Else
             If RBAll.Checked Then
                 PageTo = LstPage

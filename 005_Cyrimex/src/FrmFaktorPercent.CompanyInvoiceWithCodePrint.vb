@@ -100,20 +100,7 @@ Partial Public Class FrmFaktorPercent
                 FromPage = CInt(TxtFrom.Text)
                 ToPage = CInt(txtto.Text)
             End If
-            ' Rows on the pages before FromPage are passed over, so printing starts at that page.
-            ThisPage = 0
-            Dim SkipPage As Integer = 1
-            For Each DRow2 As DataRow In dt.Select("", "recno asc")
-                txtml.Text = DRow2("det").ToString
-                If ThisPage > 0 AndAlso ThisPage + CountLinesPCCode() > Space Then
-                    ThisPage = CountLinesPCCode()
-                    SkipPage = SkipPage + 1
-                Else : ThisPage = ThisPage + CountLinesPCCode()
-                End If
-                If SkipPage >= FromPage Then Exit For
-                lastid = DRow2("RecNo").ToString
-                lastrow += 1
-            Next
+            SkipToPage(FromPage, Space, AddressOf CountLinesPCCode)
         Else
             ' On later calls FromPage continues from ppage, which the previous call advanced.
             ' ToPage is read again from the options.

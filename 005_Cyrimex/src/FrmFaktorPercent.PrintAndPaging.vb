@@ -375,6 +375,28 @@ Partial Public Class FrmFaktorPercent
         TTim = False
     End Sub
 
+    ''' <summary>
+    ''' Moves lastid and lastrow past the rows of the pages before FirstPage, read from dt in recno
+    ''' order and packed as the print layouts pack them: a row that does not fit in Budget lines
+    ''' opens a new page, unless the page is still empty. CountRowLines counts txtml's lines.
+    ''' </summary>
+    Private Sub SkipToPage(ByVal FirstPage As Integer, ByVal Budget As Integer, ByVal CountRowLines As Func(Of Integer))
+        Dim used As Integer = 0
+        Dim page As Integer = 1
+        For Each r As DataRow In dt.Select("", "recno asc")
+            txtml.Text = r("det").ToString
+            Dim lines As Integer = CountRowLines()
+            If used > 0 AndAlso used + lines > Budget Then
+                used = 0
+                page += 1
+            End If
+            If page >= FirstPage Then Exit Sub
+            used += lines
+            lastid = r("recno").ToString
+            lastrow += 1
+        Next
+    End Sub
+
     Private Sub BtnNext_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnNext.Click
 
         CuPage = CuPage + 1

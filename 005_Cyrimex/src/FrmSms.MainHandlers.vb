@@ -506,11 +506,10 @@ Partial Public Class FrmSms
             End If
         End If
         Dim intSendStatus As Integer = 0
-        Dim Dial3 As MessageBoxDialogue
         If RbTemplateSend.Checked Then
             'ارسال متن آماده
             If CmbTemplatesSend.SelectedItem Is Nothing Then
-                Dial3 = New MessageBoxDialogue("سرویس پیامک: خطا", "خطای اطلاعات ورودی", "هیچ متن آماده‌ای برای ارسال انتخاب نشده است.")
+                Dim Dial3 As New MessageBoxDialogue("سرویس پیامک: خطا", "خطای اطلاعات ورودی", "هیچ متن آماده‌ای برای ارسال انتخاب نشده است.")
                 Dial3.ShowDialog()
                 Exit Sub
             End If
