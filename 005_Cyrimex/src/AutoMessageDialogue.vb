@@ -123,6 +123,11 @@ Public Class AutoMessageDialogue
         Else
             met = BLL.AutoMessageManager.Insert(AutoMessage, 1)
         End If
+        If met.ID <= 0 Then
+            Dim dlgErr As New MessageBoxDialogue("سرویس پیامک: خطا", "پیام خودکار ثبت نشد.", Consts.ERR_RetryEnterData)
+            dlgErr.ShowDialog()
+            Exit Sub
+        End If
 
 
         Dim dlg02 As New MessageBoxDialogue("سرویس پیامک: هشدار", "هشدار مهم", "چنانچه از پیام‌های آماده تایید نشده یا متن دستی استفاده کنید تا زمان تایید متن پیام‌های شما ارسال نخواهند شد. زمان تایید پیام بین 10 تا 120 دقیقه کاری متفاوت است. ")

@@ -79,6 +79,7 @@ Public Class AutoRespondDialog
             AutoRespond.NumberServerID = CType(Me.CmbNumber.SelectedItem, Cyrimex.ComboItem).Value
             Dim status = SmsService.InsertAutoRespond(objSetting.UniqueID, AutoRespond.RespondBody, AutoRespond.Parameter, AutoRespond.NumberServerID)
             If status > 0 Then
+                AutoRespond.AutoRespondServerID = status
                 Dim msbox As New MessageBoxDialogue("سرویس پیامک: اخطار", "پاسخگوی خودکار با موفقیت ثبت شد.", "پاسخگوی خودکار با موفقیت ثبت شد.")
                 msbox.ShowDialog()
             Else

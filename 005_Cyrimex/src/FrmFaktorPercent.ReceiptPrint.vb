@@ -330,7 +330,7 @@ Partial Public Class FrmFaktorPercent
         TT.Height = 60
         ' The logo is drawn only if the file exists in the application folder. It is read again on
         ' every page.
-        If File.Exists(My.Application.Info.DirectoryPath + "\logo.jpg") Then img = Image.FromFile(My.Application.Info.DirectoryPath + "\logo.jpg") : e.Graphics.DrawImage(img, TT)
+        If File.Exists(My.Application.Info.DirectoryPath + "\logo.jpg") Then img = Image.FromFile(My.Application.Info.DirectoryPath + "\logo.jpg") : e.Graphics.DrawImage(img, TT) : img.Dispose()
         TT.X = t.X
         TT.Y = t.Y + t.Height + 10
         TT.Width = t.Width
@@ -346,7 +346,7 @@ Partial Public Class FrmFaktorPercent
         TT.Y = TT.Y + TT.Height
         TT.Width = 270
         TT.Height = 135
-        If File.Exists(My.Application.Info.DirectoryPath + "\FAdvertise.jpg") Then img = Image.FromFile(My.Application.Info.DirectoryPath + "\FAdvertise.jpg") : e.Graphics.DrawImage(img, TT)
+        If File.Exists(My.Application.Info.DirectoryPath + "\FAdvertise.jpg") Then img = Image.FromFile(My.Application.Info.DirectoryPath + "\FAdvertise.jpg") : e.Graphics.DrawImage(img, TT) : img.Dispose()
 
         e.Graphics.DrawLine(penG, t.X, TT.Y + (FSize * 7), t.X + t.Width, TT.Y + (FSize * 7))
 

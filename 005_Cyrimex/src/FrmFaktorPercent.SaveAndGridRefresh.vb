@@ -296,7 +296,7 @@ Partial Public Class FrmFaktorPercent
                         If LineCount + txtml.Lines.Length <= 12 Then
                             LineCount += txtml.Lines.Length
                         Else
-                            LineCount = 0
+                            LineCount = txtml.Lines.Length
                             LstPage = LstPage + 1
                         End If
 
@@ -348,8 +348,8 @@ Partial Public Class FrmFaktorPercent
     End Sub
 
     ''' <summary>
-    ''' If the bill is not saved, Yes saves it, Cancel keeps the form open, and No closes without
-    ''' saving.
+    ''' If the bill is not saved, Yes saves it, Cancel or a refused save keeps the form open, and No
+    ''' closes without saving.
     ''' </summary>
     Private Sub FrmFaktor_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
@@ -359,6 +359,7 @@ Partial Public Class FrmFaktorPercent
 
                 Case MsgBoxResult.Yes
                     Button1_Click(Me, e)
+                    If Not Save Then e.Cancel = True : Exit Sub
                 Case MsgBoxResult.Cancel
                     e.Cancel = True
                     Exit Sub

@@ -977,9 +977,9 @@ Public Class FrmGSMSms
         If modem.IsBusy Then
             Dim mbtDebit As New MessageBoxDialogue("اطلاعات", " مودم در حال استفاده است لطفا بعدا تلاش کنید.", "مودم در حال استفاده است لطفا بعدا تلاش کنید. ")
             mbtDebit.ShowDialog()
-        Else
-            ' The Id from the hidden cell is joined into the SQL text. A selected row is required,
-            ' because there is no Try here.
+        ElseIf DGVQueue.SelectedRows.Count > 0 Then
+            ' The Id from the hidden cell is joined into the SQL text. With no row selected nothing
+            ' is sent.
             Dim dt As DataTable = tm.FillDataTable("select * From Messages  Where Id=" & DGVQueue.SelectedRows(0).Cells(4).Value.ToString)
             modem.SetSMSConfig()
             Dim qq As Integer = modem.SendSmsPDU(dt.Rows(0).Item("ToNum").ToString, dt.Rows(0).Item("Body").ToString)

@@ -389,16 +389,16 @@ Partial Public Class FrmPrices
     End Sub
     Private Sub BtnFPrinter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnFPrinter.Click
         Dim PD As New PrintDialog()
-        PD.ShowDialog()
-        ' The dialog's PrinterSettings replace FPrinter in memory, and the label shows its name.
+        If PD.ShowDialog() <> DialogResult.OK Then Exit Sub
+        ' On OK the dialog's PrinterSettings replace FPrinter in memory, and the label shows its name.
         ' Save then serializes it to FPrinter.bin.
         FPrinter = PD.PrinterSettings
         LblFPrinter.Text = FPrinter.PrinterName
     End Sub
     Private Sub BtnFishPrinter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnFishPrinter.Click
         Dim PD As New PrintDialog()
-        PD.ShowDialog()
-        ' The dialog's PrinterSettings replace FishPrinter in memory. Save writes them to
+        If PD.ShowDialog() <> DialogResult.OK Then Exit Sub
+        ' On OK the dialog's PrinterSettings replace FishPrinter in memory. Save writes them to
         ' FishPrinter.bin unless the label has been cleared.
         FishPrinter = PD.PrinterSettings
         LblFishPrinter.Text = FishPrinter.PrinterName

@@ -596,7 +596,7 @@ Public Class MDIParent1
                         ' for the whole batch, not in a row, so six scattered failures are enough.
                         If cnt > 5 Then
                             tm.ExecuteCommand("Update Messages Set Status=0 Where Status=5")
-                            GsmTimer.Enabled = True
+                            BeginInvoke(Sub() GsmTimer.Enabled = True)
                             modem.IsBusy = False
                             Exit Sub
                         End If
@@ -604,7 +604,7 @@ Public Class MDIParent1
             Next
         Catch ex As Exception
             tm.ExecuteCommand("Update Messages Set Status=0 Where Status=5")
-            GsmTimer.Enabled = True
+            BeginInvoke(Sub() GsmTimer.Enabled = True)
             modem.IsBusy = False
         End Try
     End Sub

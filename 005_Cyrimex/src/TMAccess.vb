@@ -165,6 +165,7 @@ Public Class TMAccess
         cn.Open()
         Dim schemaTable As Object
         schemaTable = cn.GetSchema("COLUMNS")
+        cn.Close()
         'ایجاد یک عبارت شرطی 
         Dim Temp = schemaTable.Select("TABLE_NAME='" & TableName & "'")
         If Temp.Length > 0 Then

@@ -250,6 +250,10 @@ Public Class GsmJobsTests
         Dim panel = OpenPanel()
         panel.RbQueue.Checked = True
         Pump(1000)
+        ' With no row selected, as after a header click, nothing is sent.
+        panel.DGVQueue.ClearSelection()
+        panel.ارسالToolStripMenuItem.PerformClick()
+        Assert.Equal("", Sim.Ctl("sent"))
         panel.DGVQueue.Rows(0).Selected = True
         panel.ارسالToolStripMenuItem.PerformClick()
 

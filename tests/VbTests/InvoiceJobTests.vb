@@ -36,7 +36,7 @@ Public Class InvoiceJobTests
 
     ''' <summary>
     ''' Answers the newest modal window as a user would: a file dialog takes the next name queued in
-    ''' Files (Cancel when none is left), a print dialog OK, a window with a button named Press a click
+    ''' Files (Cancel when none is left), a print dialog OK (Cancel when Answer is), a window with a button named Press a click
     ''' on it, any other window Answer. FileDialogs counts the file dialogs and Seen keeps the text of
     ''' each message box and the title of each other window answered. It looks from a pool thread (xunit
     ''' may run a test on another thread than its constructor) and answers on the window's own thread.
@@ -85,7 +85,7 @@ Public Class InvoiceJobTests
             ElseIf common Is Nothing Then
                 f.DialogResult = Answer
             ElseIf owner Is Nothing Then
-                f.DialogResult = DialogResult.OK
+                f.DialogResult = If(Answer = DialogResult.Cancel, DialogResult.Cancel, DialogResult.OK)
             Else
                 FileDialogs += 1
                 If Files.Count = 0 Then
@@ -155,6 +155,13 @@ Public Class InvoiceJobTests
         Assert.Equal("2", f.lblpagecount.Text)
         f.Close()
         Assert.False(NewF)
+        ' An item that opens a page is counted on it: 5 + 6 lines on page 1, then 3 + 10 do not fit.
+        Dim tall = NewInvoice()
+        For Each lines As Integer In {5, 6, 3, 10}
+            AddLine(tall, String.Join(vbCrLf, Enumerable.Repeat("کالا", lines)))
+        Next
+        Assert.Equal("3", tall.lblpagecount.Text)
+        tall.Close()
     End Sub
 
     <Fact>
@@ -275,6 +282,14 @@ Public Class InvoiceJobTests
         Assert.Equal(9, CInt(Rows("Select * from Prices").Item(0)("TaxPercent")))
         ' The print layouts draw logo.jpg.
         Assert.True(File.Exists(Path.Combine(ExeFolder, "logo.jpg")))
+        ' Cancel in either printer dialog keeps the printer shown.
+        Dim printers = Function() {settings.LblFPrinter.Text, settings.LblFishPrinter.Text}
+        Dim before = printers()
+        Answers.Answer = DialogResult.Cancel
+        settings.BtnFPrinter.PerformClick()
+        settings.BtnFishPrinter.PerformClick()
+        Assert.Equal(before, printers())
+        Answers.Answer = DialogResult.Yes
 
         Dim f = NewInvoice()
         f.txtqua.Text = "2"
@@ -317,6 +332,11 @@ Public Class InvoiceJobTests
         f.TxtTel.Text = "021"
         Answers.Answer = DialogResult.Cancel
         f.Close()
+        ' Yes with no buyer name: the save is refused, so the invoice stays open too.
+        f.TxtOwner.Text = ""
+        Answers.Answer = DialogResult.Yes
+        f.Close()
+        Assert.True(f.Visible)
         Answers.Answer = DialogResult.No
         f.Close()
         Assert.Equal({"ثبت", "چاپ"}, Rows("Select Body from Messages order by Body").Cast(Of DataRow).Select(Function(r) r(0).ToString))

@@ -135,6 +135,23 @@ Public Class SmsFormsTests
     End Sub
 
     <Fact>
+    Public Sub AutoRespondSavedTwiceIsOneRuleWithTheLastText()
+        Dim user As String = NewAccount(10)
+        Dim dialog As New AutoRespondDialog
+        dialog.Show()
+        dialog.TxtParameter.Text = "قیمت"
+        dialog.TxtSmsBody.Text = "اول"
+        dialog.BtnSave.PerformClick()
+        dialog.TxtSmsBody.Text = "دوم"
+        dialog.BtnSave.PerformClick()
+        dialog.Close()
+
+        Dim ids As New ArrayOfInt, bodies As New ArrayOfString, parameters As New ArrayOfString
+        Module1.SmsService.GetAutoRespondListForUser(user, ids, bodies, parameters, New ArrayOfUnsignedByte, New ArrayOfString, New ArrayOfInt)
+        Assert.Equal({"دوم"}, bodies.ToArray)
+    End Sub
+
+    <Fact>
     Public Sub WebDivertIsSetForTheChosenNumber()
         Dim user As String = NewAccount(10)
         Dim dialog As New NumberDivertDialog
