@@ -88,7 +88,7 @@ Public Class GSMAutoRespondDialog
             Dim Str As String = "Insert Into AutoResponds (Parameter, Response, ListId) values (@Parameter, @Response, @ListId)"
             ' The parameter order has to match the column list in the statement, since OLE DB
             ' ignores the names.
-            db.ExecuteScalar(Str, New OleDbParameter("@Parameter", TxtParameter.Text), New OleDbParameter("@Response", sms), New OleDbParameter("@ListId", lstId))
+            AutoRespondId = db.ExecuteScalar(Str, New OleDbParameter("@Parameter", TxtParameter.Text), New OleDbParameter("@Response", sms), New OleDbParameter("@ListId", lstId))
             Dim mdb As New MessageBoxDialogue("سرویس پیامک: اخطار", "پاسخگوی خودکار با موفقیت ثبت شد.", "پاسخگوی خودکار با موفقیت ثبت شد.")
             mdb.ShowDialog()
 

@@ -166,9 +166,12 @@ Public Class GsmJobsTests
         Dim rule As New GSMAutoRespondDialog
         rule.Show()
         rule.TxtParameter.Text = "عضویت"
-        rule.TxtSmsBody.Text = "عضویت شما ثبت شد"
+        rule.TxtSmsBody.Text = "عضویت ثبت شد"
         rule.ChkGroups.Checked = True
         rule.CmbGroups.SelectedIndex = 0
+        rule.BtnSave.PerformClick()
+        ' Saved again with a new text: the same rule changes.
+        rule.TxtSmsBody.Text = "عضویت شما ثبت شد"
         rule.BtnSave.PerformClick()
         rule.Close()
         Dim divert As New GSMNumberDivertDialog
