@@ -36,10 +36,11 @@ Public Class InvoiceJobTests
 
     ''' <summary>
     ''' Answers the newest modal window as a user would: a file dialog takes the next name queued in
-    ''' Files (Cancel when none is left), a print dialog OK (Cancel when Answer is), a window with a button named Press a click
-    ''' on it, any other window Answer. FileDialogs counts the file dialogs and Seen keeps the text of
-    ''' each message box and the title of each other window answered. It looks from a pool thread (xunit
-    ''' may run a test on another thread than its constructor) and answers on the window's own thread.
+    ''' Files (Cancel when none is left), a print dialog OK (Cancel when Answer is), a window with a
+    ''' button named Press a click on it, any other window Answer. FileDialogs counts the file dialogs
+    ''' and Seen keeps the text of each message box and the title of each other window answered. It
+    ''' looks from a pool thread (xunit may run a test on another thread than its constructor) and
+    ''' answers on the window's own thread.
     ''' </summary>
     Friend Class Answerer
         Implements IDisposable
