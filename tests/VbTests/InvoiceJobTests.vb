@@ -223,8 +223,9 @@ Public Class InvoiceJobTests
         f.RBRange.Checked = True
         f.TxtFrom.Text = "2"
         f.TxtTo.Text = "2"
-        ' A dialog of its own: the answerer may not see a used one shown again.
-        f.SFD = New SaveFileDialog With {.InitialDirectory = Folder}
+        ' A dialog of its own: the answerer may not see a used one shown again. It opens in an empty
+        ' folder, as Mono's dialog can deadlock when closed while it draws thumbnails of the pages.
+        f.SFD = New SaveFileDialog With {.InitialDirectory = Directory.CreateDirectory(Path.Combine(Folder, "part")).FullName}
         Answers.Files.Enqueue(Path.Combine(Folder, "part.bmp"))
         f.BtnImageExport.PerformClick()
         Assert.Equal(File.ReadAllBytes(Path.Combine(Folder, "inv2.bmp")), File.ReadAllBytes(Path.Combine(Folder, "part2.bmp")))
