@@ -38,7 +38,7 @@ Partial Class FrmSaleChart2
         Me.printdocChart = New System.Drawing.Printing.PrintDocument
         Me.BtnBack = New System.Windows.Forms.Button
         Me.Label6 = New System.Windows.Forms.Label
-        Me.AxChartSpace1 = New Microsoft.Office.Interop.Owc11.ChartSpaceClass
+        Me.AxChartSpace1 = New AxMicrosoft.Office.Interop.Owc11.AxChartSpace
         Me.Button1 = New System.Windows.Forms.Button
         Me.netchart1 = New System.Windows.Forms.DataVisualization.Charting.Chart
         Me.Button2 = New System.Windows.Forms.Button
@@ -160,7 +160,7 @@ Partial Class FrmSaleChart2
         '
         'AxChartSpace1
         '
-        CType(Me.AxChartSpace1, Microsoft.Office.Interop.Owc11.ChChartSpace).Enabled = True
+        Me.AxChartSpace1.Enabled = True
         Me.AxChartSpace1.Location = New System.Drawing.Point(16, 152)
         Me.AxChartSpace1.Name = "AxChartSpace1"
         Me.AxChartSpace1.OcxState = CType(resources.GetObject("AxChartSpace1.OcxState"), System.Windows.Forms.AxHost.State)
@@ -232,7 +232,7 @@ Partial Class FrmSaleChart2
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents AxChartSpace1 As Microsoft.Office.Interop.Owc11.ChartSpace
+    Friend WithEvents AxChartSpace1 As AxMicrosoft.Office.Interop.Owc11.AxChartSpace
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents BtnPrint As System.Windows.Forms.Button
     Friend WithEvents printdocChart As System.Drawing.Printing.PrintDocument

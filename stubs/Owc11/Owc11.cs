@@ -1,9 +1,11 @@
-// STAND-IN for the Office 2003 Web Components chart control (Microsoft.Office.Interop.Owc11, an
-// ActiveX control), which needs Office and COM and cannot be had here (Mono's AxHost hosts no
-// ActiveX control). Not part of the program, and not a chart renderer: only what FrmSaleChart2 and
-// its designer use. ChartSpace is a plain WinForms control that keeps the charts, series and data
-// set on it; GetPicture gives a blank image of the asked size in the asked format. OcxState only
-// keeps the AxHost.State the designer sets from the form's resources.
+// STAND-IN for the Office 2003 Web Components chart control: its interop types
+// (Microsoft.Office.Interop.Owc11) and the hosted-control wrapper the form puts on its surface
+// (AxMicrosoft.Office.Interop.Owc11.AxChartSpace, an AxHost around the ActiveX control). Both need
+// Office and COM and cannot be had here (Mono's AxHost hosts no ActiveX control). Not part of the
+// program, and not a chart renderer: only what FrmSaleChart2 and its designer use. AxChartSpace is a
+// plain WinForms control that keeps the charts, series and data set on it; GetPicture gives a blank
+// image of the asked size in the asked format. OcxState only keeps the AxHost.State the designer
+// sets from the form's resources.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -27,50 +29,6 @@ namespace Microsoft.Office.Interop.Owc11
         chDimCategories,
         chDimValues
     }
-
-    public interface ChChartSpace
-    {
-        bool Enabled { get; set; }
-    }
-
-    public class ChartSpace : Control, ISupportInitialize, ChChartSpace
-    {
-        private readonly ChCharts charts = new ChCharts();
-
-        public AxHost.State OcxState { get; set; }
-        public double PrintQuality3D { get; set; }
-        public ChCharts Charts { get { return charts; } }
-
-        public void Clear() { charts.Clear(); }
-
-        /// <summary>A blank picture: FilterName is the format ("gif", "png", "jpg", "bmp").</summary>
-        public byte[] GetPicture(string FilterName, int Width, int Height)
-        {
-            ImageFormat format;
-            switch ((FilterName ?? "").ToLowerInvariant())
-            {
-                case "gif": format = ImageFormat.Gif; break;
-                case "png": format = ImageFormat.Png; break;
-                case "jpg": case "jpeg": format = ImageFormat.Jpeg; break;
-                case "bmp": format = ImageFormat.Bmp; break;
-                default: throw new ArgumentException("Unknown picture format: " + FilterName);
-            }
-            using (var picture = new Bitmap(Width, Height))
-            using (var g = Graphics.FromImage(picture))
-            using (var stream = new MemoryStream())
-            {
-                g.Clear(Color.White);
-                picture.Save(stream, format);
-                return stream.ToArray();
-            }
-        }
-
-        void ISupportInitialize.BeginInit() { }
-        void ISupportInitialize.EndInit() { }
-    }
-
-    /// <summary>The COM class of the chart space; the designer creates this one.</summary>
-    public class ChartSpaceClass : ChartSpace { }
 
     public class ChCharts
     {
@@ -129,5 +87,46 @@ namespace Microsoft.Office.Interop.Owc11
             object d;
             return data.TryGetValue(Dimension, out d) ? d : null;
         }
+    }
+}
+
+namespace AxMicrosoft.Office.Interop.Owc11
+{
+    using Microsoft.Office.Interop.Owc11;
+
+    public class AxChartSpace : Control, ISupportInitialize
+    {
+        private readonly ChCharts charts = new ChCharts();
+
+        public AxHost.State OcxState { get; set; }
+        public double PrintQuality3D { get; set; }
+        public ChCharts Charts { get { return charts; } }
+
+        public void Clear() { charts.Clear(); }
+
+        /// <summary>A blank picture: FilterName is the format ("gif", "png", "jpg", "bmp").</summary>
+        public byte[] GetPicture(string FilterName, int Width, int Height)
+        {
+            ImageFormat format;
+            switch ((FilterName ?? "").ToLowerInvariant())
+            {
+                case "gif": format = ImageFormat.Gif; break;
+                case "png": format = ImageFormat.Png; break;
+                case "jpg": case "jpeg": format = ImageFormat.Jpeg; break;
+                case "bmp": format = ImageFormat.Bmp; break;
+                default: throw new ArgumentException("Unknown picture format: " + FilterName);
+            }
+            using (var picture = new Bitmap(Width, Height))
+            using (var g = Graphics.FromImage(picture))
+            using (var stream = new MemoryStream())
+            {
+                g.Clear(Color.White);
+                picture.Save(stream, format);
+                return stream.ToArray();
+            }
+        }
+
+        void ISupportInitialize.BeginInit() { }
+        void ISupportInitialize.EndInit() { }
     }
 }
